@@ -1,0 +1,649 @@
+Imports System.IO
+Imports System.Data.SqlClient
+Imports system.Globalization
+Imports System.ComponentModel
+Imports System.Data.OleDb
+
+
+Partial Public Class Accueil
+    Inherits System.Windows.Forms.Form
+
+
+    ''' <summary>
+    ''' Imports the first sheet of the chosen workbook through OpenOffice automation. It finds the
+    ''' header row (the first or second sheet row), maps headings to columns, finds where the data
+    ''' ends, adds unknown lookup values, then inserts one record per row into the current
+    ''' collection.
+    ''' </summary>
+    Private Sub ImporterListeDepuisOffice2()
+
+        Dim vTitre As String = "" 'Titre
+        Dim vPublic As String = "" 'Public
+        Dim vSupport As String = "" 'Support
+        Dim vGenre As String = "" 'Genre
+        Dim vPays As String = "" 'Pays
+        Dim vResume As String = "" 'Résumé
+        Dim vActeurs As String = "" 'Acteurs
+        Dim vParticularite As String = "" 'Particularité
+        Dim vAppreciation As String = "" 'Appréciation
+        Dim vRealisateur As String = "" 'Réalisateur
+        Dim vTitreOriginal As String = "" 'Titre original
+        Dim vDateAcquisition As String = "" 'Date d'acquisition
+        Dim vPrix As String = "" 'Prix
+        Dim vAnnee As String = "" 'Année
+        Dim vLien As String = "" 'Lien
+        Dim vDuree As String = "" 'Durée
+        Dim vScenariste As String = "" 'Scénariste
+        Dim vRecompense As String = "" 'Récompense
+        Dim vImage As String = "" 'Image
+        Dim vQuantite As String = "0" 'Nombre d'exemplaires
+        Dim vPossession As String = "0" 'Possession
+        Dim cell1 As String
+        Dim cell11 As String
+        Dim cell111 As String
+        Dim cell1111 As String
+        Dim nbErreurs As Integer = 0
+        Dim CountMonaie As Integer
+        Dim numero As Integer
+        Dim l As Integer = 2
+        Dim q As Integer
+        Dim col As String
+
+        'Numéros des colonnes du fichier
+        Dim colTitre, colPublic, colSupport, colGenre, colPays, colResume, colActeurs, colParticularite, colAppreciation, colRealisateur, colOriginal, colDateAcquisition, colPrix, colAnnee, colLien, colDuree, colScenariste, colRecompense, colVu, colPossession, colEan, colExemplaires, colAVoir, colNotesPerso, colImage As Integer
+
+        Dim shpub As Boolean = False
+        Dim shsup As Boolean = False
+        Dim shgen As Boolean = False
+        Dim shapp As Boolean = False
+
+        'Chemin de la BDD :
+        Dim CX As New OleDbConnection
+        CX.ConnectionString = CNXSTRING
+        Dim Com As New OleDbCommand
+        Dim RD As OleDbDataReader
+
+        CX.Open()
+
+        Dim thechemin As String = ""
+        Dim ok As Boolean = True
+        Dim oServiceManager As Object
+        Dim oDesktop As Object
+        Dim oWorkbook As Object
+        Dim laFeuille As Object
+        ' An empty argument array makes loadComponentFromURL use its default load options.
+        Dim oArgs(-1) As Object
+        Dim thepath As String = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+        ' The last folder used is kept in the settings under CHFE; My Documents is the default.
+        Dim res As String = GetSetting("Ulong", "ListItem", "CHFE", thepath)
+
+        'Sélectionner le fichier source :
+        OpenFileDialog1.Title = "Importer depuis un fichier Excel ou Open Office"
+        OpenFileDialog1.FileName = ""
+        OpenFileDialog1.InitialDirectory = res
+        OpenFileDialog1.Filter = "Fichier Excel ou OpenOffice calc (*.XLS;*.XLSX;*.ODS)|*.XLS;*.XLSX;*.ODS|All files (*.*)|*.*"
+        If OpenFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            Cursor.Current = Cursors.WaitCursor
+            thechemin = OpenFileDialog1.FileName
+
+            'Enregistre le répertoire 
+            SaveSetting("Ulong", "ListItem", "CHFE", Path.GetDirectoryName(OpenFileDialog1.FileName))
+
+            'Create a means of storing an empty argument
+            ReDim oArgs(-1)
+
+            'Use the service manager to get oDesktop
+            Try
+                ' Late-bound creation fails when OpenOffice is not installed; this is reported
+                ' just below and the import is abandoned.
+                oServiceManager = CreateObject("com.sun.star.ServiceManager")
+                oDesktop = oServiceManager.createInstance("com.sun.star.frame.Desktop")
+            Catch ex As Exception
+                ok = False
+            End Try
+
+            If ok = False Then
+                MsgBox("Cette fonction nécessite OpenOffice Calc sur votre PC." & vbCrLf & "Vérifiez que l'application est correctement installée.")
+                Exit Sub
+            End If
+
+            'Open a file given a default path and URL
+            Dim FILEINF As New FileInfo(thechemin)
+            Dim filesize As Integer = FILEINF.Length()
+            ' The 250000-byte threshold only triggers a warning; larger files are still imported.
+            If filesize > 250000 Then
+                MsgBox("Le fichier est volumineux." & vbCrLf & "L'opération peut prendre plusieurs minutes" & vbCrLf & "Merci de patienter pendant le traitement", MsgBoxStyle.Information, "Information")
+            End If
+
+            Try
+                oWorkbook = oDesktop.loadComponentFromURL("file:///" & thechemin, "_blank", 0, oArgs)
+                ' The document window is hidden so the sheet is read without being shown to the
+                ' user.
+                oWorkbook.CurrentController.Frame.ContainerWindow.setVisible(False)
+                ' Only the first sheet of the workbook is read.
+                laFeuille = oWorkbook.Sheets.getByIndex(0)
+            Catch ex As Exception
+                MsgBox("format de fichier non valide")
+                Exit Sub
+            End Try
+
+            SaveEnregistrement()
+            'Détermine si le fichier contient 2 feuillets
+            Dim i As Integer = 0
+            Dim oo As Integer = 0
+            Dim pp As Integer = 0
+            ' i is incremented before use, so columns 1 to 5 are counted and column 0 is not. oo
+            ' counts filled cells in sheet row 0, pp in sheet row 1.
+            While i < 5
+                i = i + 1
+                If Trim(laFeuille.getcellbyposition(i, 0).String) <> "" Then
+                    oo = oo + 1
+                End If
+                If Trim(laFeuille.getcellbyposition(i, 1).String) <> "" Then
+                    pp = pp + 1
+                End If
+            End While
+            Dim w As Integer = 1 'Itération feuillets
+            Dim r As Integer
+            While w <= 2   'Maximum 2 feuillets
+                q = 0
+                While True
+                    col = LCase(Trim(laFeuille.getcellbyposition(q, w - 1).String))
+                    ' Blank heading cells are skipped, so headings may have gaps. The scan of the
+                    ' header row ends once the column index reaches 80.
+                    While col = "" And q < 80
+                        q = q + 1
+                        col = LCase(Trim(laFeuille.getcellbyposition(q, w - 1).String))
+                    End While
+                    If q >= 80 Then Exit While
+                    ' The first matching test wins, so the order of these tests matters. "titre"
+                    ' excludes headings containing "ori", so "Titre original" falls through to the
+                    ' "original" test. A heading that matches again later overwrites the earlier
+                    ' column number.
+                    If col.Contains("lien") Then
+                        ' Column numbers are stored 1-based so that 0 means "heading not found";
+                        ' every read below subtracts 1.
+                        colLien = q + 1
+                    ElseIf col.Contains("titre") And Not col.Contains("ori") Then
+                        colTitre = q + 1
+                    ElseIf col.Contains("public") Then
+                        colPublic = q + 1
+                    ElseIf col.Contains("support") Then
+                        colSupport = q + 1
+                    ElseIf col.Contains("genre") Then
+                        colGenre = q + 1
+                    ElseIf col = "vu" Then
+                        colVu = q + 1
+                    ElseIf col.Contains("possession") Then
+                        colPossession = q + 1
+                    ElseIf (col.Contains("nb") Or col.Contains("nbre") Or col.Contains("nombre")) And col.Contains("exemplaire") Then
+                        colExemplaires = q + 1
+                    ElseIf col.Contains("code") And col.Contains("ean") Then
+                        colEan = q + 1
+                    ElseIf If(LIBELLE_PAYS = "", col.Contains("pays"), col.Contains(LCase(LIBELLE_PAYS))) Then
+                        colPays = q + 1
+                    ElseIf col.Contains("resum") Or col.Contains("résum") Then
+                        colResume = q + 1
+                    ElseIf col.Contains("acteur") Then
+                        colActeurs = q + 1
+                    ElseIf If(LIBELLE_PARTICULARITE = "", col.Contains("particularit"), col.Contains(LCase(LIBELLE_PARTICULARITE))) Then
+                        colParticularite = q + 1
+                    ElseIf If(LIBELLE_APPRECIATION = "", col.Contains("appreciat") Or col.Contains("appréciat"), col.Contains(LCase(LIBELLE_APPRECIATION))) Then
+                        colAppreciation = q + 1
+                    ElseIf col.Contains("realisat") Or col.Contains("réalisat") Then
+                        colRealisateur = q + 1
+                    ElseIf col.Contains("original") Then
+                        colOriginal = q + 1
+                    ElseIf If(LIBELLE_DATEACQUISITION = "", col.Contains("date") And col.Contains("acquisition"), col.Contains(LCase(LIBELLE_DATEACQUISITION))) Then
+                        colDateAcquisition = q + 1
+                    ElseIf col.Contains("prix") Then
+                        colPrix = q + 1
+                    ElseIf col.Contains("annee") Or col.Contains("année") Then
+                        colAnnee = q + 1
+                    ElseIf col.Contains("durée") Or col.Contains("duree") Then
+                        colDuree = q + 1
+                    ElseIf If(LIBELLE_SCENARISTE = "", col.Contains("scénar") Or col.Contains("scenar"), col.Contains(LCase(LIBELLE_SCENARISTE))) Then
+                        colScenariste = q + 1
+                    ElseIf If(LIBELLE_RECOMPENSE = "", col.Contains("récompense") Or col.Contains("recompense"), col.Contains(LCase(LIBELLE_RECOMPENSE))) Then
+                        colRecompense = q + 1
+                    ElseIf If(LIBELLE_NOTESPERSO = "", col.Contains("notes") And col.Contains("perso"), col.Contains(LCase(LIBELLE_NOTESPERSO))) Then
+                        colNotesPerso = q + 1
+                    ElseIf If(LIBELLE_AACQUERIR = "", col.Contains("a voir") Or col.Contains("à voir") Or col.Contains("_voir"), col.Contains(LCase(LIBELLE_AACQUERIR))) Then
+                        colAVoir = q + 1
+                    ElseIf col.Contains("image") Then
+                        colImage = q + 1
+                    End If
+                    q = q + 1
+                End While
+                ' Only these 14 columns decide whether the sheet has something to import. Link,
+                ' price, year, date, possession, copies, EAN, image and similar columns alone are
+                ' not enough.
+                If colTitre = 0 And colPublic = 0 And colSupport = 0 And colGenre = 0 And colPays = 0 And colResume = 0 And colActeurs = 0 And colParticularite = 0 And colAppreciation = 0 And colRealisateur = 0 And colOriginal = 0 And colDuree = 0 And colScenariste = 0 And colRecompense = 0 Then
+                Else
+                    ' When the first row has exactly one filled cell in columns 1 to 5 and the
+                    ' second row has more, the first row is treated as a title line. Its matches
+                    ' are ignored and the second row is examined as the header.
+                    If w = 1 And oo = 1 And pp > 1 Then
+                        'On ne prend pas en compte la 1ere feuille, la 2eme sera examinée 
+                    Else
+                        ' r is the header row offset (0 or 1) added to every sheet row index
+                        ' below. It stays 0 when neither row has a recognised heading.
+                        r = w - 1
+                        Exit While
+                    End If
+                End If
+                w = w + 1
+            End While
+
+            If MonnaieTableAdapter.CountCollecType(NOM_COLLEC_COURANTE).Value = 1 Then
+                '10/03/2015 Suppression de la 1er ligne si elle est vide
+                'En #version3, il est possible en "Lecture seule" de dupliquer la vidéothèque. Cela créé une 1ere ligne vide qu'il faut supprimer.
+                Try
+                    ' Errors here, such as having no current row, are ignored and the import goes
+                    ' on.
+                    If MonnaieDataGridView.CurrentRow.Cells("Titre").Value = "" And
+                MonnaieDataGridView.CurrentRow.Cells("Realisateur").Value = "" And
+                 MonnaieDataGridView.CurrentRow.Cells("Acteurs").Value = "" Then
+                        MonnaieBindingSource.RemoveCurrent()
+                        Validate()
+                        MonnaieBindingSource.EndEdit()
+                        MonnaieTableAdapter.Update(MonnaieDBDataSet.Monnaie)
+                        SequenceTableAdapter.MettreAJourSequence(0, NOM_COLLEC_COURANTE)
+                    End If
+                Catch ex As Exception
+                End Try
+            End If
+
+            ProgressionImport.Show()
+            ProgressionImport.Lb.Text = "Initialisation en cours - Veuillez patienter SVP"
+            ProgressionImport.LabelPourcent.Text = "0 %"
+            If colTitre = 0 And colPublic = 0 And colSupport = 0 And colGenre = 0 And colPays = 0 And colResume = 0 And colActeurs = 0 And colParticularite = 0 And colAppreciation = 0 And colRealisateur = 0 And colOriginal = 0 And colDuree = 0 And colScenariste = 0 And colRecompense = 0 Then
+                MsgBox("Le fichier ne contient aucune colonne à importer." & vbCrLf &
+                vbCrLf &
+            "-Le tableau doit contenir au moins une colonne ayant pour titre TITRE, AUTEUR, EDITEUR, GENRE ou COLLECTION" & vbCrLf & vbCrLf & "-L'entête (titres des colonnes) doit obligatoirement être située sur la toute première ligne du tableau.")
+            Else
+                'Détermine le perimetre
+                Dim lmax As Integer = 0
+                l = 2
+                While True
+                    ' A row counts as blank when its first 8 columns (0 to 7) are all empty. Data
+                    ' held only further right is ignored when finding the end.
+                    cell1 = Trim(laFeuille.getcellbyposition(0, l - 1 + r).String) &
+                        Trim(laFeuille.getcellbyposition(1, l - 1 + r).String) &
+                        Trim(laFeuille.getcellbyposition(2, l - 1 + r).String) &
+                        Trim(laFeuille.getcellbyposition(3, l - 1 + r).String) &
+                        Trim(laFeuille.getcellbyposition(4, l - 1 + r).String) &
+                        Trim(laFeuille.getcellbyposition(5, l - 1 + r).String) &
+                        Trim(laFeuille.getcellbyposition(6, l - 1 + r).String) &
+                        Trim(laFeuille.getcellbyposition(7, l - 1 + r).String)
+
+                    ' A footer row carrying the catalogue's own signature text ends the data
+                    ' range. That row itself is not imported.
+                    If cell1.Contains("www.valtatro.fr") And cell1.Contains("Ma Vidéothèque") Then
+                        lmax = l + r
+                        Exit While
+                    End If
+                    If cell1 = "" Then
+                        cell11 = Trim(laFeuille.getcellbyposition(0, l + r).String) &
+                            Trim(laFeuille.getcellbyposition(1, l + r).String) &
+                            Trim(laFeuille.getcellbyposition(2, l + r).String) &
+                            Trim(laFeuille.getcellbyposition(3, l + r).String) &
+                            Trim(laFeuille.getcellbyposition(4, l + r).String) &
+                            Trim(laFeuille.getcellbyposition(5, l + r).String) &
+                            Trim(laFeuille.getcellbyposition(6, l + r).String) &
+                            Trim(laFeuille.getcellbyposition(7, l + r).String)
+
+                        If cell11 = "" Then
+                            cell111 = Trim(laFeuille.getcellbyposition(0, l + 1 + r).String) &
+                                Trim(laFeuille.getcellbyposition(1, l + 1 + r).String) &
+                                Trim(laFeuille.getcellbyposition(2, l + 1 + r).String) &
+                                Trim(laFeuille.getcellbyposition(3, l + 1 + r).String) &
+                                Trim(laFeuille.getcellbyposition(4, l + 1 + r).String) &
+                                Trim(laFeuille.getcellbyposition(5, l + 1 + r).String) &
+                                Trim(laFeuille.getcellbyposition(6, l + 1 + r).String) &
+                                Trim(laFeuille.getcellbyposition(7, l + 1 + r).String)
+
+                            If cell111 = "" Then
+                                cell1111 = Trim(laFeuille.getcellbyposition(0, l + 2 + r).String) &
+                                    Trim(laFeuille.getcellbyposition(1, l + 2 + r).String) &
+                                    Trim(laFeuille.getcellbyposition(2, l + 2 + r).String) &
+                                    Trim(laFeuille.getcellbyposition(3, l + 2 + r).String) &
+                                    Trim(laFeuille.getcellbyposition(4, l + 2 + r).String) &
+                                    Trim(laFeuille.getcellbyposition(5, l + 2 + r).String) &
+                                    Trim(laFeuille.getcellbyposition(6, l + 2 + r).String) &
+                                    Trim(laFeuille.getcellbyposition(7, l + 2 + r).String)
+
+                                ' Four consecutive blank rows end the data, so gaps of up to three
+                                ' blank rows are imported through. lmax = l + r is the first blank
+                                ' row. Example: header on row 0 (r = 0) and data on sheet rows 1
+                                ' to 10 give l = 2 to 11, lmax = 12, so 10 rows are imported.
+                                If cell1111 = "" Then
+                                    lmax = l + r
+                                    Exit While
+                                End If
+                            End If
+                        End If
+                    End If
+                    l = l + 1
+                End While
+
+                l = 2
+                ' Rows run from l = 2 (the sheet row just under the header) while l + r < lmax.
+                While l + r < lmax
+                    ' The trial limit counts records across all collections and is checked before
+                    ' each row. Rows already inserted are kept when the import stops here.
+                    If ComboBoxCategorie.Tag = "0" Or STATUTLICENCE = 1 Then
+                        CountMonaie = MonnaieTableAdapter.CountDeMonnaie
+                        If CountMonaie > 35 Then
+                            Dim msga As String = MsgBox("La version d'évaluation est limitée à 35 fiches, toutes vidéothèques confondues." & vbCrLf & "Seules les" & Str(l - 2) & " première(s) ligne(s) du fichier ont été importées" & vbCrLf & "Pour enlever cette limitation, vous devez acheter la version complète (nombre de fiches illimité)." & vbCrLf & "Désirez vous acheter la version complète ?", MsgBoxStyle.YesNo, "Version d'évaluation")
+                            If msga = vbYes Then
+                                Commander.ShowDialog()
+                            End If
+                            Exit While
+                        End If
+                    End If
+
+                    MonnaieDataGridView.Sort(Num, System.ComponentModel.ListSortDirection.Ascending)
+
+                    ' With STATUTLICENCE = 3 and more than 85 records, the import stops when both
+                    ' vval() and VCOMP are False.
+                    If STATUTLICENCE = 3 Then
+                        CountMonaie = MonnaieTableAdapter.CountDeMonnaie
+                        If CountMonaie > 85 Then
+                            If vval() = False Then
+                                If VCOMP = False Then
+                                    Showmsgpi()
+                                    Exit While
+                                End If
+                            End If
+                        End If
+                    End If
+                    'Récupération des données de la ligne de façon dynamique
+                    If colTitre > 0 Then
+                        vTitre = Trim(laFeuille.getcellbyposition(colTitre - 1, l - 1 + r).String)
+                        ' Every value is cut to the MaxLength of the form control that holds that
+                        ' field. Mid returns the whole string when it is shorter.
+                        vTitre = Mid(vTitre, 1, TextBoxParticularite.MaxLength)
+                    End If
+                    If colPublic > 0 Then
+                        vPublic = Trim(laFeuille.getcellbyposition(colPublic - 1, l - 1 + r).String)
+                        ' These four values also become lookup list entries. They pass through
+                        ' RemplacerCrochet and lose every "^" before both the lookup and the
+                        ' insert.
+                        vPublic = RemplacerCrochet(vPublic)
+                        vPublic = Replace(vPublic, "^", "")
+                        vPublic = Mid(vPublic, 1, PaysComboBox.MaxLength)
+                    End If
+                    If colSupport > 0 Then
+                        vSupport = Trim(laFeuille.getcellbyposition(colSupport - 1, l - 1 + r).String)
+                        vSupport = RemplacerCrochet(vSupport)
+                        vSupport = Replace(vSupport, "^", "")
+                        vSupport = Mid(vSupport, 1, ComboBoxCategorie.MaxLength)
+                    End If
+                    If colGenre > 0 Then
+                        vGenre = Trim(laFeuille.getcellbyposition(colGenre - 1, l - 1 + r).String)
+                        vGenre = RemplacerCrochet(vGenre)
+                        vGenre = Replace(vGenre, "^", "")
+                        vGenre = Mid(vGenre, 1, MatièreComboBox.MaxLength)
+                    End If
+                    If colPays > 0 Then
+                        vPays = Trim(laFeuille.getcellbyposition(colPays - 1, l - 1 + r).String)
+                        vPays = Mid(vPays, 1, TextBoxEtat.MaxLength)
+                    End If
+                    If colResume > 0 Then
+                        vResume = Trim(laFeuille.getcellbyposition(colResume - 1, l - 1 + r).String)
+                        vResume = Mid(vResume, 1, NotesTextBox.MaxLength)
+                    End If
+                    If colActeurs > 0 Then
+                        vActeurs = Trim(laFeuille.getcellbyposition(colActeurs - 1, l - 1 + r).String)
+                        vActeurs = Mid(vActeurs, 1, txtboxNbTirages.MaxLength)
+                    End If
+                    If colParticularite > 0 Then
+                        vParticularite = Trim(laFeuille.getcellbyposition(colParticularite - 1, l - 1 + r).String)
+                        vParticularite = Mid(vParticularite, 1, TextBoxGraveur.MaxLength)
+                    End If
+                    If colAppreciation > 0 Then
+                        vAppreciation = Trim(laFeuille.getcellbyposition(colAppreciation - 1, l - 1 + r).String)
+                        vAppreciation = RemplacerCrochet(vAppreciation)
+                        vAppreciation = Replace(vAppreciation, "^", "")
+                        vAppreciation = Mid(vAppreciation, 1, CouleurComboBox.MaxLength)
+                    End If
+                    If colRealisateur > 0 Then
+                        vRealisateur = Trim(laFeuille.getcellbyposition(colRealisateur - 1, l - 1 + r).String)
+                        vRealisateur = Mid(vRealisateur, 1, TxtboxDiametre.MaxLength)
+                    End If
+                    If colOriginal > 0 Then
+                        vTitreOriginal = Trim(laFeuille.getcellbyposition(colOriginal - 1, l - 1 + r).String)
+                        vTitreOriginal = Mid(vTitreOriginal, 1, TextBoxClasseur.MaxLength)
+                    End If
+                    If colPrix > 0 Then
+                        vPrix = Trim(laFeuille.getcellbyposition(colPrix - 1, l - 1 + r).String)
+                        vPrix = Mid(vPrix, 1, ValeurEstimeeTextBox.MaxLength)
+                    End If
+                    If colAnnee > 0 Then
+                        vAnnee = Trim(laFeuille.getcellbyposition(colAnnee - 1, l - 1 + r).String)
+                        vAnnee = Mid(vAnnee, 1, txtBoxPosition.MaxLength)
+                    End If
+                    If colLien > 0 Then
+                        vLien = Trim(laFeuille.getcellbyposition(colLien - 1, l - 1 + r).String)
+                        vLien = Mid(vLien, 1, txtboxPoid.MaxLength)
+                    End If
+                    If colDuree > 0 Then
+                        vDuree = Trim(laFeuille.getcellbyposition(colDuree - 1, l - 1 + r).String)
+                        vDuree = Mid(vDuree, 1, TxtBoxPage.MaxLength)
+                    End If
+                    If colScenariste > 0 Then
+                        vScenariste = Trim(laFeuille.getcellbyposition(colScenariste - 1, l - 1 + r).String)
+                        vScenariste = Mid(vScenariste, 1, txtboxRangee.MaxLength)
+                    End If
+                    If colRecompense > 0 Then
+                        vRecompense = Trim(laFeuille.getcellbyposition(colRecompense - 1, l - 1 + r).String)
+                        vRecompense = Mid(vRecompense, 1, TextBoxRecompense.MaxLength)
+                    End If
+                    If colExemplaires > 0 Then
+                        vQuantite = Trim(laFeuille.getcellbyposition(colExemplaires - 1, l - 1 + r).String)
+                        ' Val keeps only the leading number: "3 ex" gives "3", text with no
+                        ' leading digits gives "0".
+                        vQuantite = Val(Mid(vQuantite, 1, QuantitéTextBox.MaxLength)).ToString
+                    End If
+                    If colPossession > 0 Then
+                        vPossession = Trim(laFeuille.getcellbyposition(colPossession - 1, l - 1 + r).String)
+                        ' Only "oui" (any case) marks possession. Any other text, including a
+                        ' blank cell, gives "0", and "0" is also kept when the column is missing.
+                        If LCase(vPossession) = "oui" Then
+                            vPossession = "1"
+                        Else
+                            vPossession = "0"
+                        End If
+                    End If
+                    If colImage > 0 Then
+                        vImage = Trim(laFeuille.getcellbyposition(colImage - 1, l - 1 + r).String)
+                    End If
+                    If colDateAcquisition > 0 Then
+                        Try
+                            ' The parsed date is stored back as a string in the current culture.
+                            ' An unparsable cell sets Nothing, which equals "" in the test below,
+                            ' so the insert without a date is used.
+                            vDateAcquisition = Convert.ToDateTime(Trim(laFeuille.getcellbyposition(colDateAcquisition - 1, l - 1 + r).String))
+                        Catch ex As Exception
+                            vDateAcquisition = Nothing
+                        End Try
+                    End If
+
+
+                    Com.Connection = CX
+                    Com.CommandType = CommandType.Text
+                    'Contrôle des données (Alimente les tables secondaires)
+                    Try
+                        If Not vPublic = "" Then
+                            Com.Parameters.Clear()
+                            Com.Parameters.AddWithValue("@Pays", vPublic)
+                            ' Parameters are positional ("?"), so the name given is not used.
+                            ' Under LIKE, wildcard characters in the value act as patterns.
+                            Com.CommandText = "SELECT * FROM Pays where Pays like ?;"
+                            RD = Com.ExecuteReader
+                            If RD.HasRows = False Then
+                                ' The flag is set before the insert is attempted, so the list is
+                                ' refreshed at the end even if the insert fails. Errors in these
+                                ' lookup steps are ignored and do not count as failed rows.
+                                shpub = True
+                                RD.Close()
+                                Com.CommandText = "INSERT INTO Pays (Pays) VALUES (?)"
+                                Com.ExecuteNonQuery()
+                            Else
+                                RD.Close()
+                            End If
+                        End If
+                    Catch ex As Exception
+                    End Try
+                    Try
+                        If Not vSupport = "" Then
+                            Com.Parameters.Clear()
+                            Com.Parameters.AddWithValue("@Categorie", vSupport)
+                            Com.CommandText = "SELECT * FROM Categorie where Categorie like ?;"
+                            RD = Com.ExecuteReader
+                            If RD.HasRows = False Then
+                                shsup = True
+                                RD.Close()
+                                Com.CommandText = "INSERT INTO Categorie (Categorie) VALUES (?)"
+                                Com.ExecuteNonQuery()
+                            Else
+                                RD.Close()
+                            End If
+                        End If
+                    Catch ex As Exception
+                    End Try
+                    Try
+                        If Not vGenre = "" Then
+                            Com.Parameters.Clear()
+                            Com.Parameters.AddWithValue("@Matiere", vGenre)
+                            Com.CommandText = "SELECT * FROM Matière where Matière like ?;"
+                            RD = Com.ExecuteReader
+                            If RD.HasRows = False Then
+                                shgen = True
+                                RD.Close()
+                                Com.CommandText = "INSERT INTO Matière (Matière) VALUES (?)"
+                                Com.ExecuteNonQuery()
+                            Else
+                                RD.Close()
+                            End If
+                        End If
+                    Catch ex As Exception
+                    End Try
+                    Try
+                        If Not vAppreciation = "" Then
+                            Com.Parameters.Clear()
+                            Com.Parameters.AddWithValue("@Couleur", vAppreciation)
+                            Com.CommandText = "SELECT * FROM Couleur where Couleur like ?;"
+                            RD = Com.ExecuteReader
+                            If RD.HasRows = False Then
+                                shapp = True
+                                RD.Close()
+                                Com.CommandText = "INSERT INTO Couleur (Couleur) VALUES (?)"
+                                Com.ExecuteNonQuery()
+                            Else
+                                RD.Close()
+                            End If
+                        End If
+                    Catch ex As Exception
+                    End Try
+                    ' l is advanced before the progress display, so l - 2 is the number of rows
+                    ' handled including this one. Example: row 5 of 10 shows "5 lignes importées
+                    ' sur 10" and 50 %.
+                    l = l + 1
+
+                    ProgressionImport.Show()
+                    ProgressionImport.ProgressBar1.Value = CInt((l - 2) / (lmax - r - 2) * 100)
+                    ProgressionImport.Lb.Text = Trim((l - 2).ToString) & " lignes importées sur " & (lmax - r - 2).ToString
+                    ProgressionImport.LabelPourcent.Text = Math.Round((l - 2) / (lmax - r - 2) * 100).ToString() & " %"
+                    ProgressionImport.Select()
+                    ProgressionImport.Refresh()
+
+                    Try
+                        ' The record number is the value from ScalarQuery for the current
+                        ' collection plus 1. It is tried twice, then falls back to 1.
+                        numero = MonnaieTableAdapter.ScalarQuery(NOM_COLLEC_COURANTE) + 1
+                    Catch ex As Exception
+                        'Il existe des problèmes parfois....
+                        Try
+                            numero = MonnaieTableAdapter.ScalarQuery(NOM_COLLEC_COURANTE) + 1
+                        Catch ex2 As Exception
+                            numero = 1
+                        End Try
+                    End Try
+
+                    Try
+                        If vDateAcquisition <> "" Then
+                            Try
+                                ' If the insert with a date fails, the row is retried without the
+                                ' date, so a bad date never loses the rest of the row.
+                                MonnaieTableAdapter.InsertDepuisExcel_1(numero, NOM_COLLEC_COURANTE, vTitre, vPublic, vSupport, vGenre, vPays, vResume, vActeurs, vParticularite, vAppreciation, vRealisateur, vTitreOriginal, vQuantite, vPossession, vDateAcquisition, vPrix, vAnnee, vLien, vDuree, vScenariste, vRecompense)
+                            Catch ex As Exception
+                                'Si format de date à problème
+                                MonnaieTableAdapter.InsertDepuisExcel_2SansDate(numero, NOM_COLLEC_COURANTE, vTitre, vPublic, vSupport, vGenre, vPays, vResume, vActeurs, vParticularite, vAppreciation, vRealisateur, vTitreOriginal, vQuantite, vPossession, vPrix, vAnnee, vLien, vDuree, vScenariste, vRecompense)
+                            End Try
+                        Else
+                            MonnaieTableAdapter.InsertDepuisExcel_2SansDate(numero, NOM_COLLEC_COURANTE, vTitre, vPublic, vSupport, vGenre, vPays, vResume, vActeurs, vParticularite, vAppreciation, vRealisateur, vTitreOriginal, vQuantite, vPossession, vPrix, vAnnee, vLien, vDuree, vScenariste, vRecompense)
+                        End If
+                    Catch ex As Exception
+                        ' Only failed record inserts are counted; lookup and image failures are
+                        ' not.
+                        nbErreurs = nbErreurs + 1
+                    End Try
+
+                    'Études des images
+                    Try
+                        If Not vImage = "" Then
+                            ' The image column holds a file path. A path that does not exist is
+                            ' skipped silently and the record is kept without an image.
+                            If My.Computer.FileSystem.FileExists(vImage) Then
+                                InsertImage(numero, NOM_COLLEC_COURANTE, vImage)
+                            End If
+                        End If
+                    Catch ex As Exception
+                    End Try
+
+                End While
+            End If
+
+            ProgressionImport.Close()
+            ' Lookup lists are reloaded once, and only when at least one new entry may have been
+            ' added.
+            If shpub = True Then
+                RafraichirListePublic()
+            End If
+            If shsup = True Then
+                RafraichirListeSupport()
+
+            End If
+            If shgen = True Then
+                RafraichirListeGenre()
+
+            End If
+            If shapp = True Then
+                RafraichirListeAppreciation()
+
+            End If
+            Try
+                MonnaieTableAdapter.FillByCOLLECTYPE(MonnaieDBDataSet.Monnaie, NOM_COLLEC_COURANTE)
+            Catch ex As Exception
+
+            End Try
+
+            MonnaieTableAdapter.Dispose()
+
+            ' The message appears only when at least one row succeeded. The count it shows (l - 2)
+            ' includes rows whose insert failed.
+            If l - 2 - nbErreurs > 0 Then
+                AfficherTout(True)
+                MsgBox(Str(l - 2) & " ligne(s) importée(s) avec succès")
+            End If
+
+        End If
+
+
+    End Sub
+
+
+
+End Class

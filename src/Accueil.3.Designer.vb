@@ -1,0 +1,53 @@
+Partial Public Class Accueil
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DeviseToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents MatièreToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents CouleurToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents CatégorieToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents RechercherToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents CommanderToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ParChampsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents FiltresCumulatifsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PersonnaliserToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ParametresToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ValeursParDéfautToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents FiltresParDéfautToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents CopierToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripButton1 As ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As ToolStripSeparator
+    Friend WithEvents ToolStripSeparator4 As ToolStripSeparator
+    Friend WithEvents ToolStripSeparator5 As ToolStripSeparator
+    Friend WithEvents ToolStripButton2 As ToolStripButton
+    Friend WithEvents ToolStripButton3 As ToolStripButton
+    Friend WithEvents ToolStripButton5 As ToolStripButton
+    Friend WithEvents ToolStripButton6 As ToolStripButton
+    Friend WithEvents ValTot As ToolStripStatusLabel
+    Friend WithEvents TsUserConnecte As ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel5 As ToolStripStatusLabel
+    Friend WithEvents ToolStripNbTotal As ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel6 As ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel7 As ToolStripStatusLabel
+    Friend WithEvents ToolStripNbPossede As ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel4 As ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel2 As ToolStripStatusLabel
+    Friend WithEvents ToolStripTbTotalCollection As ToolStripStatusLabel
+    Friend WithEvents StatusStrip1 As StatusStrip
+    Friend WithEvents ToolStripStatusLabel8 As ToolStripStatusLabel
+    Friend WithEvents SupprimerFicheToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AfficherToutToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem2 As ToolStripSeparator
+    Friend WithEvents RestaurerLaBaseDeDonnéeToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As ToolStripMenuItem
+    Friend WithEvents DéverrouillageToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SupportTechniqueToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents NameCouleur As DataGridViewTextBoxColumn
+    Friend WithEvents SommaireToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As ToolStripSeparator
+    Friend WithEvents RéappliquerDerniereRechercheToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents LibéllésPersonnalisésToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripButton7 As ToolStripButton
+    Friend WithEvents txtboxNbTirages As TextBox
+    Friend WithEvents ToolStripButton8 As ToolStripButton
+End Class
