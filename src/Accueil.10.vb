@@ -39,7 +39,7 @@ Partial Public Class Accueil
 
     End Sub
 
-    Private Sub RenommerUneVidéothèqueToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub RenommerUneVidéothèqueToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RenommerUneVidéothèqueToolStripMenuItem.Click
 
         RenommerCollection.ShowDialog()
     End Sub
@@ -242,7 +242,7 @@ Partial Public Class Accueil
     ''' <summary>
     ''' HasMorePages is never set, so each Print call produces exactly one page, one record sheet.
     ''' </summary>
-    Private Sub pDoc_PrintPage(sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub pDoc_PrintPage(sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles pDoc.PrintPage
         Dim i As Integer
         Dim aIgnorer(30) As Boolean
         Dim largeur As Integer, hauteur As Integer, decalageH As Integer, decalageV As Integer
@@ -502,11 +502,11 @@ Partial Public Class Accueil
         End Try
     End Sub
 
-    Private Sub ToolStripButton12_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton12_Click(sender As Object, e As EventArgs) Handles ToolStripButton12.Click
         Impression.ShowDialog()
     End Sub
 
-    Private Sub AversPictureBox_Paint(sender As Object, e As PaintEventArgs)
+    Private Sub AversPictureBox_Paint(sender As Object, e As PaintEventArgs) Handles AversPictureBox.Paint
         definir_size_mode_image()
     End Sub
 
@@ -581,7 +581,7 @@ Partial Public Class Accueil
 
     End Sub
 
-    Private Sub ComboBoxCategorie_TextChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBoxCategorie_TextChanged(sender As Object, e As EventArgs) Handles ComboBoxCategorie.TextChanged
         ' Same reserved-character rule as the genre field.
         If (ComboBoxCategorie.Text.Contains("[")) Or (ComboBoxCategorie.Text.Contains("]")) Or (ComboBoxCategorie.Text.Contains("^")) Then
             MsgBox("Le champ ne doit pas contenir les caractères [  ] ^")

@@ -311,19 +311,19 @@ Partial Public Class Accueil
 
     End Sub
 
-    Private Sub RenuméroterLaFicheToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub RenuméroterLaFicheToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RenuméroterLaFicheToolStripMenuItem.Click
         RenumFiche.ShowDialog()
     End Sub
 
-    Private Sub ToutRenuméroterToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ToutRenuméroterToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ToutRenuméroterToolStripMenuItem.Click
         Renumerotation.ShowDialog()
     End Sub
 
-    Private Sub CopierDansLaBibliothèqueCouranteToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub CopierDansLaBibliothèqueCouranteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopierDansLaBibliothèqueCouranteToolStripMenuItem.Click
         copier_fiche()
     End Sub
 
-    Private Sub DéplacerDansUneAutreVidéothèqueToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub DéplacerDansUneAutreVidéothèqueToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DéplacerDansUneAutreVidéothèqueToolStripMenuItem.Click
         CopierVersAutreBiblio.ShowDialog()
     End Sub
 

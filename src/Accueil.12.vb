@@ -75,7 +75,7 @@ Partial Public Class Accueil
 
     End Sub
 
-    Private Sub ComboBoxCategorie_Validated(sender As Object, e As EventArgs)
+    Private Sub ComboBoxCategorie_Validated(sender As Object, e As EventArgs) Handles ComboBoxCategorie.Validated
         If ComboBoxCategorie.Text <> Trim(ComboBoxCategorie.Text) Then
             ComboBoxCategorie.Text = Trim(ComboBoxCategorie.Text)
         End If
@@ -132,7 +132,7 @@ Partial Public Class Accueil
     End Sub
 #Enable Warning BC42349 ' La déclaration de propriété
 
-    Private Sub PictureSite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PictureSite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureSite.Click
         LancerPageWeb3("https://www.logiciels-demo.example")
     End Sub
 
@@ -189,7 +189,7 @@ Partial Public Class Accueil
         Threading.Thread.CurrentThread.CurrentCulture = CultureInfo.CreateSpecificCulture("fr-FR")
     End Sub
 
-    Private Sub ToolStripSplitButton1_ButtonClick_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripSplitButton1_ButtonClick_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripSplitButton1.ButtonClick
         ' The export is abandoned when ControlEvalTropdeFiches returns True.
         If ControlEvalTropdeFiches() = True Then
             Exit Sub
@@ -211,7 +211,7 @@ Partial Public Class Accueil
 
     End Sub
 
-    Private Sub ToolStripMenuItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem11.Click
         If ControlEvalTropdeFiches() = True Then
             Exit Sub
         End If
@@ -222,7 +222,7 @@ Partial Public Class Accueil
         Options_Excel.ShowDialog()
     End Sub
 
-    Private Sub ToolStripMenuItem12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem12.Click
         If ControlEvalTropdeFiches() = True Then
             Exit Sub
         End If
@@ -231,7 +231,7 @@ Partial Public Class Accueil
         Options_Excel.ShowDialog()
     End Sub
 
-    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
         ' The cover dialog opens only when an image is loaded.
         If AversPictureBox.Image Is Nothing = False Then
             ImageJaquette.ShowDialog()
@@ -239,7 +239,7 @@ Partial Public Class Accueil
     End Sub
 
 
-    Private Sub ExporterVersExcelToolStripMenuItem1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExporterVersExcelToolStripMenuItem1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExporterVersExcelToolStripMenuItem1.Click
         If ControlEvalTropdeFiches() = True Then
             Exit Sub
         End If
@@ -263,7 +263,7 @@ Partial Public Class Accueil
         End If
     End Sub
 
-    Private Sub ExporterVersOpenOfficeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExporterVersOpenOfficeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExporterVersOpenOfficeToolStripMenuItem.Click
         If ControlEvalTropdeFiches() = True Then
             Exit Sub
         End If
@@ -300,7 +300,7 @@ Partial Public Class Accueil
 
     End Sub
 
-    Private Sub VérifierNouvelleVersionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub VérifierNouvelleVersionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VérifierNouvelleVersionToolStripMenuItem.Click
 
         Dim nfi As NumberFormatInfo
         Dim separateurdecimal As String
@@ -468,7 +468,7 @@ Partial Public Class Accueil
         Return versiontrouvee
     End Function
 
-    Private Sub ToolStripNewVersionDispo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripNewVersionDispo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripNewVersionDispo.Click
         If NouvelleVersionDisponible() = True Then
             Dim reponse As String
             reponse = MessageBox.Show("Une version plus récente du logiciel est disponible." & vbNewLine & "Voulez-vous la télécharger maintenant ?", "Télécharger la dernière version", MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button2, CType(0, MessageBoxOptions), False)

@@ -646,4 +646,8 @@ Partial Public Class Accueil
 
 
 
+    'Filled by the spreadsheet issue: the import of a sheet of films through Excel.
+    Private Sub ImporterListeDepuisExcel2()
+    End Sub
+
 End Class

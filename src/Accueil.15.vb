@@ -568,14 +568,14 @@ Partial Public Class Accueil
         ToolTip1.Hide(StatusStrip1)
         ToolTip1.IsBalloon = True
     End Sub
-    Private Sub ToolStripNewVersionDispo_MouseHover(sender As Object, e As EventArgs)
+    Private Sub ToolStripNewVersionDispo_MouseHover(sender As Object, e As EventArgs) Handles ToolStripNewVersionDispo.MouseHover
         ToolTip1.IsBalloon = False
         Dim pt = New Point(Control.MousePosition.X, Control.MousePosition.Y + 20)
         pt = StatusStrip1.PointToClient(pt)
         Me.ToolTip1.Show("Télécharger la dernière version", StatusStrip1, pt)
     End Sub
 
-    Private Sub ToolStripNewVersionDispo_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ToolStripNewVersionDispo_MouseLeave(sender As Object, e As EventArgs) Handles ToolStripNewVersionDispo.MouseLeave
         ToolTip1.Hide(StatusStrip1)
         ToolTip1.IsBalloon = True
     End Sub
@@ -704,7 +704,7 @@ Partial Public Class Accueil
         End If
     End Sub
 
-    Private Sub Button_Sup_Image_Click(sender As Object, e As EventArgs) Handles Button_Sup_Image.Click
+    Private Sub Button_Sup_Image_Click(sender As Object, e As EventArgs) Handles Button_Sup_Image.Click, SupprimerLimageToolStripMenuItem.Click
         'Effacer aficharr
         Dim reponse As String
         reponse = MsgBox("  Voulez-vous effacer l'image?  ", MsgBoxStyle.YesNo, "Confirmation")
@@ -715,7 +715,7 @@ Partial Public Class Accueil
         End If
     End Sub
 
-    Private Sub Button_Paste_Click(sender As Object, e As EventArgs) Handles Button_Paste.Click
+    Private Sub Button_Paste_Click(sender As Object, e As EventArgs) Handles Button_Paste.Click, CollerLimageToolStripMenuItem.Click
         If My.Computer.Clipboard.ContainsImage = True Then
             Dim bmp As Bitmap
             Dim result As Boolean
@@ -760,6 +760,11 @@ Partial Public Class Accueil
                 'presse-papier contient une image non supportée
             End Try
         End If
+    End Sub
+
+    Private Sub ToolStripMenuItem24_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem24.Click
+        'Copier l'image affichée dans le presse-papier
+        If AversPictureBox.Image IsNot Nothing Then My.Computer.Clipboard.SetImage(AversPictureBox.Image)
     End Sub
 
 End Class

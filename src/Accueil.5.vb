@@ -549,7 +549,7 @@ Partial Public Class Accueil
 
     End Sub
 
-    Private Sub TableauRécapitulatifToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub TableauRécapitulatifToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TableauRécapitulatifToolStripMenuItem.Click
         If ControlEvalTropdeFiches() Then
             Return
         End If
@@ -569,7 +569,7 @@ Partial Public Class Accueil
         End If
     End Sub
 
-    Private Sub MyPrintDocument_PrintPage(sender As Object, e As Printing.PrintPageEventArgs)
+    Private Sub MyPrintDocument_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles MyPrintDocument.PrintPage
 
         Dim bContinue As Boolean = MyDataGridViewPrinter.DrawDataGridView(e.Graphics, TAILLE_POLICE)
 
@@ -619,7 +619,7 @@ Partial Public Class Accueil
 
 
     End Sub
-    Private Sub SQLQueryToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub SQLQueryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SQLQueryToolStripMenuItem.Click
 
         Sauvegarde.TabControl1.SelectTab(0)
         Sauvegarde.ShowDialog()
@@ -696,6 +696,48 @@ Partial Public Class Accueil
         CheckBoxPrété.Visible = prev
 
     End Sub
+    ''' <summary>
+    ''' The evaluation gate before searches, poster views and exports: in evaluation mode with more
+    ''' than 35 records it offers the full version, as NouvelEnregistrement does, and returns True.
+    ''' </summary>
+    Public Function ControlEvalTropdeFiches() As Boolean
+        If ComboBoxCategorie.Tag = "0" Or STATUTLICENCE = 1 Then
+            Dim nbenreg_total As Integer
+            Try
+                nbenreg_total = MonnaieTableAdapter.CountDeMonnaie.Value
+            Catch ex As Exception
+                nbenreg_total = 0
+            End Try
+            If nbenreg_total > 35 Or MonnaieDataGridView.RowCount > 35 Then
+                If MsgBox("La version d'évaluation est limitée en nombre de fiches." & Chr(13) & Chr(10) & "Pour enlever cette limitation, vous devez acheter la version complète (nombre de fiches illimité)." & Chr(13) & Chr(10) & "Souhaitez-vous acheter la version complète maintenant ?", MsgBoxStyle.YesNo, "Version d'évaluation") = vbYes Then
+                    Commander.ShowDialog()
+                End If
+                Return True
+            End If
+        End If
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Clears the poster of the current record when its bytes open as no image, so that neither
+    ''' the binding nor the save fails on them. Never throws.
+    ''' </summary>
+    Public Sub Reparation_Images()
+        Try
+            Dim ligne As DataRowView = TryCast(MonnaieBindingSource.Current, DataRowView)
+            If ligne Is Nothing OrElse IsDBNull(ligne("Avers")) Then Exit Sub
+            Try
+                Using flux As New IO.MemoryStream(CType(ligne("Avers"), Byte()))
+                    Using img As Image = Image.FromStream(flux)
+                    End Using
+                End Using
+            Catch ex As Exception
+                ligne("Avers") = DBNull.Value
+            End Try
+        Catch ex As Exception
+        End Try
+    End Sub
+
     Public Sub NouvelEnregistrement()
         Dim nbenreg_total As Integer
         Dim nbenreg_affiche_net As Integer
@@ -869,7 +911,7 @@ Partial Public Class Accueil
     End Sub
 
 
-    Private Sub AperçuAvantImpressionToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub AperçuAvantImpressionToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AperçuAvantImpressionToolStripMenuItem.Click
 
         TABLEUR_IMP = "Aperçu"
         Options_Impression.ShowDialog()

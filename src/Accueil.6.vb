@@ -82,7 +82,7 @@ Partial Public Class Accueil
     ''' <summary>
     ''' Each dialog opens only after the current record has been saved.
     ''' </summary>
-    Private Sub Button6_Click(sender As Object, e As EventArgs)
+    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         SaveEnregistrement()
         Pays.ShowDialog()
 
@@ -345,7 +345,7 @@ Partial Public Class Accueil
         MsgBox(MonnaieDataGridView.Columns(3).DisplayIndex)
     End Sub
 
-    Private Sub DateTimePicker1_Enter(sender As Object, e As EventArgs)
+    Private Sub DateTimePicker1_Enter(sender As Object, e As EventArgs) Handles DateTimePicker1.Enter
 
 
         ' The picker takes the text only when it parses as a date; otherwise it keeps its previous
@@ -364,12 +364,12 @@ Partial Public Class Accueil
 
     End Sub
 
-    Private Sub DateTimePicker1_ValueChanged_1(sender As Object, e As EventArgs)
+    Private Sub DateTimePicker1_ValueChanged_1(sender As Object, e As EventArgs) Handles DateTimePicker1.ValueChanged
         ' The picker writes back its displayed text, so the box takes the picker's format.
         TxtBoxDateAcq.Text = DateTimePicker1.Text
     End Sub
 
-    Private Sub TxtBoxDateAcq_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TxtBoxDateAcq_TextChanged(sender As Object, e As EventArgs) Handles TxtBoxDateAcq.TextChanged
         If Trim(TxtBoxDateAcq.Text) = "" Then TxtBoxDateAcq.Text = ""
 
     End Sub
@@ -412,28 +412,28 @@ Partial Public Class Accueil
 
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs)
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         SaveEnregistrement()
         Devises.ShowDialog()
     End Sub
 
 
-    Private Sub Button9_Click(sender As Object, e As EventArgs)
+    Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
         SaveEnregistrement()
         FrmCategorie.ShowDialog()
     End Sub
 
-    Private Sub Button11_Click(sender As Object, e As EventArgs)
+    Private Sub Button11_Click(sender As Object, e As EventArgs) Handles Button11.Click
         SaveEnregistrement()
         Appreciation.ShowDialog()
     End Sub
 
-    Private Sub Button12_Click(sender As Object, e As EventArgs)
+    Private Sub Button12_Click(sender As Object, e As EventArgs) Handles Button12.Click
         SaveEnregistrement()
         Matière.ShowDialog()
     End Sub
 
-    Private Sub CheckBoxPossession_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBoxPossession_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxPossession.CheckedChanged
         If CheckBoxPossession.Checked = False Then
             QuantitéTextBox.Text = ""
         Else
@@ -443,7 +443,7 @@ Partial Public Class Accueil
         End If
     End Sub
 
-    Private Sub QuantitéTextBox_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub QuantitéTextBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles QuantitéTextBox.KeyPress
         ' Control characters such as Backspace (8) pass. Apart from those, only '0' to '9' (48 to
         ' 57, between '/' and ':') are accepted.
         If Asc(e.KeyChar) < Asc(" ") Then
@@ -457,7 +457,7 @@ Partial Public Class Accueil
         End If
     End Sub
 
-    Private Sub QuantitéTextBox_TextChanged(sender As Object, e As EventArgs)
+    Private Sub QuantitéTextBox_TextChanged(sender As Object, e As EventArgs) Handles QuantitéTextBox.TextChanged
         If Trim(QuantitéTextBox.Text) = "" Then QuantitéTextBox.Text = ""
         Try
             If Val(QuantitéTextBox.Text) > 0 Then

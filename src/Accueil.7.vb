@@ -221,7 +221,7 @@ Partial Public Class Accueil
 
     End Sub
 
-    Private Sub PaysToolStripMenuItem1_Click(sender As Object, e As EventArgs)
+    Private Sub PaysToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles PaysToolStripMenuItem1.Click
         ' Pending edits to the current record are saved before the modal dialog opens.
         SaveEnregistrement()
         Pays.ShowDialog()

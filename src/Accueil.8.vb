@@ -57,7 +57,7 @@ Partial Public Class Accueil
 
     End Sub
 
-    Private Sub txtBoxPosition_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txtBoxPosition_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtBoxPosition.KeyPress
 
         ' Control characters such as Backspace (8) are below the space, so they pass and editing
         ' keys keep working.
@@ -73,7 +73,7 @@ Partial Public Class Accueil
 
         End If
     End Sub
-    Private Sub txtBoxPosition_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtBoxPosition_TextChanged(sender As Object, e As EventArgs) Handles txtBoxPosition.TextChanged
 
         ' Text made only of spaces is cleared to an empty string.
         If Trim(txtBoxPosition.Text) = "" Then
@@ -273,7 +273,7 @@ Partial Public Class Accueil
         Help.ShowHelp(Me, "Aide-Ma-Videotheque.chm", HelpNavigator.Topic, "html/Presentation.htm")
     End Sub
 
-    Private Sub ValeurEstimeeTextBox_Validated(sender As Object, e As EventArgs)
+    Private Sub ValeurEstimeeTextBox_Validated(sender As Object, e As EventArgs) Handles ValeurEstimeeTextBox.Validated
 
         ' Pasted text does not pass through KeyPress, so commas are also converted here, for
         ' example "12,5" becomes "12.5".

@@ -610,7 +610,7 @@ Partial Public Class Accueil
     Private Sub TextBoxCollecCourante_TextChanged(sender As Object, e As EventArgs) Handles TextBoxCollecCourante.TextChanged
     End Sub
 
-    Private Sub txtboxPoid_Validating(sender As Object, e As CancelEventArgs)
+    Private Sub txtboxPoid_Validating(sender As Object, e As CancelEventArgs) Handles txtboxPoid.Validating
 
         ' A non-empty entry is copied to the label and the label view returns. An empty entry
         ' keeps the edit box.
@@ -666,7 +666,7 @@ Partial Public Class Accueil
         Next iColumn
     End Sub
 
-    Private Sub Button3_Click_2(sender As Object, e As EventArgs)
+    Private Sub Button3_Click_2(sender As Object, e As EventArgs) Handles Button3.Click
 
 
         Dim myFile As String = ""
@@ -721,7 +721,7 @@ Partial Public Class Accueil
     Private Sub TextBoxChemin_TextChanged(sender As Object, e As EventArgs) Handles TextBoxChemin.TextChanged
 
     End Sub
-    Private Sub Button4_Click_3(sender As Object, e As EventArgs)
+    Private Sub Button4_Click_3(sender As Object, e As EventArgs) Handles Button4.Click
         ' CheckBoxPrété_CheckedChanged sets Button4's text, so these cases must match those
         ' strings exactly.
         Select Case Button4.Text
@@ -785,7 +785,7 @@ Partial Public Class Accueil
 
     End Sub
 
-    Private Sub Label2_Click(sender As Object, e As EventArgs)
+    Private Sub Label2_Click(sender As Object, e As EventArgs) Handles LabelAfficherTout.Click
         AfficherTout(True)
         LabelAfficherTout.Visible = False
     End Sub
@@ -795,7 +795,7 @@ Partial Public Class Accueil
     End Sub
 
 
-    Private Sub Button5_Click_2(sender As Object, e As EventArgs)
+    Private Sub Button5_Click_2(sender As Object, e As EventArgs) Handles Button5.Click
 
         If Trim(TextBoxChemin.Text) = "" Then
             MsgBox("Aucun fichier vidéo ou dossier n'est associé à cette fiche")
@@ -906,6 +906,13 @@ Partial Public Class Accueil
         Return accepated
 
     End Function
+    ''' <summary>
+    ''' True when the makers' site answers within three seconds. Touches no control (worker threads call it).
+    ''' </summary>
+    Public Function IsConnectedToInternet() As Boolean
+        Return accespageTimeOut("https://www.logiciels-demo.example", 3000)
+    End Function
+
     Public Function accespageTimeOut(ByVal url As String, ByVal time_out As Integer) As Boolean
         Dim accepated As Boolean = False
         Try

@@ -48,6 +48,19 @@ Partial Public Class Accueil
     Public POLICE As String
     Public COEFVERTICAL As Single
     Public SCALEFACTORY As Single
+    Public ENCREATION As Boolean
+    Public SAVE_IMAGE As Boolean
+    Public LIAISON_IMAGE As Boolean
+    Public NB_CLOSE As Integer
+    Public NNN As Integer
+    Public NUMCOURANT As Integer
+    Public ORIGINE_LANCRECAP As String
+    Public ORIGINE_MENU_CONTEXTUEL As Boolean
+    Public PROPOSER_OUVRIR_COLLECTION As Boolean
+    Public RESETSORT As Boolean
+    Public TAILLE_POLICE As Single
+    Public webClient As System.Net.WebClient
+    Public FrmRecap As Recap
 
     Friend WithEvents AversPictureBox As System.Windows.Forms.PictureBox
     Friend WithEvents Label1 As System.Windows.Forms.Label

@@ -1,0 +1,4 @@
+'A stand-in until its issue writes the form: only the members its callers use.
+Public Class Devises
+    Inherits System.Windows.Forms.Form
+End Class
