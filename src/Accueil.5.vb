@@ -697,6 +697,30 @@ Partial Public Class Accueil
 
     End Sub
     ''' <summary>
+    ''' Makes a record that AddNew has just added the current one, as .NET's BindingSource does and
+    ''' Mono's does not (but for the first record of an empty list).
+    ''' </summary>
+    Private Sub MonnaieBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles MonnaieBindingSource.ListChanged
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded AndAlso e.NewIndex <> MonnaieBindingSource.Position AndAlso CType(MonnaieBindingSource(e.NewIndex), DataRowView).IsNew Then
+            MonnaieBindingSource.Position = e.NewIndex
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Validates the focused field, then writes every bound field into the current record: Mono's
+    ''' EndEdit, which follows each call, does not write them as .NET's does.
+    ''' </summary>
+    Public Shadows Function Validate() As Boolean
+        Dim resultat As Boolean = MyBase.Validate()
+        If MonnaieBindingSource.Count > 0 Then
+            For Each liaison As Binding In MonnaieBindingSource.CurrencyManager.Bindings
+                liaison.WriteValue()
+            Next
+        End If
+        Return resultat
+    End Function
+
+    ''' <summary>
     ''' The evaluation gate before searches, poster views and exports: in evaluation mode with more
     ''' than 35 records it offers the full version, as NouvelEnregistrement does, and returns True.
     ''' </summary>

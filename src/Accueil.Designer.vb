@@ -1599,7 +1599,6 @@ Partial Class Accueil
         '
         Me.MatièreBindingSource.DataMember = "Matière"
         Me.MatièreBindingSource.DataSource = Me.MonnaieDBDataSet
-        Me.MatièreBindingSource.Sort = "Matière"
         '
         'CouleurComboBox
         '
@@ -3067,6 +3066,7 @@ Partial Class Accueil
         CType(Me.PaysBindingSource2, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DevisesBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.MatièreBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.MatièreBindingSource.Sort = "Matière"
         CType(Me.CouleurBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.MonnaieDataGridView, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DevisesBindingSource1, System.ComponentModel.ISupportInitialize).EndInit()

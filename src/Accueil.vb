@@ -406,6 +406,8 @@ Partial Public Class Accueil
             Dim colonne As DataGridViewColumn = MonnaieDataGridView.Columns(i)
             Dim headerText As String = colonne.HeaderText
             Dim policeColonne As Font = colonne.InheritedStyle.Font
+            ' Under Mono a column's InheritedStyle leaves out the grid's font: the grid's font stands in.
+            If policeColonne Is Nothing Then policeColonne = MonnaieDataGridView.Font
             Dim largeurRequise As Integer = TextRenderer.MeasureText(headerText, policeColonne).Width
             ' 10 pixels of padding around the header text.
             largeurRequise += 10

@@ -20,6 +20,41 @@ Partial Public Class MonnaieDBDataSet
     Private tableSequence As SequenceDataTable
     Private tableDate As ListeDataTable
 
+    'Under Mono a binding converts a column's value to the control's property (a check box's
+    'CheckState, a poster's Image) only through type converters: integers get one that knows enums,
+    'and a NULL gives the property's empty value.
+    Shared Sub New()
+        Global.System.ComponentModel.TypeDescriptor.AddAttributes(GetType(Integer), New Global.System.ComponentModel.TypeConverterAttribute(GetType(EntierConverter)))
+        Global.System.ComponentModel.TypeDescriptor.AddAttributes(GetType(Global.System.DBNull), New Global.System.ComponentModel.TypeConverterAttribute(GetType(NulConverter)))
+    End Sub
+
+    Public Class NulConverter
+        Inherits Global.System.ComponentModel.TypeConverter
+
+        Public Overrides Function CanConvertTo(ByVal context As Global.System.ComponentModel.ITypeDescriptorContext, ByVal destinationType As Type) As Boolean
+            Return destinationType IsNot GetType(String)
+        End Function
+
+        Public Overrides Function ConvertTo(ByVal context As Global.System.ComponentModel.ITypeDescriptorContext, ByVal culture As Global.System.Globalization.CultureInfo, ByVal value As Object, ByVal destinationType As Type) As Object
+            If destinationType Is GetType(String) Then Return ""
+            If destinationType.IsValueType Then Return Activator.CreateInstance(destinationType)
+            Return Nothing
+        End Function
+    End Class
+
+    Public Class EntierConverter
+        Inherits Global.System.ComponentModel.Int32Converter
+
+        Public Overrides Function CanConvertTo(ByVal context As Global.System.ComponentModel.ITypeDescriptorContext, ByVal destinationType As Type) As Boolean
+            Return destinationType.IsEnum OrElse MyBase.CanConvertTo(context, destinationType)
+        End Function
+
+        Public Overrides Function ConvertTo(ByVal context As Global.System.ComponentModel.ITypeDescriptorContext, ByVal culture As Global.System.Globalization.CultureInfo, ByVal value As Object, ByVal destinationType As Type) As Object
+            If destinationType.IsEnum AndAlso TypeOf value Is Integer Then Return [Enum].ToObject(destinationType, value)
+            Return MyBase.ConvertTo(context, culture, value, destinationType)
+        End Function
+    End Class
+
     Public Sub New()
         MyBase.New
         Me.BeginInit
@@ -121,17 +156,17 @@ Partial Public Class MonnaieDBDataSet
             Me.Columns.Add("Diametre", GetType(String))
             Me.Columns.Add("Poid", GetType(String))
             Me.Columns.Add("Position", GetType(Integer))
-            Me.Columns.Add("Possession", GetType(Integer))
+            Me.Columns.Add("Possession", GetType(Integer)).DefaultValue = 0
             Me.Columns.Add("Categorie", GetType(String))
             Me.Columns.Add("DateAcquisition", GetType(Date))
             Me.Columns.Add("Particularite", GetType(String))
             Me.Columns.Add("Etat", GetType(String))
-            Me.Columns.Add("Percee", GetType(Integer))
+            Me.Columns.Add("Percee", GetType(Integer)).DefaultValue = 0
             For Each nom As String In New String() {"Graveur", "Perso", "Classeur", "CommPerso"}
                 Me.Columns.Add(nom, GetType(String))
             Next
-            Me.Columns.Add("Aacheter", GetType(Integer))
-            Me.Columns.Add("Prété", GetType(Integer))
+            Me.Columns.Add("Aacheter", GetType(Integer)).DefaultValue = 0
+            Me.Columns.Add("Prété", GetType(Integer)).DefaultValue = 0
             Me.Columns.Add("PrétéLe", GetType(Date))
             For Each nom As String In New String() {"Année", "Chemin", "Perso5", "Page", "Rangee"}
                 Me.Columns.Add(nom, GetType(String))

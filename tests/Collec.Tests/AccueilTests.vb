@@ -1,0 +1,69 @@
+Imports System.Windows.Forms
+Imports Collec
+
+' The main window's record jobs, through Accueil as the start makes it.
+Public Class AccueilTests
+
+    <Fact>
+    Public Sub LePremierDemarrageInstalleLaBaseEtLaCollection()
+        Appli.Lancer(Sub(f)
+                         Assert.True(File.Exists(Appli.CheminBase))
+                         For Each dossier In {"Visu", "Affiches", "Config", "Sauvegardes"}
+                             Assert.True(Directory.Exists(Path.Combine(Appli.Donnees, "Films", dossier)), dossier)
+                         Next
+                         Assert.Equal("films demo", f.NOM_COLLEC_COURANTE)
+                         Assert.Equal(0, f.SequenceTableAdapter.MaxSeq("films demo").Value)
+                         Assert.Contains("valuation", f.Text)
+                         Assert.Contains("NouvelleCollection", Appli.Messages)
+                     End Sub)
+    End Sub
+    ' Rows of the collection in the database, as the adapter reads them.
+    Friend Shared Function Lignes(f As Accueil, Optional collec As String = Nothing) As DataTable
+        Dim t As New Collec.MonnaieDBDataSet.MonnaieDataTable()
+        Dim a As New Collec.MonnaieDBDataSetTableAdapters.MonnaieTableAdapter()
+        a.Connection.ConnectionString = f.CNXSTRING
+        a.FillByCOLLECTYPE(t, If(collec, f.NOM_COLLEC_COURANTE))
+        Return t
+    End Function
+
+    ' A record typed by hand: menu Fiche > Nouvelle Fiche > Saisir manuellement, then saved.
+    Friend Shared Sub Saisir(f As Accueil, titre As String, Optional genre As String = "Drame")
+        f.SaisieManuelleToolStripMenuItem.PerformClick()
+        f.TextBoxParticularite.Text = titre
+        f.MatièreComboBox.Text = genre
+        f.MonnaieBindingNavigatorSaveItem.PerformClick()
+        Appli.Attendre(50)
+    End Sub
+
+    <Fact>
+    Public Sub UneFicheSaisieEstNumeroteeAvecSesValeursParDefautEtSesListes()
+        Appli.Lancer(Sub(f)
+                         f.SaisieManuelleToolStripMenuItem.PerformClick()
+                         Assert.Equal("1", f.IDTextBox.Text)
+                         f.TextBoxParticularite.Text = "Alien"
+                         f.MatièreComboBox.Text = "Science-fiction"
+                         f.PaysComboBox.Text = "Adultes"
+                         f.ComboBoxCategorie.Text = "Blu-ray"
+                         f.CouleurComboBox.Text = "Culte"
+                         f.TxtboxDiametre.Text = "Ridley Scott"
+                         f.MonnaieBindingNavigatorSaveItem.PerformClick()
+                         f.BindingNavigatorAddNewItem.PerformButtonClick()
+                         Assert.Equal("2", f.IDTextBox.Text)
+                         f.TextBoxParticularite.Text = "Brazil"
+                         f.EnregistrerToolStripMenuItem.PerformClick()
+                         Dim t = Lignes(f)
+                         Assert.Equal(2, t.Rows.Count)
+                         Dim alien = t.Rows.Find(1)
+                         Assert.Equal("Alien", alien("Particularite"))
+                         Assert.Equal("Science-fiction", alien("Matière"))
+                         Assert.Equal("Adultes", alien("Pays"))
+                         Assert.Equal("Blu-ray", alien("Categorie"))
+                         Assert.Equal("Culte", alien("Epoque"))
+                         Assert.Equal("Ridley Scott", alien("Diametre"))
+                         Assert.Equal(2, f.SequenceTableAdapter.MaxSeq(f.NOM_COLLEC_COURANTE).Value)
+                         For Each liste In {"Matière", "Pays", "Categorie", "Couleur"}
+                             Assert.Contains(f.MonnaieDBDataSet.Tables(liste).Rows.Cast(Of DataRow)(), Function(r) {"Science-fiction", "Adultes", "Blu-ray", "Culte"}.Contains(r(0).ToString()))
+                         Next
+                     End Sub)
+    End Sub
+End Class
