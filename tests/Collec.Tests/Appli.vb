@@ -21,6 +21,10 @@ Public NotInheritable Class Appli
         Environment.SetEnvironmentVariable("HOME", Racine)
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", Donnees)
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(Racine, "config"))
+        ' Mono keeps the settings (GetSetting/SaveSetting) under the home folder it read at start:
+        ' the tests keep theirs here.
+        Dim magasin = GetType(Microsoft.Win32.RegistryKey).Assembly.GetType("Microsoft.Win32.KeyHandler")?.GetField("user_store", BindingFlags.NonPublic Or BindingFlags.Static)
+        magasin?.SetValue(Nothing, Path.Combine(Racine, "registry"))
     End Sub
 
     Public Shared Function Repondre(resultat As DialogResult) As Action(Of Form)
