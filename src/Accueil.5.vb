@@ -707,6 +707,20 @@ Partial Public Class Accueil
     End Sub
 
     ''' <summary>
+    ''' Mono's grid adds a saved or moved record as a row at the end and removes rows by index, so its
+    ''' rows can part from the list: after each change of the list it is rebuilt when they differ.
+    ''' </summary>
+    Private Sub SuivreLaListe(sender As Object, e As EventArgs) Handles MyBase.Load
+        AddHandler MonnaieBindingSource.CurrencyManager.ListChanged,
+            Sub()
+                If FLAG_SUP_ADD OrElse MonnaieDataGridView.RowCount = MonnaieBindingSource.Count Then Exit Sub
+                FLAG_SUP_ADD = True 'no save while the rows are rebuilt
+                MonnaieBindingSource.ResetBindings(False)
+                FLAG_SUP_ADD = False
+            End Sub
+    End Sub
+
+    ''' <summary>
     ''' Validates the focused field, then writes every bound field into the current record: Mono's
     ''' EndEdit, which follows each call, does not write them as .NET's does.
     ''' </summary>

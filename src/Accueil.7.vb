@@ -590,7 +590,7 @@ Partial Public Class Accueil
                 ' A new, uncommitted row is not removed, but the save below still runs.
                 If Not MonnaieDataGridView.CurrentRow.IsNewRow Then
 
-                    MonnaieDataGridView.Rows.Remove(MonnaieDataGridView.CurrentRow)
+                    MonnaieBindingSource.Remove(MonnaieDataGridView.CurrentRow.DataBoundItem) ' (Mono's Rows.Remove leaves the record in the list)
                 End If
                 Try
                     Me.Validate()
@@ -610,7 +610,7 @@ Partial Public Class Accueil
             reponse = MsgBox("Confimez-vous la suppression des " + nbSelect.ToString + " fiches sélectionnées ?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "SUPPRESSIONS DE PLUSIEURS FICHES")
             If reponse = vbYes Then
                 For Each LigneSelectionnee As DataGridViewRow In MonnaieDataGridView.SelectedRows
-                    MonnaieDataGridView.Rows.Remove(LigneSelectionnee)
+                    MonnaieBindingSource.Remove(LigneSelectionnee.DataBoundItem)
                 Next LigneSelectionnee
                 Try
                     Me.Validate()

@@ -66,4 +66,72 @@ Public Class AccueilTests
                          Next
                      End Sub)
     End Sub
+    <Fact>
+    Public Sub LesValeursParDefautRemplissentLaNouvelleFiche()
+        Appli.Lancer(Sub(f)
+                         f.SaisieManuelleToolStripMenuItem.PerformClick()
+                         Assert.True(f.CheckBoxPossession.Checked)
+                         Assert.Equal("1", f.QuantitéTextBox.Text)
+                         Assert.Equal(Today, CDate(f.TxtBoxDateAcq.Text).Date)
+                         f.TextBoxParticularite.Text = "Alien"
+                         f.EnregistrerToolStripMenuItem.PerformClick()
+                         Dim r = Lignes(f).Rows(0)
+                         Assert.Equal(1, r("Possession"))
+                         Assert.Equal(1, r("Qtite"))
+                         Assert.Equal(Today, CDate(r("DateAcquisition")).Date)
+                     End Sub, Sub()
+                                  SaveSetting("Ulong", "ListItem", "PD", "1")
+                              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LaFicheEstEnregistreeEnQuittantLaLigneEtEnFermant()
+        Appli.Lancer(Sub(f)
+                         Saisir(f, "Alien")
+                         Saisir(f, "Brazil")
+                         f.MonnaieBindingSource.Position = 0
+                         f.TextBoxParticularite.Text = "Alien 2"
+                         f.MonnaieDataGridView.CurrentCell = f.MonnaieDataGridView.Rows(1).Cells(1)
+                         Assert.Equal("Alien 2", Lignes(f).Rows.Find(1)("Particularite"))
+                         f.TextBoxParticularite.Text = "Brazil 2"
+                         f.QuitterToolStripMenuItem.PerformClick()
+                         Assert.True(f.IsDisposed)
+                         Assert.Equal("Brazil 2", Lignes(f).Rows.Find(2)("Particularite"))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SupprimerUneOuPlusieursFiches()
+        Appli.Lancer(Sub(f)
+                         For Each titre In {"A", "B", "C", "D"}
+                             Saisir(f, titre)
+                         Next
+                         f.MonnaieDataGridView.CurrentCell = f.MonnaieDataGridView.Rows(0).Cells(1)
+                         Appli.Reponses.Enqueue(Appli.Repondre(DialogResult.Yes))
+                         f.BindingNavigatorDeleteItem.PerformClick()
+                         Assert.Equal("B,C,D", String.Join(",", Lignes(f).Rows.Cast(Of DataRow).Select(Function(r) r("Particularite"))))
+                         f.MonnaieDataGridView.ClearSelection()
+                         f.MonnaieDataGridView.Rows(0).Selected = True
+                         f.MonnaieDataGridView.Rows(2).Selected = True
+                         Appli.Reponses.Enqueue(Appli.Repondre(DialogResult.Yes))
+                         f.SupprimerFicheToolStripMenuItem.PerformClick()
+                         Assert.Equal("C", String.Join(",", Lignes(f).Rows.Cast(Of DataRow).Select(Function(r) r("Particularite"))))
+                         Assert.Equal("1", f.ToolStripNbTotal.Text)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CopierUneFicheLaNumeroteALaSuite()
+        Appli.Lancer(Sub(f)
+                         Saisir(f, "Alien", "SF")
+                         f.ToolStripButton1.PerformClick()
+                         f.EnregistrerToolStripMenuItem.PerformClick()
+                         f.CopierDansLaBibliothèqueCouranteToolStripMenuItem.PerformClick()
+                         f.EnregistrerToolStripMenuItem.PerformClick()
+                         Dim t = Lignes(f)
+                         Assert.Equal(3, t.Rows.Count)
+                         Assert.All(t.Rows.Cast(Of DataRow), Sub(r) Assert.Equal("SF", r("Matière")))
+                         Assert.Equal(3, f.SequenceTableAdapter.MaxSeq(f.NOM_COLLEC_COURANTE).Value)
+                     End Sub)
+    End Sub
 End Class
