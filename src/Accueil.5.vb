@@ -696,28 +696,42 @@ Partial Public Class Accueil
         CheckBoxPrété.Visible = prev
 
     End Sub
+    Private ReadOnly DrapeauxAvantListe As New Stack(Of Boolean)
+
     ''' <summary>
-    ''' Makes a record that AddNew has just added the current one, as .NET's BindingSource does and
-    ''' Mono's does not (but for the first record of an empty list).
+    ''' Mono's grid leaves rows while it follows a change of the list, where .NET's raises no RowLeave
+    ''' (whose save would then run on a list being rebuilt), and it adds a saved record as a row at
+    ''' the end, so that its rows can part from the list. A handler put before the grid's holds the
+    ''' saves (FLAG_SUP_ADD) until MonnaieBindingSource_ListChanged, after it, puts the flag back.
     ''' </summary>
-    Private Sub MonnaieBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles MonnaieBindingSource.ListChanged
-        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded AndAlso e.NewIndex <> MonnaieBindingSource.Position AndAlso CType(MonnaieBindingSource(e.NewIndex), DataRowView).IsNew Then
-            MonnaieBindingSource.Position = e.NewIndex
-        End If
+    Private Sub SuivreLaListe(sender As Object, e As EventArgs) Handles MyBase.Load
+        maj_total() 'Mono's grid raises no RowLeave while it binds, whose save counts the totals in .NET
+        Dim cle As Object = GetType(BindingSource).GetField("ListChangedEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)?.GetValue(Nothing)
+        If cle Is Nothing Then Exit Sub
+        Dim abonnes = CType(GetType(System.ComponentModel.Component).GetProperty("Events", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(MonnaieBindingSource), System.ComponentModel.EventHandlerList)
+        Dim suivants As [Delegate] = abonnes(cle)
+        abonnes.RemoveHandler(cle, suivants)
+        abonnes.AddHandler(cle, New System.ComponentModel.ListChangedEventHandler(
+            Sub()
+                DrapeauxAvantListe.Push(FLAG_SUP_ADD)
+                FLAG_SUP_ADD = True
+            End Sub))
+        abonnes.AddHandler(cle, suivants)
     End Sub
 
     ''' <summary>
-    ''' Mono's grid adds a saved or moved record as a row at the end and removes rows by index, so its
-    ''' rows can part from the list: after each change of the list it is rebuilt when they differ.
+    ''' After the grid has followed a change of the list: rebuilds its rows when they differ from the
+    ''' list, makes a record that AddNew has just added the current one, as .NET's BindingSource does
+    ''' and Mono's does not (but for the first record), and puts back the flag of SuivreLaListe.
     ''' </summary>
-    Private Sub SuivreLaListe(sender As Object, e As EventArgs) Handles MyBase.Load
-        AddHandler MonnaieBindingSource.CurrencyManager.ListChanged,
-            Sub()
-                If FLAG_SUP_ADD OrElse MonnaieDataGridView.RowCount = MonnaieBindingSource.Count Then Exit Sub
-                FLAG_SUP_ADD = True 'no save while the rows are rebuilt
-                MonnaieBindingSource.ResetBindings(False)
-                FLAG_SUP_ADD = False
-            End Sub
+    Private Sub MonnaieBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles MonnaieBindingSource.ListChanged
+        If DrapeauxAvantListe.Count = 0 Then Exit Sub
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded AndAlso e.NewIndex <> MonnaieBindingSource.Position AndAlso CType(MonnaieBindingSource(e.NewIndex), DataRowView).IsNew Then
+            MonnaieBindingSource.Position = e.NewIndex
+        ElseIf MonnaieDataGridView.RowCount <> MonnaieBindingSource.Count AndAlso Not CType(MonnaieBindingSource(MonnaieBindingSource.Count - 1), DataRowView).IsNew Then
+            MonnaieBindingSource.ResetBindings(False)
+        End If
+        FLAG_SUP_ADD = DrapeauxAvantListe.Pop()
     End Sub
 
     ''' <summary>

@@ -134,4 +134,99 @@ Public Class AccueilTests
                          Assert.Equal(3, f.SequenceTableAdapter.MaxSeq(f.NOM_COLLEC_COURANTE).Value)
                      End Sub)
     End Sub
+    ' Records written straight into the database before the start.
+    Friend Shared Sub Fiches(n As Integer, Optional collec As String = "films demo")
+        Dim b As New Collec.MonnaieDBDataSetTableAdapters.MonnaieTableAdapter()
+        Directory.CreateDirectory(Path.GetDirectoryName(Appli.CheminBase))
+        If Not File.Exists(Appli.CheminBase) Then File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DataMoviesDB.mdb"), Appli.CheminBase)
+        b.Connection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Appli.CheminBase
+        Dim s As New Collec.MonnaieDBDataSetTableAdapters.SequenceTableAdapter()
+        s.Connection.ConnectionString = b.Connection.ConnectionString
+        If s.MaxSeq(collec) Is Nothing Then s.CreerNewCollection(0, collec, "")
+        For k = 1 To n
+            b.InsertDepuisExcel_2SansDate(CStr(k), collec, "Film " & k, "", "", "Drame", "", "", "", "", "", "", "", "2", "1", "10", "2000", "", "", "", "")
+        Next
+        s.MettreAJourSequence(n, collec)
+    End Sub
+
+    <Fact>
+    Public Sub LeNavigateurLesTotauxEtAfficherTout()
+        Appli.Lancer(Sub(f)
+                         Assert.Equal("3", f.ToolStripNbTotal.Text)
+                         Assert.Equal("6", f.ToolStripNbPossede.Text)
+                         Assert.StartsWith("60.00", f.ToolStripTbTotalCollection.Text.Replace(",", "."))
+                         f.BindingNavigatorMoveLastItem.PerformClick()
+                         Assert.Equal("3", f.IDTextBox.Text)
+                         f.BindingNavigatorMovePreviousItem.PerformClick()
+                         Assert.Equal("Film 2", f.TextBoxParticularite.Text)
+                         f.BindingNavigatorMoveFirstItem.PerformClick()
+                         Assert.Equal("1", f.IDTextBox.Text)
+                         For Each afficher As Action In {Sub() f.AfficherToutToolStripMenuItem.PerformClick(),
+                                                         Sub() f.ToolStripButton8.PerformClick(),
+                                                         Sub() f.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.LabelAfficherTout, {EventArgs.Empty})}
+                             f.MonnaieTableAdapter.FillByAnnee(f.MonnaieDBDataSet.Monnaie, "1999", f.NOM_COLLEC_COURANTE)
+                             f.maj_total()
+                             Assert.Equal("0", f.ToolStripNbTotal.Text)
+                             Assert.True(f.LabelAfficherTout.Visible)
+                             afficher()
+                             Assert.Equal(3, f.MonnaieDataGridView.RowCount)
+                         Next
+                     End Sub, Sub() Fiches(3))
+    End Sub
+
+    <Fact>
+    Public Sub LaVersionDEvaluationSArreteA35Fiches()
+        Appli.Lancer(Sub(f)
+                         Assert.False(f.ControlEvalTropdeFiches())
+                         f.SaisieManuelleToolStripMenuItem.PerformClick()
+                         Assert.Equal("36", f.IDTextBox.Text)
+                         f.TextBoxParticularite.Text = "La 36e"
+                         f.EnregistrerToolStripMenuItem.PerformClick()
+                         Assert.True(f.ControlEvalTropdeFiches())
+                         f.SaisieManuelleToolStripMenuItem.PerformClick()
+                         Assert.Equal(36, f.MonnaieTableAdapter.CountDeMonnaie().Value)
+                         Assert.Equal(2, Appli.Messages.Where(Function(m) m.StartsWith("Version d'évaluation|La version d'évaluation est limitée")).Count())
+                     End Sub, Sub() Fiches(35))
+    End Sub
+
+    <Fact>
+    Public Sub LesLargeursDesColonnesSontRetenues()
+        Appli.Lancer(Sub(f) f.MonnaieDataGridView.Columns("Titre").Width = 333)
+        Appli.Lancer(Sub(f) Assert.Equal(333, f.MonnaieDataGridView.Columns("Titre").Width), nettoyer:=False)
+    End Sub
+
+    ' A click on a column header, Ctrl held (through the X server, as a user's key) or not.
+    Private Shared Sub ClicEntete(f As Accueil, nom As String, ctrl As Boolean)
+        If ctrl Then
+            Dim p = f.PointToScreen(New Drawing.Point(f.Width \ 2, f.Height \ 2))
+            Process.Start("xdotool", $"mousemove {p.X} {p.Y} keydown Control_L").WaitForExit()
+            Appli.Attendre(200)
+        End If
+        Dim e As New DataGridViewCellMouseEventArgs(f.MonnaieDataGridView.Columns(nom).Index, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        f.GetType().GetMethod("MonnaieDataGridView_ColumnHeaderMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f.MonnaieDataGridView, e})
+        If ctrl Then
+            Process.Start("xdotool", "keyup Control_L").WaitForExit()
+            Appli.Attendre(200)
+        End If
+    End Sub
+
+    <Fact>
+    Public Sub LeTriMulticolonneSeConstruitEtSeReprend()
+        Appli.Lancer(Sub(f)
+                         ClicEntete(f, "Titre", True)
+                         Assert.Equal("Particularite", f.STRINGSORT)
+                         ClicEntete(f, "Genre", True)
+                         Assert.Equal("Particularite, Matière", f.STRINGSORT)
+                         ClicEntete(f, "Titre", True)
+                         Assert.Equal("Particularite DESC, Matière", f.STRINGSORT)
+                         Assert.Equal("Film 3", f.MonnaieDataGridView.Rows(0).Cells("Titre").Value)
+                         ClicEntete(f, "Titre", False)
+                         ClicEntete(f, "Genre", True)
+                         Assert.Equal("Matière", f.STRINGSORT)
+                     End Sub, Sub() Fiches(3))
+        Appli.Lancer(Sub(f)
+                         f.ToolStripButton4.PerformClick()
+                         Assert.Equal("Matière", f.MonnaieBindingSource.Sort)
+                     End Sub, nettoyer:=False)
+    End Sub
 End Class
