@@ -229,4 +229,114 @@ Public Class AccueilTests
                          Assert.Equal("Matière", f.MonnaieBindingSource.Sort)
                      End Sub, nettoyer:=False)
     End Sub
+    ' Answers the next file dialog with this file, as a user who types its name and presses Open.
+    Friend Shared Sub Choisir(dialogue As FileDialog, fichier As String)
+        Appli.Reponses.Enqueue(Sub(frm)
+                                   Dim champ = Function(nom As String) GetType(FileDialog).GetField(nom, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialogue)
+                                   CType(champ("fileNameComboBox"), ComboBox).Text = fichier
+                                   frm.BeginInvoke(Sub() CType(champ("openSaveButton"), Button).PerformClick())
+                               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LAfficheSeChoisitSurLeDisqueEtSEfface()
+        Dim image = Path.Combine(Appli.Racine, "affiche.png")
+        Appli.Lancer(Sub(f)
+                         Using bmp As New Drawing.Bitmap(400, 600)
+                             bmp.Save(image, Drawing.Imaging.ImageFormat.Png)
+                         End Using
+                         Saisir(f, "Alien")
+                         Choisir(f.OpenFileDialog1, image)
+                         f.BtAvers.PerformClick()
+                         Dim avers = CType(Lignes(f).Rows(0)("Avers"), Byte())
+                         Using img = Drawing.Image.FromStream(New MemoryStream(avers))
+                             Assert.True(img.Height <= 250)
+                         End Using
+                         Appli.Reponses.Enqueue(Appli.Repondre(DialogResult.Yes))
+                         f.SupprimerLimageToolStripMenuItem.PerformClick()
+                         Assert.Equal(DBNull.Value, Lignes(f).Rows(0)("Avers"))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LeFichierVideoEtLeLienSOuvrent()
+        Dim video = Path.Combine(Appli.Racine, "film.mkv")
+        Dim ouverts = Path.Combine(Appli.Racine, "ouverts.txt")
+        Appli.Lancer(Sub(f)
+                         File.WriteAllText(video, "")
+                         ' The browser that LancerPageWeb3 falls back on, as the README sets one.
+                         Dim bin = Path.Combine(Appli.Racine, "bin")
+                         Directory.CreateDirectory(bin)
+                         File.WriteAllText(Path.Combine(bin, "chrome"), "#!/bin/sh" & vbLf & "echo ""$@"" >> " & ouverts & vbLf)
+                         Process.Start("chmod", "+x " & Path.Combine(bin, "chrome")).WaitForExit()
+                         Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
+                         Saisir(f, "Alien")
+                         Choisir(f.OpenFileDialog1, video)
+                         f.Button3.PerformClick()
+                         Assert.Equal(video, f.TextBoxChemin.Text)
+                         f.txtboxPoid.Text = "https://www.example.org/alien"
+                         GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.txtboxPoid, {New System.ComponentModel.CancelEventArgs()})
+                         f.EnregistrerToolStripMenuItem.PerformClick()
+                         Assert.Equal("https://www.example.org/alien", Lignes(f).Rows(0)("Poid"))
+                         Assert.Equal(video, Lignes(f).Rows(0)("Chemin"))
+                         f.GetType().GetMethod("txtLien_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f.txtLien, EventArgs.Empty})
+                         Appli.Attendre(500)
+                         Assert.Contains("https://www.example.org/alien", File.ReadAllText(ouverts))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LesChampsNumeriquesRefusentLesLettres()
+        Appli.Lancer(Sub(f)
+                         Dim frappe = Function(nom As String, c As Char)
+                                          Dim e As New KeyPressEventArgs(c)
+                                          f.GetType().GetMethod(nom, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {Nothing, e})
+                                          Return e.Handled
+                                      End Function
+                         For Each champ In {"QuantitéTextBox_KeyPress", "txtBoxPosition_KeyPress"}
+                             Assert.False(frappe(champ, "7"c))
+                             Assert.False(frappe(champ, ChrW(8)))
+                             Assert.True(frappe(champ, "a"c))
+                         Next
+                         Assert.Equal(2, Appli.Messages.Where(Function(m) m.Contains("Seuls les caractères numériques")).Count())
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LeCompactageGardeLesFiches()
+        Appli.Lancer(Sub(f)
+                         f.CompacterLaBaseDeDonnéesToolStripMenuItem.PerformClick()
+                         Assert.Contains("Collec|Base de données compactée avec succès", Appli.Messages)
+                         Assert.Equal(3, Lignes(f).Rows.Count)
+                         Assert.False(File.Exists(Path.Combine(Path.GetDirectoryName(Appli.CheminBase), "DataMoviesDB_COMPACTEE.mdb")))
+                     End Sub, Sub() Fiches(3))
+    End Sub
+
+    <Fact>
+    Public Sub LaReparationOteLesDoublonsEtLesLignesVides()
+        Appli.Lancer(Sub(f)
+                         Dim ajouter = Sub(seq As Integer?, collec As String, titre As String) f.MonnaieTableAdapter.Insert(seq, collec, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 0, Nothing, Nothing, titre, Nothing, 0, Nothing, Nothing, Nothing, Nothing, 0, 0, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing)
+                         ajouter(2, "films demo", "Doublon")
+                         ajouter(2, "autre", "Même numéro ailleurs")
+                         ajouter(Nothing, "films demo", "Sans numéro")
+                         Assert.True(f.Presence_Doublons())
+                         Assert.True(f.Presence_Lignes_Vides())
+                         f.Suppression_Doublons()
+                         f.Suppression_Lignes_vides()
+                         Assert.False(f.Presence_Doublons())
+                         Assert.False(f.Presence_Lignes_Vides())
+                         Assert.Equal("Film 1,Film 2,Film 3", String.Join(",", Lignes(f).Rows.Cast(Of DataRow).Select(Function(r) r("Particularite"))))
+                         Assert.Equal(1, Lignes(f, "autre").Rows.Count)
+                     End Sub, Sub() Fiches(3))
+    End Sub
+    <Fact>
+    Public Sub ReinitialiserLaBaseRemetLaBaseVide()
+        Appli.Lancer(Sub(f)
+                         Appli.Reponses.Enqueue(Appli.Repondre(DialogResult.Yes))
+                         f.RéinitialiserLaBaseDeDonnéeToolStripMenuItem.PerformClick()
+                         Assert.Contains("Collec|La base de données a été réinitialisée avec succès, l'application va redémarrer.", Appli.Messages)
+                         Assert.Equal(0, f.MonnaieTableAdapter.CountDeMonnaie().Value)
+                         Assert.Equal("Mes Films", GetSetting("Ulong", "ListItem", "NCC"))
+                     End Sub, Sub() Fiches(3))
+    End Sub
 End Class
