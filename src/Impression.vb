@@ -1,4 +1,12 @@
-'A stand-in until its issue writes the form: only the members its callers use.
 Public Class Impression
-    Inherits System.Windows.Forms.Form
+
+    Private Sub ButtonApercu_Click(sender As Object, e As EventArgs) Handles ButtonApercu.Click
+        Me.Close()
+        If RadioButtonFiche.Checked Then Accueil.AperçuUnitaire() Else Accueil.AperçuMultiple()
+    End Sub
+
+    Private Sub ButtonImprimer_Click(sender As Object, e As EventArgs) Handles ButtonImprimer.Click
+        Me.Close()
+        If RadioButtonFiche.Checked Then Accueil.ImpressionUnitaire() Else Accueil.ImpressionMultiple()
+    End Sub
 End Class
