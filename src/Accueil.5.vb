@@ -714,7 +714,13 @@ Partial Public Class Accueil
         Dim resultat As Boolean = MyBase.Validate()
         If MonnaieBindingSource.Count > 0 Then
             For Each liaison As Binding In MonnaieBindingSource.CurrencyManager.Bindings
-                liaison.WriteValue()
+                ' A text showing the binding's NullValue (a quantity emptied when Possession is
+                ' unchecked) writes the column's null, as .NET's parse does and Mono's does not.
+                If liaison.PropertyName = "Text" AndAlso liaison.NullValue IsNot Nothing AndAlso liaison.NullValue.Equals(liaison.Control.Text) Then
+                    CType(MonnaieBindingSource.Current, DataRowView)(liaison.BindingMemberInfo.BindingField) = liaison.DataSourceNullValue
+                Else
+                    liaison.WriteValue()
+                End If
             Next
         End If
         Return resultat

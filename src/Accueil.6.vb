@@ -59,6 +59,9 @@ Partial Public Class Accueil
     End Sub
     Private Sub MonnaieDataGridView_RowLeave(sender As Object, e As DataGridViewCellEventArgs) Handles MonnaieDataGridView.RowLeave
         If Me.FLAG_SUP_ADD Then Exit Sub
+        ' Mono leaves the row while a refill empties the list (its cells then read Nothing): there
+        ' is nothing left to save.
+        If MonnaieBindingSource.Count = 0 Then Exit Sub
         SaveEnregistrement()
     End Sub
 

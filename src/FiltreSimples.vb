@@ -1,4 +1,0 @@
-'A stand-in until its issue writes the form: only the members its callers use.
-Public Class FiltreSimples
-    Inherits System.Windows.Forms.Form
-End Class
