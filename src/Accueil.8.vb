@@ -106,7 +106,7 @@ Partial Public Class Accueil
     ''' Reloads the grid with the last single-field filter. Every branch is restricted to
     ''' NOM_COLLEC_COURANTE.
     ''' </summary>
-    Private Sub ReappliquerFiltreSimple()
+    Public Sub ReappliquerFiltreSimple()
 
         Dim resultatFiltreBoolen As String
 
@@ -201,7 +201,7 @@ Partial Public Class Accueil
     ''' Replays the multi-criteria search with the twelve stored S* values and the current
     ''' collection. A failure is swallowed, and the grid is left as it was.
     ''' </summary>
-    Private Sub ReappliquerFiltreMulti()
+    Public Sub ReappliquerFiltreMulti()
 
         Try
 
