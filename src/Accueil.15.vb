@@ -96,6 +96,8 @@ Partial Public Class Accueil
 #Region "création d'affiche"
 
     Private Sub GénérerFichierImageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GénérerFichierImageToolStripMenuItem.Click
+        If ControlEvalTropdeFiches() Then Exit Sub
+        SaveEnregistrement()
         GenererImages.ShowDialog()
 
     End Sub
