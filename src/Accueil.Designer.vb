@@ -1667,6 +1667,7 @@ Partial Class Accueil
         Me.MonnaieDataGridView.ColumnHeadersHeight = 32
         Me.MonnaieDataGridView.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
         Me.MonnaieDataGridView.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Num, Me.Titre, Me.Lu, Me.Realisateur, Me.Genre, Me.Année, Me.Appréciation, Me.Nationalite, Me.Acteurs, Me.Scenariste, Me.TitreOriginal, Me.Duree, Me.Classification, Me.Recompense, Me.Particularité, Me.TypeSupport, Me.Possession, Me.DateAcquisition, Me.Prix, Me.Nbexemplaires, Me.Aacheter, Me.Prété, Me.PreteA, Me.PreteLe, Me.Chemin, Me.Lien, Me.CommPerso, Me.Résumé})
+        Me.MonnaieDataGridView.ContextMenuStrip = Me.ContextMenuStrip2
         Me.MonnaieDataGridView.Cursor = System.Windows.Forms.Cursors.Default
         Me.MonnaieDataGridView.DataSource = Me.MonnaieBindingSource
         DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft

@@ -190,6 +190,11 @@ Namespace MonnaieDBDataSetTableAdapters
             Return Me.FillByCommande(12, dataTable, Percee, COL_TYPE)
         End Function
 
+        'Seq and Particularite of a collection's records, ordered by title (command 25).
+        Public Overloads Overridable Function FillByOrdreTitre(ByVal dataTable As MonnaieDBDataSet.MonnaieDataTable, ByVal COL_TYPE As String) As Integer
+            Return Me.FillByCommande(25, dataTable, COL_TYPE)
+        End Function
+
         Public Overloads Overridable Function FillByParticularite(ByVal dataTable As MonnaieDBDataSet.MonnaieDataTable, ByVal Particularite As String, ByVal COL_TYPE As String) As Integer
             Return Me.FillByCommande(14, dataTable, Particularite, COL_TYPE)
         End Function
