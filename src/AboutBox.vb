@@ -1,4 +1,7 @@
-'A stand-in until its issue writes the form: only the members its callers use.
 Public Class AboutBox
-    Inherits System.Windows.Forms.Form
+
+    Private Sub AboutBox_Load(sender As Object, e As EventArgs) Handles Me.Load
+        LabelTitre.Text = Accueil.Text
+        LabelVersion.Text = "Version " & Accueil.VERSION_COURANTE
+    End Sub
 End Class

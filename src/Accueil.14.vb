@@ -3,6 +3,7 @@ Imports System.Data.SqlClient
 Imports system.Globalization
 Imports System.ComponentModel
 Imports System.Data.OleDb
+Imports Excel = Microsoft.Office.Interop.Excel
 
 
 Partial Public Class Accueil
@@ -10,60 +11,9 @@ Partial Public Class Accueil
 
 
     ''' <summary>
-    ''' Imports the first sheet of the chosen workbook through OpenOffice automation. It finds the
-    ''' header row (the first or second sheet row), maps headings to columns, finds where the data
-    ''' ends, adds unknown lookup values, then inserts one record per row into the current
-    ''' collection.
+    ''' Imports the first sheet of the chosen workbook through OpenOffice automation (ImporterFeuille).
     ''' </summary>
     Private Sub ImporterListeDepuisOffice2()
-
-        Dim vTitre As String = "" 'Titre
-        Dim vPublic As String = "" 'Public
-        Dim vSupport As String = "" 'Support
-        Dim vGenre As String = "" 'Genre
-        Dim vPays As String = "" 'Pays
-        Dim vResume As String = "" 'Résumé
-        Dim vActeurs As String = "" 'Acteurs
-        Dim vParticularite As String = "" 'Particularité
-        Dim vAppreciation As String = "" 'Appréciation
-        Dim vRealisateur As String = "" 'Réalisateur
-        Dim vTitreOriginal As String = "" 'Titre original
-        Dim vDateAcquisition As String = "" 'Date d'acquisition
-        Dim vPrix As String = "" 'Prix
-        Dim vAnnee As String = "" 'Année
-        Dim vLien As String = "" 'Lien
-        Dim vDuree As String = "" 'Durée
-        Dim vScenariste As String = "" 'Scénariste
-        Dim vRecompense As String = "" 'Récompense
-        Dim vImage As String = "" 'Image
-        Dim vQuantite As String = "0" 'Nombre d'exemplaires
-        Dim vPossession As String = "0" 'Possession
-        Dim cell1 As String
-        Dim cell11 As String
-        Dim cell111 As String
-        Dim cell1111 As String
-        Dim nbErreurs As Integer = 0
-        Dim CountMonaie As Integer
-        Dim numero As Integer
-        Dim l As Integer = 2
-        Dim q As Integer
-        Dim col As String
-
-        'Numéros des colonnes du fichier
-        Dim colTitre, colPublic, colSupport, colGenre, colPays, colResume, colActeurs, colParticularite, colAppreciation, colRealisateur, colOriginal, colDateAcquisition, colPrix, colAnnee, colLien, colDuree, colScenariste, colRecompense, colVu, colPossession, colEan, colExemplaires, colAVoir, colNotesPerso, colImage As Integer
-
-        Dim shpub As Boolean = False
-        Dim shsup As Boolean = False
-        Dim shgen As Boolean = False
-        Dim shapp As Boolean = False
-
-        'Chemin de la BDD :
-        Dim CX As New OleDbConnection
-        CX.ConnectionString = CNXSTRING
-        Dim Com As New OleDbCommand
-        Dim RD As OleDbDataReader
-
-        CX.Open()
 
         Dim thechemin As String = ""
         Dim ok As Boolean = True
@@ -126,6 +76,66 @@ Partial Public Class Accueil
                 MsgBox("format de fichier non valide")
                 Exit Sub
             End Try
+
+            ImporterFeuille(laFeuille)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Imports a sheet whose cells are read as Calc gives them (getcellbyposition(column, row).String,
+    ''' from 0). It finds the header row (the first or second sheet row), maps headings to columns,
+    ''' finds where the data ends, adds unknown lookup values, then inserts one record per row into
+    ''' the current collection.
+    ''' </summary>
+    Private Sub ImporterFeuille(laFeuille As Object)
+
+        Dim vTitre As String = "" 'Titre
+        Dim vPublic As String = "" 'Public
+        Dim vSupport As String = "" 'Support
+        Dim vGenre As String = "" 'Genre
+        Dim vPays As String = "" 'Pays
+        Dim vResume As String = "" 'Résumé
+        Dim vActeurs As String = "" 'Acteurs
+        Dim vParticularite As String = "" 'Particularité
+        Dim vAppreciation As String = "" 'Appréciation
+        Dim vRealisateur As String = "" 'Réalisateur
+        Dim vTitreOriginal As String = "" 'Titre original
+        Dim vDateAcquisition As String = "" 'Date d'acquisition
+        Dim vPrix As String = "" 'Prix
+        Dim vAnnee As String = "" 'Année
+        Dim vLien As String = "" 'Lien
+        Dim vDuree As String = "" 'Durée
+        Dim vScenariste As String = "" 'Scénariste
+        Dim vRecompense As String = "" 'Récompense
+        Dim vImage As String = "" 'Image
+        Dim vQuantite As String = "0" 'Nombre d'exemplaires
+        Dim vPossession As String = "0" 'Possession
+        Dim cell1 As String
+        Dim cell11 As String
+        Dim cell111 As String
+        Dim cell1111 As String
+        Dim nbErreurs As Integer = 0
+        Dim CountMonaie As Integer
+        Dim numero As Integer
+        Dim l As Integer = 2
+        Dim q As Integer
+        Dim col As String
+
+        'Numéros des colonnes du fichier
+        Dim colTitre, colPublic, colSupport, colGenre, colPays, colResume, colActeurs, colParticularite, colAppreciation, colRealisateur, colOriginal, colDateAcquisition, colPrix, colAnnee, colLien, colDuree, colScenariste, colRecompense, colVu, colPossession, colEan, colExemplaires, colAVoir, colNotesPerso, colImage As Integer
+
+        Dim shpub As Boolean = False
+        Dim shsup As Boolean = False
+        Dim shgen As Boolean = False
+        Dim shapp As Boolean = False
+
+        'Chemin de la BDD :
+        Dim CX As New OleDbConnection
+        CX.ConnectionString = CNXSTRING
+        Dim Com As New OleDbCommand
+        Dim RD As OleDbDataReader
+
+        CX.Open()
 
             SaveEnregistrement()
             'Détermine si le fichier contient 2 feuillets
@@ -639,15 +649,60 @@ Partial Public Class Accueil
                 MsgBox(Str(l - 2) & " ligne(s) importée(s) avec succès")
             End If
 
-        End If
-
 
     End Sub
 
 
 
-    'Filled by the spreadsheet issue: the import of a sheet of films through Excel.
+    ''' <summary>
+    ''' Imports the first sheet of the chosen workbook through Excel (ImporterFeuille), then closes it.
+    ''' </summary>
     Private Sub ImporterListeDepuisExcel2()
+        Dim wapp As Excel.Application
+        Dim wbook As Excel.Workbook
+        Dim res As String = GetSetting("Ulong", "ListItem", "CHFE", System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments))
+
+        OpenFileDialog1.Title = "Importer depuis un fichier Excel"
+        OpenFileDialog1.FileName = ""
+        OpenFileDialog1.InitialDirectory = res
+        OpenFileDialog1.Filter = "Fichier Excel (*.XLS;*.XLSX)|*.XLS;*.XLSX|All files (*.*)|*.*"
+        If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
+        Cursor.Current = Cursors.WaitCursor
+        SaveSetting("Ulong", "ListItem", "CHFE", Path.GetDirectoryName(OpenFileDialog1.FileName))
+
+        Try
+            wapp = New Excel.ApplicationClass
+        Catch ex As Exception
+            MsgBox("Cette fonction nécessite Excel sur votre PC." & vbCrLf & "Vérifiez que l'application est correctement installée.")
+            Exit Sub
+        End Try
+        Try
+            wbook = wapp.Workbooks.Open(OpenFileDialog1.FileName)
+        Catch ex As Exception
+            MsgBox("format de fichier non valide")
+            Exit Sub
+        End Try
+
+        ImporterFeuille(New FeuilleExcel(wbook.Sheets(1)))
+        wbook.Close(False)
     End Sub
+
+    ''' <summary>An Excel sheet read as a Calc sheet is: getcellbyposition(column, row), from 0,
+    ''' gives the cell's value as text in String.</summary>
+    Private Class FeuilleExcel
+        Private ReadOnly Feuille As Excel.Worksheet
+
+        Public Sub New(uneFeuille As Excel.Worksheet)
+            Feuille = uneFeuille
+        End Sub
+
+        Public Function getcellbyposition(colonne As Integer, ligne As Integer) As CelluleExcel
+            Return New CelluleExcel With {.String = Convert.ToString(Feuille.Cells(ligne + 1, colonne + 1).Value)}
+        End Function
+    End Class
+
+    Private Class CelluleExcel
+        Public [String] As String
+    End Class
 
 End Class

@@ -287,6 +287,14 @@ Partial Public Class Accueil
         FrmNAV.ShowDialog()
     End Sub
 
+    ' Searches images of the current record's poster: its title without accents, and "affiche".
+    Private Sub RechercherLimageToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RechercherLimageToolStripMenuItem.Click, RechercherLafficheSurIntrenetToolStripMenuItem.Click
+        FrmNAV.Dispose()
+        FrmNAV = New frm_Navigateur
+        FrmNAV.ADRESSE_A_LANCER = "https://www.google.com/search?tbm=isch&q=" & Uri.EscapeDataString(SupprimerAccents(TextBoxParticularite.Text) & " affiche")
+        FrmNAV.ShowDialog()
+    End Sub
+
     Public Sub Compacter_la_Base(Optional ByVal MessageGris As Boolean = False, Optional ByVal Message As Boolean = False)
         If MessageGris Then
             LAB1 = "Compactage en cours"
@@ -518,6 +526,75 @@ Partial Public Class Accueil
         Return resultat
     End Function
 
+    ''' <summary>
+    ''' Same check-then-delete rule as above, on Monnaie.Devises and the Devises table: a borrower
+    ''' still named in a record stays.
+    ''' </summary>
+    Public Function Supprimer_Emprunteur_Non_Utilise(ByVal valeur As String) As Boolean
+        Dim resultat As Boolean
+        Dim cnx As New OleDbConnection
+        Dim cmd As New OleDbCommand
+        Dim adapter As New OleDbDataAdapter
+        Try
+            cnx = New OleDbConnection(CNXSTRING)
+            cnx.Open()
+            cmd.Connection = cnx
+            cmd.CommandText = "SELECT * FROM Monnaie where Devises like ?;"
+            cmd.Parameters.AddWithValue("@valeur", If(valeur, ""))
+            Dim lecteur As OleDbDataReader = cmd.ExecuteReader()
+            If Not lecteur.HasRows Then
+                cnx.Close()
+                cnx = New OleDbConnection(CNXSTRING)
+                cnx.Open()
+                cmd.Connection = cnx
+                cmd.CommandText = "DELETE FROM Devises WHERE Devises like ?;"
+                resultat = True
+                Try
+                    adapter.UpdateCommand = cmd
+                    adapter.UpdateCommand.ExecuteNonQuery()
+                Catch ex As Exception
+                    lecteur.Close()
+                    cnx.Close()
+                    resultat = False
+                    Return resultat
+                End Try
+                lecteur.Close()
+                cnx.Close()
+            Else
+                lecteur.Close()
+                cnx.Close()
+                resultat = False
+            End If
+        Catch ex As Exception
+        End Try
+        Return resultat
+    End Function
+
+    ''' <summary>
+    ''' Adds a value typed in a list editor to its table (named like its column), trimmed, unless it
+    ''' is empty or holds one of the characters [ ] ^ that the list fields refuse (a message says
+    ''' so), or is already there. Returns True only after an insert.
+    ''' </summary>
+    Public Function AjouterValeurListe(ByVal table As String, ByVal valeur As String) As Boolean
+        valeur = Trim(valeur)
+        If valeur = "" Then
+            MsgBox("Le champ ne doit pas être vide")
+            Return False
+        End If
+        If valeur.Contains("[") Or valeur.Contains("]") Or valeur.Contains("^") Then
+            MsgBox("Le champ ne doit pas contenir les caractères [  ] ^")
+            Return False
+        End If
+        If ValeurExistante(table, valeur) Then Return False
+        Dim cnx As New OleDbConnection(CNXSTRING)
+        Dim cmd As New OleDbCommand("INSERT INTO " & table & " (" & table & ") VALUES (?)", cnx)
+        cmd.Parameters.AddWithValue("@valeur", valeur)
+        cnx.Open()
+        cmd.ExecuteNonQuery()
+        cnx.Close()
+        Return True
+    End Function
+
     Private Sub MonnaieDataGridView_CellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles MonnaieDataGridView.CellMouseDown
         ' méthode pour récupérer l'identifiant de l'enregistrement à supprimer. 
         'On place la souris sur la première ligne, puis clic droit
@@ -528,6 +605,30 @@ Partial Public Class Accueil
                 NUMCOURANT = -1
             End Try
         End If
+        ' A right click on a cell outside the selection makes its row the current one, for the
+        ' context menu; inside the selection, the selected rows stay for "Transférer".
+        If e.Button = MouseButtons.Right AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso Not MonnaieDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).Selected Then
+            MonnaieDataGridView.CurrentCell = MonnaieDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex)
+        End If
+    End Sub
+
+    Private Sub SupprimerTSMenu_Click(sender As Object, e As EventArgs) Handles SupprimerTSMenu.Click
+        SupprimerFiche()
+    End Sub
+
+    Private Sub DupliquerTSMenu_Click(sender As Object, e As EventArgs) Handles DupliquerTSMenu.Click
+        copier_fiche()
+    End Sub
+
+    Private Sub DeplacerTSMenu_Click(sender As Object, e As EventArgs) Handles DeplacerTSMenu.Click
+        RenumFiche.ShowDialog()
+    End Sub
+
+    ' From here every row holding a selected cell is moved (CopierVersAutreBiblio reads ORIGINE_MENU_CONTEXTUEL).
+    Private Sub TransfererTSMenu_Click(sender As Object, e As EventArgs) Handles TransfererTSMenu.Click
+        ORIGINE_MENU_CONTEXTUEL = True
+        CopierVersAutreBiblio.ShowDialog()
+        ORIGINE_MENU_CONTEXTUEL = False
     End Sub
 
 

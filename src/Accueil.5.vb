@@ -705,7 +705,10 @@ Partial Public Class Accueil
     ''' saves (FLAG_SUP_ADD) until MonnaieBindingSource_ListChanged, after it, puts the flag back.
     ''' </summary>
     Private Sub SuivreLaListe(sender As Object, e As EventArgs) Handles MyBase.Load
-        maj_total() 'Mono's grid raises no RowLeave while it binds, whose save counts the totals in .NET
+        Try
+            maj_total() 'Mono's grid raises no RowLeave while it binds, whose save counts the totals in .NET
+        Catch ex As Exception 'an unreadable database (Secours) leaves no count
+        End Try
         Dim cle As Object = GetType(BindingSource).GetField("ListChangedEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)?.GetValue(Nothing)
         If cle Is Nothing Then Exit Sub
         Dim abonnes = CType(GetType(System.ComponentModel.Component).GetProperty("Events", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(MonnaieBindingSource), System.ComponentModel.EventHandlerList)
@@ -736,7 +739,8 @@ Partial Public Class Accueil
 
     ''' <summary>
     ''' Validates the focused field, then writes every bound field into the current record: Mono's
-    ''' EndEdit, which follows each call, does not write them as .NET's does.
+    ''' EndEdit, which follows each call, does not write them as .NET's does. A list field whose text
+    ''' was emptied is written empty: Mono's combo box keeps an item selected then.
     ''' </summary>
     Public Shadows Function Validate() As Boolean
         Dim resultat As Boolean = MyBase.Validate()
@@ -746,6 +750,9 @@ Partial Public Class Accueil
                 ' unchecked) writes the column's null, as .NET's parse does and Mono's does not.
                 If liaison.PropertyName = "Text" AndAlso liaison.NullValue IsNot Nothing AndAlso liaison.NullValue.Equals(liaison.Control.Text) Then
                     CType(MonnaieBindingSource.Current, DataRowView)(liaison.BindingMemberInfo.BindingField) = liaison.DataSourceNullValue
+                ' A list field emptied by code keeps an item selected under Mono: its empty text writes null.
+                ElseIf liaison.PropertyName = "SelectedValue" AndAlso liaison.Control.Text = "" Then
+                    CType(MonnaieBindingSource.Current, DataRowView)(liaison.BindingMemberInfo.BindingField) = DBNull.Value
                 Else
                     liaison.WriteValue()
                 End If

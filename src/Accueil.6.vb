@@ -59,9 +59,6 @@ Partial Public Class Accueil
     End Sub
     Private Sub MonnaieDataGridView_RowLeave(sender As Object, e As DataGridViewCellEventArgs) Handles MonnaieDataGridView.RowLeave
         If Me.FLAG_SUP_ADD Then Exit Sub
-        ' Mono leaves the row while a refill empties the list (its cells then read Nothing): there
-        ' is nothing left to save.
-        If MonnaieBindingSource.Count = 0 Then Exit Sub
         SaveEnregistrement()
     End Sub
 
@@ -270,7 +267,7 @@ Partial Public Class Accueil
                                 ' One JPEG per ID goes into the temp folder sc, and a file for the
                                 ' same ID is replaced. A failed save is ignored, which leaves
                                 ' AddPicture to report the error.
-                                Tmp = strPath + "\" + IDTextBox.Text + ".jpg"
+                                Tmp = Path.Combine(strPath, IDTextBox.Text + ".jpg")
                                 Try
                                     RowPicture.Save(Tmp, Imaging.ImageFormat.Jpeg)
                                 Catch ex As Exception

@@ -588,9 +588,10 @@ Partial Public Class Accueil
             reponse = MsgBox("Voulez-vous supprimer la fiche courante ?", vbYesNo + vbCritical, "Confirmation de suppression")
             If reponse = vbYes Then
                 ' A new, uncommitted row is not removed, but the save below still runs.
+                ' The record goes through the binding source: Mono's grid drops only its row.
                 If Not MonnaieDataGridView.CurrentRow.IsNewRow Then
 
-                    MonnaieBindingSource.Remove(MonnaieDataGridView.CurrentRow.DataBoundItem) ' (Mono's Rows.Remove leaves the record in the list)
+                    MonnaieBindingSource.Remove(MonnaieDataGridView.CurrentRow.DataBoundItem)
                 End If
                 Try
                     Me.Validate()

@@ -85,6 +85,10 @@ Partial Public Class Accueil
         Help.ShowHelp(Me, "Aide-Ma-Videotheque.chm", HelpNavigator.TableOfContents)
     End Sub
 
+    Private Sub QuestionsFréquentesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles QuestionsFréquentesToolStripMenuItem.Click
+        Help.ShowHelp(Me, "Aide-Ma-Videotheque.chm", HelpNavigator.KeywordIndex, "Questions fréquentes")
+    End Sub
+
     Private Sub Button1_Click_3(sender As Object, e As EventArgs)
         MonnaieBindingSource.AddNew()
         MonnaieTableAdapter.FillByAll(MonnaieDBDataSet.Monnaie)
@@ -466,7 +470,7 @@ Cela entrainera la suppression définitive de toutes les vidéothèques et des f
                 MsgBox("La base de données a été réinitialisée avec succès, l'application va redémarrer.")
                 ' The new instance is launched from the same folder and executable name before
                 ' this one closes.
-                Process.Start(My.Application.Info.DirectoryPath & "\" & My.Application.Info.AssemblyName + ".exe")
+                Process.Start(IO.Path.Combine(My.Application.Info.DirectoryPath, My.Application.Info.AssemblyName + ".exe"))
                 ' This is set before Close so that it is already true while the form is closing.
                 RESTAURE_EXIT = True
                 Me.Close()

@@ -1,4 +1,10 @@
-'A stand-in until its issue writes the form: only the members its callers use.
 Public Class Commander
-    Inherits System.Windows.Forms.Form
+
+    Private Sub ButtonCommander_Click(sender As Object, e As EventArgs) Handles ButtonCommander.Click
+        Accueil.LancerPageWeb3("https://www.videotheque-logiciel.example/commander.html")
+    End Sub
+
+    Private Sub ButtonInformations_Click(sender As Object, e As EventArgs) Handles ButtonInformations.Click
+        Accueil.ContacterAuteur()
+    End Sub
 End Class

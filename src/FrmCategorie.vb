@@ -1,4 +1,16 @@
-'A stand-in until its issue writes the form: only the members its callers use.
+' The editor of the list Types Support (table Categorie).
 Public Class FrmCategorie
-    Inherits System.Windows.Forms.Form
+    Inherits EditeurListe
+
+    Public Sub New()
+        MyBase.New("Categorie", "Types Support", "Nouveau type de support :", 200, New MonnaieDBDataSetTableAdapters.CategorieTableAdapter())
+    End Sub
+
+    Protected Overrides Function Supprimer(valeur As String) As Boolean
+        Return Accueil.Supprimer_Editeur_Non_Utilise(valeur)
+    End Function
+
+    Protected Overrides Sub Recharger()
+        Accueil.RECHARGER_CATEGORIE = True
+    End Sub
 End Class

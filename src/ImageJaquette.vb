@@ -1,4 +1,6 @@
-'A stand-in until its issue writes the form: only the members its callers use.
 Public Class ImageJaquette
-    Inherits System.Windows.Forms.Form
+
+    Private Sub ImageJaquette_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        PictureBox1.Image = Accueil.AversPictureBox.Image
+    End Sub
 End Class

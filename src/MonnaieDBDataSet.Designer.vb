@@ -22,11 +22,22 @@ Partial Public Class MonnaieDBDataSet
 
     'Under Mono a binding converts a column's value to the control's property (a check box's
     'CheckState, a poster's Image) only through type converters: integers get one that knows enums,
-    'and a NULL gives the property's empty value.
+    'and a NULL gives the property's empty value. Back the other way, an emptied date gives NULL
+    '(Mono would store 01/01/0001).
     Shared Sub New()
         Global.System.ComponentModel.TypeDescriptor.AddAttributes(GetType(Integer), New Global.System.ComponentModel.TypeConverterAttribute(GetType(EntierConverter)))
         Global.System.ComponentModel.TypeDescriptor.AddAttributes(GetType(Global.System.DBNull), New Global.System.ComponentModel.TypeConverterAttribute(GetType(NulConverter)))
+        Global.System.ComponentModel.TypeDescriptor.AddAttributes(GetType(Date), New Global.System.ComponentModel.TypeConverterAttribute(GetType(DateConverter)))
     End Sub
+
+    Public Class DateConverter
+        Inherits Global.System.ComponentModel.DateTimeConverter
+
+        Public Overrides Function ConvertFrom(ByVal context As Global.System.ComponentModel.ITypeDescriptorContext, ByVal culture As Global.System.Globalization.CultureInfo, ByVal value As Object) As Object
+            If TypeOf value Is String AndAlso Trim(value) = "" Then Return Global.System.DBNull.Value
+            Return MyBase.ConvertFrom(context, culture, value)
+        End Function
+    End Class
 
     Public Class NulConverter
         Inherits Global.System.ComponentModel.TypeConverter

@@ -1,4 +1,16 @@
-'A stand-in until its issue writes the form: only the members its callers use.
+' The editor of the list Classifications (table Pays).
 Public Class Pays
-    Inherits System.Windows.Forms.Form
+    Inherits EditeurListe
+
+    Public Sub New()
+        MyBase.New("Pays", "Classifications", "Nouvelle classification :", 200, New MonnaieDBDataSetTableAdapters.PaysTableAdapter())
+    End Sub
+
+    Protected Overrides Function Supprimer(valeur As String) As Boolean
+        Return Accueil.Supprimer_Auteur_Non_Utilise(valeur)
+    End Function
+
+    Protected Overrides Sub Recharger()
+        Accueil.RECHARGER_PAYS = True
+    End Sub
 End Class

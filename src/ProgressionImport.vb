@@ -1,7 +1,9 @@
-'A stand-in until its issue writes the form: only the members its callers use.
 Public Class ProgressionImport
-    Inherits System.Windows.Forms.Form
-    Friend WithEvents Lb As New System.Windows.Forms.Label
-    Friend WithEvents LabelPourcent As New System.Windows.Forms.Label
-    Friend WithEvents ProgressBar1 As New System.Windows.Forms.ProgressBar
+
+    ''' <summary>Under Mono, a form's Refresh does not paint its labels: the import calls it at each row.</summary>
+    Public Overrides Sub Refresh()
+        MyBase.Refresh()
+        Lb.Refresh()
+        LabelPourcent.Refresh()
+    End Sub
 End Class

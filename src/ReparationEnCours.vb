@@ -1,4 +1,13 @@
-'A stand-in until its issue writes the form: only the members its callers use.
 Public Class ReparationEnCours
-    Inherits System.Windows.Forms.Form
+
+    Private Sub ReparationEnCours_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Label1.Text = Accueil.LAB1
+        Label2.Text = Accueil.LAB2
+    End Sub
+
+    'Les appelants ne laissent passer qu'un DoEvents avant un long travail : la fenêtre se dessine tout de suite.
+    Private Sub ReparationEnCours_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
+        Me.Refresh()
+    End Sub
+
 End Class

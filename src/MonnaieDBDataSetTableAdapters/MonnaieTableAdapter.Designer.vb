@@ -167,9 +167,9 @@ Namespace MonnaieDBDataSetTableAdapters
                 "DateAcquisition, Devises, Diametre, Epoque, Etat, Graveur, Matière, NbTirage, N"& _ 
                 "otes, Page, Particularite, Pays, Percee, Perso, Perso5, Poid, [Position], Possess"& _ 
                 "ion, Prété, PrétéLe, Qtite, Rangee, Seq, [Valeur estimée] FROM Monnaie WHERE"& _ 
-                " (IIf(Etat Is Null, '', Etat) LIKE ?) AND (Possession LIKE ? OR Possession LIKE ?) AND (IIf(Matière Is Null, '', Matière) LIKE ?) AND (IIf(Epoque Is Null, '', Epoque)"& _ 
-                " LIKE ?) AND (IIf(Année Is Null, '', Année) LIKE ?) AND (Percee LIKE ? OR Percee LIKE ?) AND (IIf(NbTirage Is Null, '', NbTirage) LIKE ?) AND (IIf(Categorie Is Null, '', Categorie) LIKE"& _ 
-                " ?) AND (IIf(Diametre Is Null, '', Diametre) LIKE ?) AND (COL_TYPE LIKE ?)"
+                " (Etat LIKE ?) AND (Possession LIKE ? OR Possession LIKE ?) AND (Matière LIKE ?) AND (Epoque"& _ 
+                " LIKE ?) AND (Année LIKE ?) AND (Percee LIKE ? OR Percee LIKE ?) AND (NbTirage LIKE ?) AND (Categorie LIKE"& _ 
+                " ?) AND (Diametre LIKE ?) AND (COL_TYPE LIKE ?)"
             Me._commandCollection(18).CommandType = Global.System.Data.CommandType.Text
             Me._commandCollection(18).Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("Etat", Global.System.Data.OleDb.OleDbType.WChar, 201, Global.System.Data.ParameterDirection.Input, CType(0,Byte), CType(0,Byte), "Etat", Global.System.Data.DataRowVersion.Current, false, Nothing))
             Me._commandCollection(18).Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("Possession", Global.System.Data.OleDb.OleDbType.[Integer], 0, Global.System.Data.ParameterDirection.Input, CType(0,Byte), CType(0,Byte), "Possession", Global.System.Data.DataRowVersion.Current, false, Nothing))

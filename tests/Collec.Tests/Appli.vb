@@ -47,11 +47,17 @@ Public NotInheritable Class Appli
             End Try
         End If
         Messages.Clear()
+        Reponses.Clear()
         Dim erreur As Exception = Nothing
         Dim t As New Thread(Sub()
                                 Dim minuterie As New System.Windows.Forms.Timer With {.Interval = 50}
                                 AddHandler minuterie.Tick, Sub() FermerDialogues(minuterie)
                                 minuterie.Start()
+                                ' Mono's WindowsFormsSynchronizationContext posts through one control, made on the first
+                                ' thread that used it: this run's thread gets its own, so async completions (WebClient) reach it.
+                                Dim relais As New Control()
+                                relais.CreateControl()
+                                GetType(WindowsFormsSynchronizationContext).GetField("invoke_control", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, relais)
                                 Try
                                     If preparer IsNot Nothing Then preparer()
                                     Dim f As Accueil = Collec.My.MyProject.Forms.Accueil
@@ -99,6 +105,7 @@ Public NotInheritable Class Appli
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Not f.Modal OrElse f.IsDisposed OrElse Not f.Visible OrElse traites.Contains(f) Then Continue For
             traites.Add(f)
+            AddHandler f.FormClosed, Sub() traites.Remove(f)
             Dim champ = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             Messages.Add(If(champ IsNot Nothing, f.Text & "|" & CStr(champ.GetValue(f)), f.GetType().Name))
             If Reponses.Count > 0 Then

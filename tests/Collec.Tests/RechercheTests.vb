@@ -9,7 +9,7 @@ Public Class RechercheTests
     Friend Shared Sub Catalogue(f As Accueil)
         For Each x In {({"Alien", "Adultes", "SF", "Culte", True, "Scott", True, "DVD", True, "1979"}),
                        ({"Brazil", "Tous publics", "Comédie", "Bon", False, "Gilliam", False, "VHS", False, "1985"}),
-                       ({"Aliens/Le retour", "Adultes", "SF", "", True, "Cameron", False, "Blu-ray", True, "1986"})}
+                       ({"Aliens/Le retour", "Adultes", "SF", "Bon", True, "Cameron", False, "Blu-ray", True, "1986"})}
             f.SaisieManuelleToolStripMenuItem.PerformClick()
             f.TextBoxParticularite.Text = x(0)
             f.PaysComboBox.Text = x(1)
@@ -21,6 +21,9 @@ Public Class RechercheTests
             f.ComboBoxCategorie.Text = x(7)
             f.CheckBoxPercee.Checked = x(8)
             f.txtBoxPosition.Text = x(9)
+            ' The multi-criteria query matches a field with LIKE: a record has each of its fields.
+            f.TextBoxEtat.Text = "USA"
+            f.txtboxNbTirages.Text = "Weaver"
             f.MonnaieBindingNavigatorSaveItem.PerformClick()
             Appli.Attendre(50)
         Next

@@ -1,0 +1,124 @@
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Windows.Forms
+Imports Collec
+
+' The makers' server, played by the stand-in stubs/serveur started for each test on a free port;
+' the program reaches it through http_proxy.
+Public Class ServeurTests
+    Implements IDisposable
+
+    Private Shared ReadOnly Stub As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../stubs/serveur"))
+    ' The folder served: a copy of the shipped one, that a test may change.
+    Private ReadOnly Fichiers As String = Path.Combine(Appli.Racine, "serveur")
+    Private ReadOnly Videotheque As String = Path.Combine(Fichiers, "www.logiciels-demo.example/lanc/videotheque")
+    ' The lines the stand-in printed.
+    Private ReadOnly Requetes As New List(Of String)
+    Private ReadOnly Serveur As Process
+
+    Public Sub New()
+        If Directory.Exists(Fichiers) Then Directory.Delete(Fichiers, True)
+        FileIO.FileSystem.CopyDirectory(Path.Combine(Stub, "fichiers"), Fichiers)
+        Dim libre As New TcpListener(IPAddress.Loopback, 0)
+        libre.Start()
+        Dim port = CType(libre.LocalEndpoint, IPEndPoint).Port
+        libre.Stop()
+        Dim info As New ProcessStartInfo("bash", $"""{Stub}/demarrer"" {port}") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        info.EnvironmentVariables("FICHIERS") = Fichiers
+        Serveur = Process.Start(info)
+        AddHandler Serveur.OutputDataReceived, Sub(s, e)
+                                                   SyncLock Requetes
+                                                       If e.Data IsNot Nothing Then Requetes.Add(e.Data)
+                                                   End SyncLock
+                                               End Sub
+        Serveur.BeginOutputReadLine()
+        If Not Jusqua(Function() Vu("sur 127.0.0.1:")) Then
+            Arreter()
+            Throw New Exception("the stand-in did not start")
+        End If
+        ' Mono reads http_proxy once, when WebRequest.DefaultWebProxy is first built: it is read again here.
+        Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & port)
+        WebRequest.DefaultWebProxy = WebRequest.GetSystemWebProxy()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Arreter()
+        Environment.SetEnvironmentVariable("http_proxy", Nothing)
+        WebRequest.DefaultWebProxy = WebRequest.GetSystemWebProxy()
+    End Sub
+
+    Private Sub Arreter()
+        If Not Serveur.HasExited Then Serveur.Kill()
+        Serveur.WaitForExit()
+    End Sub
+
+    Private Function Vu(texte As String) As Boolean
+        SyncLock Requetes
+            Return Requetes.Any(Function(l) Uri.UnescapeDataString(l).Contains(texte))
+        End SyncLock
+    End Function
+
+    Private Shared Function Jusqua(condition As Func(Of Boolean)) As Boolean
+        For i = 1 To 300
+            If condition() Then Return True
+            Appli.Attendre(100)
+        Next
+        Return False
+    End Function
+
+    <Fact>
+    Public Sub LeServeurRepondEtRecoitLesStatistiques()
+        Appli.Lancer(Sub(f)
+                         Assert.True(f.IsConnectedToInternet())
+                         f.EnvoyerPHP2("ESSAI", "un message")
+                         Assert.True(Jusqua(Function() Vu("www.editeur-logiciels.example GET /lanc/videotheque/am1.php?machaine=" & Environment.MachineName & "\" & Environment.UserName & "|4.20|ESSAI|un_message HTTP/1.1")))
+                         Arreter()
+                         Assert.False(f.IsConnectedToInternet())
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LaMemeVersionEstAJour()
+        Appli.Lancer(Sub(f)
+                         f.VérifierNouvelleVersionToolStripMenuItem.PerformClick()
+                         Assert.Contains("Pas de nouvelle version disponible|Votre logiciel est à jour.     ", Appli.Messages)
+                     End Sub)
+    End Sub
+
+    ' The first download fails (no installer yet), the second lands in %TEMP%\sc (starting it fails here).
+    <Fact>
+    Public Sub UneVersionPlusRecenteEstOfferteEtTelechargee()
+        File.WriteAllText(Path.Combine(Videotheque, "version.txt"), "4.3")
+        Dim installateur = Path.Combine(Path.GetTempPath(), "sc", "miseajour.exe")
+        If File.Exists(installateur) Then File.Delete(installateur)
+        Appli.Lancer(Sub(f)
+                         Assert.True(Jusqua(Function() f.ToolStripNewVersionDispo.Visible))
+                         Appli.Reponses.Enqueue(Appli.Repondre(DialogResult.Yes))
+                         Appli.Reponses.Enqueue(Sub(frm) frm.BeginInvoke(Sub() Telecharger(CType(frm, MiseAjour))))
+                         f.VérifierNouvelleVersionToolStripMenuItem.PerformClick()
+                         Assert.Equal({"Télécharger la dernière version|Une version plus récente du logiciel est disponible." & vbNewLine & "Voulez-vous la télécharger maintenant ?",
+                                      "MiseAjour", "Impossible de lire le fichier|Fichier inexistant ou altéré." & vbCrLf & "Essayez à nouveau."}, Appli.Messages.Skip(1))
+                         Assert.Equal("installateur", File.ReadAllText(installateur))
+                         Assert.True(f.VérifierNouvelleVersionToolStripMenuItem.Enabled)
+                     End Sub)
+    End Sub
+
+    Private Sub Telecharger(maj As MiseAjour)
+        maj.Button1.PerformClick()
+        Jusqua(Function() maj.Button1.Enabled)
+        File.WriteAllText(Path.Combine(Videotheque, "miseajour.exe"), "installateur")
+        maj.Button1.PerformClick()
+        Jusqua(Function() Vu("ECHEC_MAJ"))
+        maj.Close()
+    End Sub
+
+    <Fact>
+    Public Sub UnSiteDeLaListeDeBlocageEstSuspendu()
+        File.WriteAllText(Path.Combine(Videotheque, "connecteurs.txt"), "encyclocine")
+        Appli.Lancer(Sub(f)
+                         Assert.True(Jusqua(Function() f.TEST_BLOCAGE_CONN))
+                         f.EncyclocineToolStripMenuItem.PerformClick()
+                         Assert.Contains(Appli.Messages, Function(m) m.EndsWith("|connecteur suspendu"))
+                     End Sub)
+    End Sub
+End Class
