@@ -700,9 +700,10 @@ Partial Public Class Accueil
 
     ''' <summary>
     ''' Mono's grid leaves rows while it follows a change of the list, where .NET's raises no RowLeave
-    ''' (whose save would then run on a list being rebuilt), and it adds a saved record as a row at
-    ''' the end, so that its rows can part from the list. A handler put before the grid's holds the
-    ''' saves (FLAG_SUP_ADD) until MonnaieBindingSource_ListChanged, after it, puts the flag back.
+    ''' (whose save would then run on a list being rebuilt), and it takes a record being added, when
+    ''' it is committed, for one more row, so that its rows part from the list. A handler put before
+    ''' the grid's keeps that event from it, and holds the saves (FLAG_SUP_ADD) until
+    ''' MonnaieBindingSource_ListChanged, after it, puts the flag back.
     ''' </summary>
     Private Sub SuivreLaListe(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
@@ -712,14 +713,16 @@ Partial Public Class Accueil
         Dim cle As Object = GetType(BindingSource).GetField("ListChangedEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)?.GetValue(Nothing)
         If cle Is Nothing Then Exit Sub
         Dim abonnes = CType(GetType(System.ComponentModel.Component).GetProperty("Events", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(MonnaieBindingSource), System.ComponentModel.EventHandlerList)
-        Dim suivants As [Delegate] = abonnes(cle)
+        Dim suivants As System.ComponentModel.ListChangedEventHandler = abonnes(cle)
         abonnes.RemoveHandler(cle, suivants)
         abonnes.AddHandler(cle, New System.ComponentModel.ListChangedEventHandler(
-            Sub()
+            Sub(source As Object, changement As System.ComponentModel.ListChangedEventArgs)
+                ' The commit of a record being added comes as ItemAdded, the count unchanged: no new row.
+                If changement.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded AndAlso MonnaieDataGridView.RowCount >= MonnaieBindingSource.Count Then Exit Sub
                 DrapeauxAvantListe.Push(FLAG_SUP_ADD)
                 FLAG_SUP_ADD = True
+                suivants(source, changement)
             End Sub))
-        abonnes.AddHandler(cle, suivants)
     End Sub
 
     ''' <summary>
@@ -751,7 +754,7 @@ Partial Public Class Accueil
                 If liaison.PropertyName = "Text" AndAlso liaison.NullValue IsNot Nothing AndAlso liaison.NullValue.Equals(liaison.Control.Text) Then
                     CType(MonnaieBindingSource.Current, DataRowView)(liaison.BindingMemberInfo.BindingField) = liaison.DataSourceNullValue
                 ' A list field emptied by code keeps an item selected under Mono: its empty text writes null.
-                ElseIf liaison.PropertyName = "SelectedValue" AndAlso liaison.Control.Text = "" Then
+                ElseIf liaison.PropertyName = "SelectedValue" AndAlso liaison.Control.Text = "" AndAlso CType(liaison.Control, ComboBox).SelectedValue IsNot Nothing Then
                     CType(MonnaieBindingSource.Current, DataRowView)(liaison.BindingMemberInfo.BindingField) = DBNull.Value
                 Else
                     liaison.WriteValue()
@@ -760,6 +763,28 @@ Partial Public Class Accueil
         End If
         Return resultat
     End Function
+
+    ''' <summary>
+    ''' A list field that shows none of its items, the record's value being missing from its list, gives
+    ''' that value back when it is read: a visit changes no field, and Mono reads every field when the
+    ''' window closes.
+    ''' </summary>
+    Private Sub GarderLesValeursHorsListe(sender As Object, e As EventArgs) Handles MyBase.Load
+        For Each liste As ComboBox In {PaysComboBox, DevisesComboBox, MatièreComboBox, CouleurComboBox, ComboBoxCategorie}
+            Dim liaison As Binding = liste.DataBindings("SelectedValue")
+            AddHandler liaison.Parse, Sub(source As Object, valeur As ConvertEventArgs)
+                                          If liste.SelectedValue Is Nothing AndAlso MonnaieBindingSource.Current IsNot Nothing Then valeur.Value = CType(MonnaieBindingSource.Current, DataRowView)(liaison.BindingMemberInfo.BindingField)
+                                      End Sub
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The navigator's buttons write the fields into the record they leave before they move, as .NET's
+    ''' EndEdit does and Mono's does not (a record being added would be left without its number).
+    ''' </summary>
+    Private Sub EcrireAvantDeNaviguer(sender As Object, e As EventArgs) Handles BindingNavigatorMoveFirstItem.Click, BindingNavigatorMovePreviousItem.Click, BindingNavigatorMoveNextItem.Click, BindingNavigatorMoveLastItem.Click
+        Validate()
+    End Sub
 
     ''' <summary>
     ''' The evaluation gate before searches, poster views and exports: in evaluation mode with more
@@ -845,6 +870,7 @@ Partial Public Class Accueil
             End If
         End If
 
+        Validate() ' the fields into the record first: under Mono the sort and AddNew end its edit without them
         MonnaieDataGridView.Sort(Num, ComponentModel.ListSortDirection.Ascending)
 
         ' Same pattern at 85: from 86 records on, a licence status above 1 also needs vval or

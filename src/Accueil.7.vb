@@ -395,6 +395,7 @@ Partial Public Class Accueil
         vCheckBox(3) = Me.CheckBoxAacheter.Checked
         vCheckBox(4) = Me.CheckBoxPrété.Checked
         '-------------------------------------------
+        Validate() ' the fields into the record first: under Mono the sort and AddNew end its edit without them
         MonnaieDataGridView.Sort(Num, System.ComponentModel.ListSortDirection.Ascending)
         '-------------------------------------------
 
@@ -432,7 +433,6 @@ Partial Public Class Accueil
         Me.MatièreComboBox.Text = vChampsTexte(6)
         Me.CouleurComboBox.Text = vChampsTexte(7)
         Me.NotesTextBox.Text = vChampsTexte(8)
-        Me.QuantitéTextBox.Text = vChampsTexte(9)
         Me.txtboxNbTirages.Text = vChampsTexte(10)
         Me.TxtboxDiametre.Text = vChampsTexte(11)
         Me.txtboxPoid.Text = vChampsTexte(12)
@@ -484,6 +484,8 @@ Partial Public Class Accueil
             Me.CheckBoxPrété.CheckState = 0
             Me.CheckBoxPrété.Checked = 0
         End If
+        ' After Possession, whose ticking puts the default quantity.
+        Me.QuantitéTextBox.Text = vChampsTexte(9)
 
         ' Any failure while saving is ignored, and the confirmation below is shown either way.
         Try

@@ -548,12 +548,12 @@ Partial Public Class Accueil
         End If
         Try
 
-            ' Opens a file, folder or other shell target. An empty or unknown target throws, and
-            ' its message is shown.
+            ' Opens a file, folder or other shell target; when that throws, ShellExecute is tried, and
+            ' only when it fails too (an empty or unknown target) is the message shown.
             System.Diagnostics.Process.Start(mytest)
 
         Catch ex As Exception
-            MsgBox(ex.Message)
+            If ShellExecute(0, "open", mytest, 0, 0, 1) <= 32 Then MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -616,8 +616,8 @@ Partial Public Class Accueil
         ' keeps the edit box.
         If Trim(txtboxPoid.Text) <> "" Then
             txtboxPoid.Visible = False
+            txtLien.Visible = LIEN_VISIBLE ' first: under Mono the label's binding starts when it is shown, with the record's value
             txtLien.Text = txtboxPoid.Text
-            txtLien.Visible = LIEN_VISIBLE
             If LIEN_VISIBLE Then
                 ButtonEditer.Text = "+"
             Else
@@ -809,21 +809,19 @@ Partial Public Class Accueil
             LancerPageWeb3(TextBoxChemin.Text)
 
         Else
-            ' Start is only called after the path is confirmed as an existing file or folder.
+            ' Start is only called after the path is confirmed as an existing file or folder; when it
+            ' fails, the path goes to ShellExecute, as in LancerPageWeb3.
             Dim p = New Process
             p.StartInfo.FileName = TextBoxChemin.Text
 
-            If My.Computer.FileSystem.FileExists(TextBoxChemin.Text) Then
-
-                p.Start()
-            Else
-                If My.Computer.FileSystem.DirectoryExists(TextBoxChemin.Text) Then
-
+            If My.Computer.FileSystem.FileExists(TextBoxChemin.Text) Or My.Computer.FileSystem.DirectoryExists(TextBoxChemin.Text) Then
+                Try
                     p.Start()
-
-                Else
-                    MsgBox("Fichier ou dossier non valide")
-                End If
+                Catch ex As Exception
+                    ShellExecute(0, "open", TextBoxChemin.Text, 0, 0, 1)
+                End Try
+            Else
+                MsgBox("Fichier ou dossier non valide")
             End If
         End If
 

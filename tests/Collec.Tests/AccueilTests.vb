@@ -100,6 +100,57 @@ Public Class AccueilTests
                      End Sub)
     End Sub
 
+    ' A click on a row of the grid, as the mouse gives it.
+    Friend Shared Sub Cliquer(g As DataGridView, ligne As Integer, Optional colonne As Integer = 1)
+        Dim r = g.GetCellDisplayRectangle(colonne, ligne, False)
+        Dim e As New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)
+        For Each nom In {"OnMouseDown", "OnMouseUp"}
+            GetType(DataGridView).GetMethod(nom, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {e})
+        Next
+        Appli.Attendre(100)
+    End Sub
+
+    ' A record being added is saved when it is left: by a click on another row, by the navigator,
+    ' by another new record.
+    <Fact>
+    Public Sub UneNouvelleFicheEstEnregistreeQuandOnLaQuitte()
+        Appli.Lancer(Sub(f)
+                         Saisir(f, "Alien")
+                         f.SaisieManuelleToolStripMenuItem.PerformClick()
+                         f.TextBoxParticularite.Text = "Brazil"
+                         Cliquer(f.MonnaieDataGridView, 0)
+                         Assert.False(f.IsDisposed)
+                         Assert.Equal("Brazil", Lignes(f).Rows.Find(2)("Particularite"))
+                         Assert.Equal(2, f.MonnaieDataGridView.RowCount)
+                         Assert.Equal(0, f.MonnaieDataGridView.CurrentCell.RowIndex)
+                         Assert.Equal("Alien", f.TextBoxParticularite.Text)
+                         Assert.Equal("Brazil", f.MonnaieDataGridView.Rows(1).Cells("Titre").Value)
+                         f.SaisieManuelleToolStripMenuItem.PerformClick()
+                         f.TextBoxParticularite.Text = "Casablanca"
+                         f.BindingNavigatorMoveFirstItem.PerformClick()
+                         Appli.Attendre(100)
+                         Assert.Equal("Alien", f.TextBoxParticularite.Text)
+                         f.SaisieManuelleToolStripMenuItem.PerformClick()
+                         f.TextBoxParticularite.Text = "Dune"
+                         f.SaisieManuelleToolStripMenuItem.PerformClick()
+                         f.TextBoxParticularite.Text = "Eraserhead"
+                         f.EnregistrerToolStripMenuItem.PerformClick()
+                         Assert.Equal("Alien,Brazil,Casablanca,Dune,Eraserhead", String.Join(",", Lignes(f).Rows.Cast(Of DataRow).Select(Function(r) r("Particularite"))))
+                         Assert.Equal(5, f.MonnaieDataGridView.RowCount)
+                         Assert.Equal("5", f.ToolStripNbTotal.Text)
+                     End Sub)
+    End Sub
+
+    ' A record whose genre is missing from the list of genres keeps it when it is only shown, then left.
+    <Fact>
+    Public Sub UneVisiteNeChangeAucunChamp()
+        Appli.Lancer(Sub(f)
+                         Cliquer(f.MonnaieDataGridView, 1)
+                         f.QuitterToolStripMenuItem.PerformClick()
+                         Assert.Equal("Drame,Drame", String.Join(",", Lignes(f).Rows.Cast(Of DataRow).Select(Function(r) r("Matière"))))
+                     End Sub, Sub() Fiches(2))
+    End Sub
+
     <Fact>
     Public Sub SupprimerUneOuPlusieursFiches()
         Appli.Lancer(Sub(f)
@@ -124,6 +175,7 @@ Public Class AccueilTests
     Public Sub CopierUneFicheLaNumeroteALaSuite()
         Appli.Lancer(Sub(f)
                          Saisir(f, "Alien", "SF")
+                         f.QuantitéTextBox.Text = "2"
                          f.ToolStripButton1.PerformClick()
                          f.EnregistrerToolStripMenuItem.PerformClick()
                          f.CopierDansLaBibliothèqueCouranteToolStripMenuItem.PerformClick()
@@ -131,6 +183,7 @@ Public Class AccueilTests
                          Dim t = Lignes(f)
                          Assert.Equal(3, t.Rows.Count)
                          Assert.All(t.Rows.Cast(Of DataRow), Sub(r) Assert.Equal("SF", r("Matière")))
+                         Assert.All(t.Rows.Cast(Of DataRow), Sub(r) Assert.Equal(2, r("Qtite")))
                          Assert.Equal(3, f.SequenceTableAdapter.MaxSeq(f.NOM_COLLEC_COURANTE).Value)
                      End Sub)
     End Sub
@@ -258,31 +311,43 @@ Public Class AccueilTests
                      End Sub)
     End Sub
 
+    ' Button5 opens the video file, a click on the link the address or file it shows: Mono's
+    ' Process.Start fails, and xdg-open hands them to BROWSER, as with no desktop (README).
     <Fact>
     Public Sub LeFichierVideoEtLeLienSOuvrent()
         Dim video = Path.Combine(Appli.Racine, "film.mkv")
         Dim ouverts = Path.Combine(Appli.Racine, "ouverts.txt")
         Appli.Lancer(Sub(f)
                          File.WriteAllText(video, "")
-                         ' The browser that LancerPageWeb3 falls back on, as the README sets one.
-                         Dim bin = Path.Combine(Appli.Racine, "bin")
-                         Directory.CreateDirectory(bin)
-                         File.WriteAllText(Path.Combine(bin, "chrome"), "#!/bin/sh" & vbLf & "echo ""$@"" >> " & ouverts & vbLf)
-                         Process.Start("chmod", "+x " & Path.Combine(bin, "chrome")).WaitForExit()
-                         Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
-                         Saisir(f, "Alien")
+                         Dim navigateur = Path.Combine(Appli.Racine, "navigateur")
+                         File.WriteAllText(navigateur, "#!/bin/sh" & vbLf & "echo ""$@"" >> " & ouverts & vbLf)
+                         Process.Start("chmod", "+x " & navigateur).WaitForExit()
+                         Environment.SetEnvironmentVariable("BROWSER", navigateur)
                          Choisir(f.OpenFileDialog1, video)
                          f.Button3.PerformClick()
                          Assert.Equal(video, f.TextBoxChemin.Text)
+                         f.Button5.PerformClick()
+                         ' The link typed, then left: the label shows it at once.
+                         f.txtboxPoid.Focus()
                          f.txtboxPoid.Text = "https://www.example.org/alien"
-                         GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.txtboxPoid, {New System.ComponentModel.CancelEventArgs()})
+                         f.TextBoxEtat.Focus()
+                         Assert.Equal("https://www.example.org/alien", f.txtLien.Text)
                          f.EnregistrerToolStripMenuItem.PerformClick()
                          Assert.Equal("https://www.example.org/alien", Lignes(f).Rows(0)("Poid"))
                          Assert.Equal(video, Lignes(f).Rows(0)("Chemin"))
-                         f.GetType().GetMethod("txtLien_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f.txtLien, EventArgs.Empty})
-                         Appli.Attendre(500)
-                         Assert.Contains("https://www.example.org/alien", File.ReadAllText(ouverts))
-                     End Sub)
+                         Dim clic = Sub() f.GetType().GetMethod("txtLien_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f.txtLien, EventArgs.Empty})
+                         clic()
+                         f.txtLien.Text = video
+                         clic()
+                         f.TextBoxChemin.Text = video & ".absent"
+                         f.Button5.PerformClick()
+                         Assert.Equal("Collec|Fichier ou dossier non valide", Appli.Messages.Last())
+                         For i = 1 To 50
+                             If File.Exists(ouverts) AndAlso File.ReadAllLines(ouverts).Length >= 3 Then Exit For
+                             Appli.Attendre(100)
+                         Next
+                         Assert.Equal({video, video, "https://www.example.org/alien"}, File.ReadAllLines(ouverts).OrderBy(Function(l) l.StartsWith("http")))
+                     End Sub, Sub() Fiches(1))
     End Sub
 
     <Fact>
@@ -337,6 +402,18 @@ Public Class AccueilTests
                          Assert.Contains("Collec|La base de données a été réinitialisée avec succès, l'application va redémarrer.", Appli.Messages)
                          Assert.Equal(0, f.MonnaieTableAdapter.CountDeMonnaie().Value)
                          Assert.Equal("Mes Films", GetSetting("Ulong", "ListItem", "NCC"))
+                         ' The program started again (Mono runs Collec.exe itself) from a path that stands as written.
+                         Dim exe = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Collec.exe")
+                         Dim relance = Process.GetProcesses().Single(Function(p)
+                                                                         Try
+                                                                             Dim ligne = File.ReadAllText("/proc/" & p.Id & "/cmdline")
+                                                                             Return ligne.Contains(AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c)) AndAlso ligne.Contains("Collec.exe")
+                                                                         Catch
+                                                                             Return False
+                                                                         End Try
+                                                                     End Function)
+                         Assert.Equal(exe, File.ReadAllText("/proc/" & relance.Id & "/cmdline").Split(ChrW(0)).Last(Function(a) a <> ""))
+                         relance.Kill()
                      End Sub, Sub() Fiches(3))
     End Sub
 End Class
