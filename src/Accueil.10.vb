@@ -508,6 +508,8 @@ Partial Public Class Accueil
 
     Private Sub AversPictureBox_Paint(sender As Object, e As PaintEventArgs) Handles AversPictureBox.Paint
         definir_size_mode_image()
+        ' "Agrandir" (ImageJaquette) is offered while a poster is shown.
+        PictureBox1.Visible = AversPictureBox.Image IsNot Nothing
     End Sub
 
     Private Sub Button7_Click_2(sender As Object, e As EventArgs)

@@ -165,6 +165,12 @@ Partial Public Class Accueil
 
     End Sub
 
+    ' Mono's ShowDialog disables the open forms and leaves this one marked active, so no Activated
+    ' follows a dialog (a list editor, the unlock code): the return to Enabled stands for it.
+    Private Sub Accueil_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+        If Me.Enabled And DEMARRAGE = False Then Accueil_Activated(sender, e)
+    End Sub
+
     ''' <summary>
     ''' Empty input returns False without querying. A query error returns True, so the caller keeps
     ''' the current text. The value is used as a LIKE pattern, so % or _ in it act as wildcards.

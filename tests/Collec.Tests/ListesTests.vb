@@ -46,7 +46,7 @@ Public Class ListesTests
                          Assert.EndsWith("|Le champ ne doit pas être vide", Appli.Messages(1))
                          Assert.EndsWith("|Le champ ne doit pas contenir les caractères [  ] ^", Appli.Messages(2))
                          Assert.Contains("« Gardée » est utilisé", Appli.Messages(3))
-                         Appli.Activer(f)
+                         Appli.Attendre()
                          Assert.Equal(1, f.MonnaieBindingSource.Count)
                          Assert.Equal({"Gardée", "Nouvelle"}, liste.Items.Cast(Of DataRowView)().Select(Function(r) r(table).ToString()).OrderBy(Function(s) s))
                          Assert.Equal("Gardée", liste.Text)

@@ -64,6 +64,8 @@ Public Class PretEtAfficheTests
                                                     remplit = boite.Size = frm.ClientSize AndAlso boite.SizeMode = PictureBoxSizeMode.Zoom
                                                     frm.Close()
                                                 End Sub)
+                         Appli.Attendre()
+                         Assert.True(f.PictureBox1.Visible)
                          GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.PictureBox1, {EventArgs.Empty})
                          Assert.Equal(New Size(40, 50), vue.Size)
                          Assert.Equal(Color.Red.ToArgb(), vue.GetPixel(20, 25).ToArgb())
