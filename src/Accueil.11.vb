@@ -311,7 +311,7 @@ Partial Public Class Accueil
 
     End Sub
 
-    Private Sub RenuméroterLaFicheToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RenuméroterLaFicheToolStripMenuItem.Click
+    Private Sub RenuméroterLaFicheToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RenuméroterLaFicheToolStripMenuItem.Click, DeplacerTSMenu.Click
         RenumFiche.ShowDialog()
     End Sub
 
@@ -319,7 +319,7 @@ Partial Public Class Accueil
         Renumerotation.ShowDialog()
     End Sub
 
-    Private Sub CopierDansLaBibliothèqueCouranteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopierDansLaBibliothèqueCouranteToolStripMenuItem.Click
+    Private Sub CopierDansLaBibliothèqueCouranteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopierDansLaBibliothèqueCouranteToolStripMenuItem.Click, DupliquerTSMenu.Click
         copier_fiche()
     End Sub
 

@@ -612,18 +612,6 @@ Partial Public Class Accueil
         End If
     End Sub
 
-    Private Sub SupprimerTSMenu_Click(sender As Object, e As EventArgs) Handles SupprimerTSMenu.Click
-        SupprimerFiche()
-    End Sub
-
-    Private Sub DupliquerTSMenu_Click(sender As Object, e As EventArgs) Handles DupliquerTSMenu.Click
-        copier_fiche()
-    End Sub
-
-    Private Sub DeplacerTSMenu_Click(sender As Object, e As EventArgs) Handles DeplacerTSMenu.Click
-        RenumFiche.ShowDialog()
-    End Sub
-
     ' From here every row holding a selected cell is moved (CopierVersAutreBiblio reads ORIGINE_MENU_CONTEXTUEL).
     Private Sub TransfererTSMenu_Click(sender As Object, e As EventArgs) Handles TransfererTSMenu.Click
         ORIGINE_MENU_CONTEXTUEL = True

@@ -554,7 +554,7 @@ Partial Public Class Accueil
         SupprimerFiche()
     End Sub
 
-    Private Sub SupprimerFicheToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SupprimerFicheToolStripMenuItem.Click
+    Private Sub SupprimerFicheToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SupprimerFicheToolStripMenuItem.Click, SupprimerTSMenu.Click
         SupprimerFiche()
     End Sub
 
