@@ -10,4 +10,9 @@ Public Class ReparationEnCours
         Me.Refresh()
     End Sub
 
+    'Mono : Close ne ferme pas cette fenêtre tant qu'une autre fenêtre modale est active (Secours) ; elle est libérée directement.
+    Public Shadows Sub Close()
+        Dispose()
+    End Sub
+
 End Class

@@ -36,6 +36,16 @@ Namespace Global.Microsoft.Office.Interop.Excel
                     If _fenetre Is Nothing OrElse _fenetre.IsDisposed Then _fenetre = New FenetreClasseur(Me)
                     _fenetre.Show()
                     _fenetre.Rafraichir()
+                    ' Brought to the front at the next pass of the message loop, once the dialog
+                    ' that started the export has closed and given the focus back.
+                    Dim fenetre = _fenetre
+                    Dim minuterie As New System.Windows.Forms.Timer() With {.Interval = 1}
+                    AddHandler minuterie.Tick,
+                        Sub()
+                            minuterie.Dispose()
+                            If Not fenetre.IsDisposed Then fenetre.Activate()
+                        End Sub
+                    minuterie.Start()
                 ElseIf _fenetre IsNot Nothing AndAlso Not _fenetre.IsDisposed Then
                     _fenetre.Hide()
                 End If

@@ -86,6 +86,37 @@ Public Class SauvegardeTests
                      End Sub)
     End Sub
 
+    Private Declare Function XSetInputFocus Lib "libX11" (affichage As IntPtr, fenetre As IntPtr, retour As Integer, temps As IntPtr) As Integer
+
+    ' A desktop gives the keyboard to the dialog shown; Mono then takes it for the active form.
+    Private Shared Sub DonnerLeFocus(f As Form)
+        Dim x11 = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11")
+        XSetInputFocus(CType(x11.GetField("DisplayHandle", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), IntPtr), f.Handle, 0, IntPtr.Zero)
+    End Sub
+
+    ' Secours is modal and active: the window shown by its repair still closes before the repair's message.
+    <Fact>
+    Public Sub LaReparationDepuisSecoursFermeLaFenetreDAttente()
+        Dim attenteOuverte As Boolean = True
+        Appli.Lancer(Sub(f) Assert.False(attenteOuverte),
+                     Sub()
+                         Appli.Reponses.Enqueue(Appli.Repondre(DialogResult.OK))
+                         Appli.Reponses.Enqueue(Sub(frm)
+                                                    DonnerLeFocus(frm)
+                                                    frm.BeginInvoke(Sub() CType(frm, Secours).ButtonReparer.PerformClick())
+                                                End Sub)
+                         Appli.Reponses.Enqueue(Sub(m)
+                                                    attenteOuverte = Application.OpenForms.OfType(Of ReparationEnCours).Any()
+                                                    m.DialogResult = DialogResult.OK
+                                                    Dim s = Application.OpenForms.OfType(Of Secours).Single()
+                                                    s.BeginInvoke(Sub() s.ButtonContinuer.PerformClick())
+                                                End Sub)
+                         Directory.CreateDirectory(Path.GetDirectoryName(Appli.CheminBase))
+                         File.WriteAllText(Appli.CheminBase, "ceci n'est pas une base de données")
+                     End Sub)
+        Assert.Contains(Appli.Messages, Function(m) m.StartsWith("Réparation impossible|"))
+    End Sub
+
     <Fact>
     Public Sub LeCompactageMontreEtFermeLaFenetreDAttente()
         Appli.Lancer(Sub(f)
