@@ -62,6 +62,17 @@ Partial Public Class Accueil
         SaveEnregistrement()
     End Sub
 
+    ''' <summary>
+    ''' Mono's check-box cells tick Boolean values only: the grid's check-box columns, bound to the
+    ''' record's flags (0 or 1), draw their box here, ticked where the record holds 1.
+    ''' </summary>
+    Private Sub MonnaieDataGridView_CellPainting(sender As Object, e As DataGridViewCellPaintingEventArgs) Handles MonnaieDataGridView.CellPainting
+        If e.RowIndex < 0 OrElse Not TypeOf e.Value Is Integer OrElse Not TypeOf MonnaieDataGridView.Columns(e.ColumnIndex) Is DataGridViewCheckBoxColumn Then Exit Sub
+        e.Paint(e.ClipBounds, e.PaintParts And Not DataGridViewPaintParts.ContentForeground)
+        CheckBoxRenderer.DrawCheckBox(e.Graphics, New Point(e.CellBounds.X + (e.CellBounds.Width - 13) \ 2, e.CellBounds.Y + (e.CellBounds.Height - 13) \ 2), If(e.Value <> 0, VisualStyles.CheckBoxState.CheckedNormal, VisualStyles.CheckBoxState.UncheckedNormal))
+        e.Handled = True
+    End Sub
+
     Private Sub MonnaieDataGridView_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles MonnaieDataGridView.CellClick
         If Not ToolStripNewVersionDispo.Visible Then Exit Sub
         If VCOMP Then Exit Sub
@@ -398,7 +409,17 @@ Partial Public Class Accueil
     End Sub
 
 
-    Private Sub MonnaieBindingSource_CurrentChanged(sender As Object, e As EventArgs) Handles MonnaieBindingSource.CurrentChanged
+    ''' <summary>
+    ''' With no current record (a list left empty), the fields show none, as .NET's binding leaves them
+    ''' and Mono's does not: Mono's gives no new current record when a search empties the list.
+    ''' </summary>
+    Private Sub MonnaieBindingSource_CurrentChanged(sender As Object, e As EventArgs) Handles MonnaieBindingSource.CurrentChanged, MonnaieBindingSource.ListChanged
+        If MonnaieBindingSource.Count > 0 Then Exit Sub
+        For Each liaison As Binding In MonnaieBindingSource.CurrencyManager.Bindings
+            ' A list shows its text (Mono's refuses an empty SelectedValue).
+            Dim propriete = System.ComponentModel.TypeDescriptor.GetProperties(liaison.Control)(If(liaison.PropertyName = "SelectedValue", "Text", liaison.PropertyName))
+            propriete.SetValue(liaison.Control, If(propriete.PropertyType.IsValueType, Activator.CreateInstance(propriete.PropertyType), Nothing))
+        Next
     End Sub
 
     Private Sub MonnaieDataGridView_RowsRemoved(sender As Object, e As DataGridViewRowsRemovedEventArgs) Handles MonnaieDataGridView.RowsRemoved

@@ -40,8 +40,11 @@ Public Class DataGridViewPrinter
         Dim reglages As PageSettings = Document.DefaultPageSettings
         Dim m As Margins = reglages.Margins
         Dim taille As PaperSize = reglages.PaperSize
-        Dim largeurPage As Integer = If(reglages.Landscape, taille.Height, taille.Width)
-        Dim hauteurPage As Integer = If(reglages.Landscape, taille.Width, taille.Height)
+        ' The page drawn on: the bounds of its graphics where they are known (Mono's preview page stays
+        ' portrait whatever the orientation), else the paper turned as the settings say.
+        Dim visible As RectangleF = g.VisibleClipBounds
+        Dim largeurPage As Integer = If(visible.Width > 0, visible.Width, If(reglages.Landscape, taille.Height, taille.Width))
+        Dim hauteurPage As Integer = If(visible.Height > 0, visible.Height, If(reglages.Landscape, taille.Width, taille.Height))
         Dim cadre As New Rectangle(m.Left, m.Top, largeurPage - m.Left - m.Right, hauteurPage - m.Top - m.Bottom)
         Dim colonnes = Grille.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).ToList()
         Dim entetes = colonnes.Select(Function(c) CObj(c.HeaderText)).ToList()

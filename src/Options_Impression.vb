@@ -7,6 +7,10 @@ Public Class Options_Impression
     End Sub
 
     Private Sub ButtonOK_Click(sender As Object, e As EventArgs) Handles ButtonOK.Click
+        ' Mono's NumericUpDown can miss a number typed over its value after it has taken one: the size is
+        ' the number the box shows.
+        Dim taille As Decimal
+        If Decimal.TryParse(NumericUpDownPolice.Text, taille) Then NumericUpDownPolice.Value = Math.Min(Math.Max(taille, NumericUpDownPolice.Minimum), NumericUpDownPolice.Maximum)
         Accueil.TAILLE_POLICE = NumericUpDownPolice.Value
         If Trim(TextBoxTitre.Text) = "" Then
             Try

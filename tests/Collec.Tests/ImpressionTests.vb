@@ -126,4 +126,39 @@ Public Class ImpressionTests
                          Assert.Equal(f.NOM_COLLEC_COURANTE, f.MyPrintDocument.DocumentName)
                      End Sub, Sub() SaveSetting("Ulong", "ListItem", "TIT", "Ancien titre"))
     End Sub
+    ' Mono's preview draws on a portrait page whatever the orientation: the landscape table keeps
+    ' out of its right margin there. Each font size is typed over the box's value, the second after
+    ' the box has taken the first.
+    <Fact>
+    Public Sub UnApercuEnPaysageTientDansSaPageALaTailleTapee()
+        Appli.Lancer(Sub(f)
+                         For Each titre In {"Alien", "Brazil", "Heat"}
+                             AccueilTests.Saisir(f, titre)
+                         Next
+                         Dim page As Drawing.Bitmap = Nothing
+                         For Each taille In {"12", "7"}
+                             Dim tapee = taille
+                             Appli.Reponses.Enqueue(Sub(frm) frm.BeginInvoke(Sub()
+                                                                                 Dim o = CType(frm, Options_Impression)
+                                                                                 o.RadioButtonPaysage.Checked = True
+                                                                                 o.NumericUpDownPolice.Controls.OfType(Of TextBox)().Single().Text = tapee
+                                                                                 o.ButtonOK.PerformClick()
+                                                                             End Sub))
+                             Appli.Reponses.Enqueue(Sub(frm) frm.BeginInvoke(Sub()
+                                                                                 Dim apercu As New Drawing.Printing.PreviewPrintController()
+                                                                                 CType(frm, PrintPreviewDialog).Document.PrintController = apercu
+                                                                                 CType(frm, PrintPreviewDialog).Document.Print()
+                                                                                 page = CType(apercu.GetPreviewPageInfo()(0).Image, Drawing.Bitmap)
+                                                                                 frm.Close()
+                                                                             End Sub))
+                             f.AperçuAvantImpressionToolStripMenuItem.PerformClick()
+                             Assert.Equal(CSng(tapee), f.TAILLE_POLICE)
+                         Next
+                         For x = page.Width - 39 To page.Width - 1
+                             For y = 0 To page.Height - 1
+                                 Assert.Equal(255, CInt(page.GetPixel(x, y).R))
+                             Next
+                         Next
+                     End Sub)
+    End Sub
 End Class

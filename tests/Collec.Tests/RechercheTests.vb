@@ -104,4 +104,18 @@ Public Class RechercheTests
                          Assert.False(f.FrmRecap.Visible)
                      End Sub)
     End Sub
+    ' A search that finds nothing leaves no current record: the fields show none.
+    <Fact>
+    Public Sub UneRechercheSansResultatVideLesChamps()
+        Appli.Lancer(Sub(f)
+                         Catalogue(f)
+                         Simple(f, "Titre", "zzz")
+                         Assert.Equal("", Titres(f))
+                         Assert.Equal("", f.TextBoxParticularite.Text)
+                         Assert.Equal("", f.TxtboxDiametre.Text)
+                         Assert.Equal("", f.MatièreComboBox.Text)
+                         Assert.False(f.CheckBoxPercee.Checked)
+                         Assert.Null(f.AversPictureBox.Image)
+                     End Sub)
+    End Sub
 End Class
