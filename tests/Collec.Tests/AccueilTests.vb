@@ -420,23 +420,17 @@ Public Class AccueilTests
     <Fact>
     Public Sub LaColonneVuCocheLesFilmsVus()
         Appli.Lancer(Sub(f)
-                         For Each vu In {True, False}
-                             f.SaisieManuelleToolStripMenuItem.PerformClick()
-                             f.TextBoxParticularite.Text = If(vu, "Vu", "Pas vu")
-                             f.CheckBoxPercee.Checked = vu
-                             f.MonnaieBindingNavigatorSaveItem.PerformClick()
-                             Appli.Attendre(50)
-                         Next
+                         RechercheTests.Catalogue(f)
                          Dim g = f.MonnaieDataGridView
                          g.ClearSelection()
                          Dim image As New Drawing.Bitmap(g.Width, g.Height)
                          g.DrawToBitmap(image, New Drawing.Rectangle(0, 0, g.Width, g.Height))
                          ' The dark pixels of the Vu cell: its tick.
-                         Dim traits = From r As DataGridViewRow In g.Rows Where Not r.IsNewRow
-                                      Let c = g.GetCellDisplayRectangle(g.Columns("Lu").Index, r.Index, False)
-                                      Order By CStr(r.Cells("Titre").Value) Descending
-                                      Select (From x In Enumerable.Range(c.Left + 2, c.Width - 4) From y In Enumerable.Range(c.Top + 2, c.Height - 4) Where image.GetPixel(x, y).GetBrightness() < 0.3).Count()
-                         Assert.True(traits(0) > traits(1), String.Join(" ", traits))
+                         Dim traits = (From r As DataGridViewRow In g.Rows Where Not r.IsNewRow
+                                       Let c = g.GetCellDisplayRectangle(g.Columns("Lu").Index, r.Index, False)
+                                       Select Titre = CStr(r.Cells("Titre").Value), Noirs = (From x In Enumerable.Range(c.Left + 2, c.Width - 4) From y In Enumerable.Range(c.Top + 2, c.Height - 4) Where image.GetPixel(x, y).GetBrightness() < 0.3).Count()).ToDictionary(Function(t) t.Titre, Function(t) t.Noirs)
+                         ' Alien is seen, Brazil is not.
+                         Assert.True(traits("Alien") > traits("Brazil"), String.Join(" ", traits))
                      End Sub)
     End Sub
 End Class
