@@ -251,15 +251,20 @@ Public Class AccueilTests
     ' A click on a column header, Ctrl held (through the X server, as a user's key) or not.
     Private Shared Sub ClicEntete(f As Accueil, nom As String, ctrl As Boolean)
         If ctrl Then
-            Dim p = f.PointToScreen(New Drawing.Point(f.Width \ 2, f.Height \ 2))
-            Process.Start("xdotool", $"mousemove {p.X} {p.Y} keydown Control_L").WaitForExit()
-            Appli.Attendre(200)
+            Process.Start("xdotool", $"keydown --window {f.Handle} Control_L").WaitForExit()
+            For i = 1 To 50
+                Appli.Attendre(100)
+                If Control.ModifierKeys = Keys.Control Then Exit For
+            Next
         End If
         Dim e As New DataGridViewCellMouseEventArgs(f.MonnaieDataGridView.Columns(nom).Index, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
         f.GetType().GetMethod("MonnaieDataGridView_ColumnHeaderMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f.MonnaieDataGridView, e})
         If ctrl Then
-            Process.Start("xdotool", "keyup Control_L").WaitForExit()
-            Appli.Attendre(200)
+            Process.Start("xdotool", $"keyup --window {f.Handle} Control_L").WaitForExit()
+            For i = 1 To 50
+                Appli.Attendre(100)
+                If Control.ModifierKeys <> Keys.Control Then Exit For
+            Next
         End If
     End Sub
 
