@@ -250,22 +250,19 @@ Public Class AccueilTests
 
     ' A click on a column header, Ctrl held (through the X server, as a user's key) or not.
     Private Shared Sub ClicEntete(f As Accueil, nom As String, ctrl As Boolean)
-        If ctrl Then
-            Process.Start("xdotool", $"keydown --window {f.Handle} Control_L").WaitForExit()
-            For i = 1 To 50
-                Appli.Attendre(100)
-                If Control.ModifierKeys = Keys.Control Then Exit For
-            Next
-        End If
+        If ctrl Then Touche(f, True)
         Dim e As New DataGridViewCellMouseEventArgs(f.MonnaieDataGridView.Columns(nom).Index, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
         f.GetType().GetMethod("MonnaieDataGridView_ColumnHeaderMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f.MonnaieDataGridView, e})
-        If ctrl Then
-            Process.Start("xdotool", $"keyup --window {f.Handle} Control_L").WaitForExit()
-            For i = 1 To 50
-                Appli.Attendre(100)
-                If Control.ModifierKeys <> Keys.Control Then Exit For
-            Next
-        End If
+        If ctrl Then Touche(f, False)
+    End Sub
+
+    ' Presses or releases Ctrl on the main window, then waits until the program sees it.
+    Private Shared Sub Touche(f As Accueil, enfoncee As Boolean)
+        Process.Start("xdotool", $"{If(enfoncee, "keydown", "keyup")} --window {f.Handle} Control_L").WaitForExit()
+        For i = 1 To 50
+            Appli.Attendre(100)
+            If (Control.ModifierKeys = Keys.Control) = enfoncee Then Exit For
+        Next
     End Sub
 
     <Fact>
