@@ -335,6 +335,8 @@ Partial Public Class Accueil
 
         Dim lastversionstr As String
         lastversionstr = LireDerniereVersion()
+        ' As Nouvelle_version_dispo does: MiseAjour shows the version read here.
+        If lastversionstr <> "" Then NEW_VERSION = lastversionstr
 
         Dim lastv As Single = 0.0
         Dim versionx As Single = 0.0

@@ -612,6 +612,24 @@ Partial Public Class Accueil
         End If
     End Sub
 
+    ' On a right click Mono's grid selects the clicked cell alone (and leaving the current row saves it): the
+    ' selection is kept as the right button goes down, and given back when the menu opens.
+    Private ReadOnly CellulesClicDroit As New List(Of DataGridViewCell)
+
+    Private Sub MonnaieDataGridView_MouseDown(sender As Object, e As MouseEventArgs) Handles MonnaieDataGridView.MouseDown
+        CellulesClicDroit.Clear()
+        Dim cible = MonnaieDataGridView.HitTest(e.X, e.Y)
+        If e.Button = MouseButtons.Right AndAlso cible.RowIndex >= 0 AndAlso cible.ColumnIndex >= 0 AndAlso MonnaieDataGridView.Rows(cible.RowIndex).Cells(cible.ColumnIndex).Selected Then
+            CellulesClicDroit.AddRange(MonnaieDataGridView.SelectedCells.Cast(Of DataGridViewCell)())
+        End If
+    End Sub
+
+    Private Sub ContextMenuStrip2_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip2.Opening
+        For Each cellule In CellulesClicDroit
+            cellule.Selected = True
+        Next
+    End Sub
+
     ' From here every row holding a selected cell is moved (CopierVersAutreBiblio reads ORIGINE_MENU_CONTEXTUEL).
     Private Sub TransfererTSMenu_Click(sender As Object, e As EventArgs) Handles TransfererTSMenu.Click
         ORIGINE_MENU_CONTEXTUEL = True

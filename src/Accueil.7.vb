@@ -591,7 +591,10 @@ Partial Public Class Accueil
             If reponse = vbYes Then
                 ' A new, uncommitted row is not removed, but the save below still runs.
                 ' The record goes through the binding source: Mono's grid drops only its row.
-                If Not MonnaieDataGridView.CurrentRow.IsNewRow Then
+                ' Mono's grid has no current row until a row is clicked: the binding source's record goes.
+                If MonnaieDataGridView.CurrentRow Is Nothing Then
+                    MonnaieBindingSource.RemoveCurrent()
+                ElseIf Not MonnaieDataGridView.CurrentRow.IsNewRow Then
 
                     MonnaieBindingSource.Remove(MonnaieDataGridView.CurrentRow.DataBoundItem)
                 End If
@@ -612,8 +615,9 @@ Partial Public Class Accueil
         Else
             reponse = MsgBox("Confimez-vous la suppression des " + nbSelect.ToString + " fiches sélectionnées ?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "SUPPRESSIONS DE PLUSIEURS FICHES")
             If reponse = vbYes Then
-                For Each LigneSelectionnee As DataGridViewRow In MonnaieDataGridView.SelectedRows
-                    MonnaieBindingSource.Remove(LigneSelectionnee.DataBoundItem)
+                ' The records are read first: under Mono a row's record is read by its place in the list, which changes as each one goes.
+                For Each LigneSelectionnee As Object In MonnaieDataGridView.SelectedRows.Cast(Of DataGridViewRow)().Select(Function(l) l.DataBoundItem).ToList()
+                    MonnaieBindingSource.Remove(LigneSelectionnee)
                 Next LigneSelectionnee
                 Try
                     Me.Validate()

@@ -18,7 +18,8 @@ Public Class Sauvegarde
         Demarrer(Path.Combine(My.Application.Info.DirectoryPath, My.Application.Info.AssemblyName & ".exe"))
         Accueil.RESTAURE_EXIT = True
         'Depuis Secours, au démarrage, la fenêtre principale n'est pas encore ouverte : ce programme s'arrête là.
-        If Not Accueil.Visible Then End
+        'Mono : la fenêtre construite mais jamais affichée est libérée avant, sinon son nettoyage fait échouer l'ancien programme.
+        If Not Accueil.Visible Then Accueil.Dispose() : End
         'Mono : Accueil fermé pendant la boucle d'une fenêtre modale laisserait le programme ouvert ; il se ferme après elle.
         Accueil.BeginInvoke(New MethodInvoker(AddressOf Accueil.Close))
     End Sub

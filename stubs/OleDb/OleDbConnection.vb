@@ -146,4 +146,16 @@ Namespace Global.System.Data.OleDb
 
     End Class
 
+    ' Jet compares text in the language's order, case ignored; SQLite's own NOCASE knows only English
+    ' letters. The text columns are declared COLLATE NOCASE: this collation takes that name on every
+    ' connection (Mono.Data.Sqlite finds the class by its attribute and binds it when a connection opens).
+    <SqliteFunction(Name:="NOCASE", FuncType:=FunctionType.Collation)>
+    Friend NotInheritable Class JetNoCase
+        Inherits SqliteFunction
+
+        Public Overrides Function Compare(param1 As String, param2 As String) As Integer
+            Return String.Compare(param1, param2, Globalization.CultureInfo.CurrentCulture, Globalization.CompareOptions.IgnoreCase)
+        End Function
+    End Class
+
 End Namespace

@@ -154,6 +154,11 @@ Public Class AccueilTests
     <Fact>
     Public Sub SupprimerUneOuPlusieursFiches()
         Appli.Lancer(Sub(f)
+                         ' The first record of an empty collection, deleted before any row is clicked.
+                         Saisir(f, "A")
+                         Appli.Reponses.Enqueue(Appli.Repondre(DialogResult.Yes))
+                         f.SupprimerFicheToolStripMenuItem.PerformClick()
+                         Assert.Equal(0, Lignes(f).Rows.Count)
                          For Each titre In {"A", "B", "C", "D"}
                              Saisir(f, titre)
                          Next
@@ -163,10 +168,10 @@ Public Class AccueilTests
                          Assert.Equal("B,C,D", String.Join(",", Lignes(f).Rows.Cast(Of DataRow).Select(Function(r) r("Particularite"))))
                          f.MonnaieDataGridView.ClearSelection()
                          f.MonnaieDataGridView.Rows(0).Selected = True
-                         f.MonnaieDataGridView.Rows(2).Selected = True
+                         f.MonnaieDataGridView.Rows(1).Selected = True
                          Appli.Reponses.Enqueue(Appli.Repondre(DialogResult.Yes))
                          f.SupprimerFicheToolStripMenuItem.PerformClick()
-                         Assert.Equal("C", String.Join(",", Lignes(f).Rows.Cast(Of DataRow).Select(Function(r) r("Particularite"))))
+                         Assert.Equal("D", String.Join(",", Lignes(f).Rows.Cast(Of DataRow).Select(Function(r) r("Particularite"))))
                          Assert.Equal("1", f.ToolStripNbTotal.Text)
                      End Sub)
     End Sub

@@ -113,9 +113,16 @@ Public Class CollectionsTests
                          Assert.Equal("5 Casablanca", Titres(f, "Séries"))
                          Assert.Equal(2, f.SequenceTableAdapter.MaxSeq("films demo").Value)
                          Assert.Equal(2, f.MonnaieDataGridView.RowCount)
-                         f.MonnaieDataGridView.SelectAll()
+                         ' Two selected rows, then a right click on one of them, as the mouse gives it to the grid.
+                         Dim g = f.MonnaieDataGridView
+                         g.Rows(0).Cells(1).Selected = True
+                         g.Rows(1).Cells(1).Selected = True
+                         Dim cellule = g.GetCellDisplayRectangle(1, 1, False)
+                         GetType(DataGridView).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {New MouseEventArgs(MouseButtons.Right, 1, cellule.X + 5, cellule.Y + 5, 0)})
+                         f.ContextMenuStrip2.Show(g, cellule.Location)
                          Valider(Of CopierVersAutreBiblio)(Sub(d) d.ListBox1.SelectedItem = "Séries")
                          f.TransfererTSMenu.PerformClick()
+                         f.ContextMenuStrip2.Close()
                          Assert.Equal("", Titres(f))
                          Assert.Equal("5 Casablanca,6 Alien,7 Brazil", Titres(f, "Séries"))
                          Assert.Equal(7, f.SequenceTableAdapter.MaxSeq("Séries").Value)
@@ -146,19 +153,20 @@ Public Class CollectionsTests
     <Fact>
     Public Sub ToutRenumeroterClasseParTitre()
         Appli.Lancer(Sub(f)
-                         For Each titre In {"Zorro", "Alien", "Metropolis"}
+                         For Each titre In {"Zorro", "alien", "Metropolis", "Éléphant man"}
                              AccueilTests.Saisir(f, titre)
                          Next
                          Valider(Of Renumerotation)()
                          f.ToutRenuméroterToolStripMenuItem.PerformClick()
-                         Assert.Equal("1 Alien,2 Metropolis,3 Zorro", Titres(f))
+                         ' Jet's order: case ignored, accented letters among the others.
+                         Assert.Equal("1 alien,2 Éléphant man,3 Metropolis,4 Zorro", Titres(f))
                          ' The Num1 flags are reset: a second renumbering moves the records again.
                          AccueilTests.Saisir(f, "Brazil")
                          Valider(Of Renumerotation)()
                          f.ToutRenuméroterToolStripMenuItem.PerformClick()
-                         Assert.Equal("1 Alien,2 Brazil,3 Metropolis,4 Zorro", Titres(f))
-                         Assert.Equal(4, f.SequenceTableAdapter.MaxSeq("films demo").Value)
-                         Assert.Equal(4, f.MonnaieDataGridView.RowCount)
+                         Assert.Equal("1 alien,2 Brazil,3 Éléphant man,4 Metropolis,5 Zorro", Titres(f))
+                         Assert.Equal(5, f.SequenceTableAdapter.MaxSeq("films demo").Value)
+                         Assert.Equal(5, f.MonnaieDataGridView.RowCount)
                      End Sub)
     End Sub
 

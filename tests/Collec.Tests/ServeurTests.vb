@@ -93,17 +93,23 @@ Public Class ServeurTests
         If File.Exists(installateur) Then File.Delete(installateur)
         Appli.Lancer(Sub(f)
                          Assert.True(Jusqua(Function() f.ToolStripNewVersionDispo.Visible))
+                         ' A version published since the start: the update window shows the one the menu read.
+                         File.WriteAllText(Path.Combine(Videotheque, "version.txt"), "4.4")
                          Appli.Reponses.Enqueue(Appli.Repondre(DialogResult.Yes))
                          Appli.Reponses.Enqueue(Sub(frm) frm.BeginInvoke(Sub() Telecharger(CType(frm, MiseAjour))))
                          f.VérifierNouvelleVersionToolStripMenuItem.PerformClick()
                          Assert.Equal({"Télécharger la dernière version|Une version plus récente du logiciel est disponible." & vbNewLine & "Voulez-vous la télécharger maintenant ?",
                                       "MiseAjour", "Impossible de lire le fichier|Fichier inexistant ou altéré." & vbCrLf & "Essayez à nouveau."}, Appli.Messages.Skip(1))
+                         Assert.Equal("Nouvelle version disponible : 4.4", VersionAffichee)
                          Assert.Equal("installateur", File.ReadAllText(installateur))
                          Assert.True(f.VérifierNouvelleVersionToolStripMenuItem.Enabled)
                      End Sub)
     End Sub
 
+    Private VersionAffichee As String
+
     Private Sub Telecharger(maj As MiseAjour)
+        VersionAffichee = maj.LabelVersion.Text
         maj.Button1.PerformClick()
         Jusqua(Function() maj.Button1.Enabled)
         File.WriteAllText(Path.Combine(Videotheque, "miseajour.exe"), "installateur")
