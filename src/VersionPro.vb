@@ -129,8 +129,9 @@ Public Class VersionPro
     End Sub
 
 
-    Private Sub Downloaded()
-        If IO.File.Exists(tempPath & NOM_FICHIER_EXE) Then
+    'Sous Mono, un téléchargement échoué laisse un fichier vide : son erreur compte comme un fichier absent.
+    Private Sub Downloaded(sender As Object, e As AsyncCompletedEventArgs)
+        If e.Error Is Nothing AndAlso IO.File.Exists(tempPath & NOM_FICHIER_EXE) Then
             Try
                 Accueil.EnvoyerPHP2("VPRO", Accueil.VERSION_COURANTE)
                 Process.Start(tempPath & NOM_FICHIER_EXE)

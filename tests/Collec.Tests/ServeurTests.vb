@@ -118,6 +118,21 @@ Public Class ServeurTests
         maj.Close()
     End Sub
 
+    ' Aide > Essayer l'édition Pro, Essayer: no installer on the server (404), the window says so.
+    <Fact>
+    Public Sub UnEchecDuTelechargementDeLaVersionProEstSignale()
+        Appli.Lancer(Sub(f)
+                         Appli.Reponses.Enqueue(Sub(frm) frm.BeginInvoke(Sub()
+                                                                             Dim pro = CType(frm, VersionPro)
+                                                                             pro.Button2.PerformClick()
+                                                                             Jusqua(Function() pro.Button2.Enabled)
+                                                                             pro.Close()
+                                                                         End Sub))
+                         f.MaVidéothèqueProToolStripMenuItem.PerformClick()
+                         Assert.Equal({"VersionPro", "Impossible de lire le fichier|Fichier inexistant ou altéré." & vbCrLf & "Essayez à nouveau."}, Appli.Messages.Skip(1))
+                     End Sub, Sub() SaveSetting("MlongP", "ListItem", "NCC", ""))
+    End Sub
+
     <Fact>
     Public Sub UnSiteDeLaListeDeBlocageEstSuspendu()
         File.WriteAllText(Path.Combine(Videotheque, "connecteurs.txt"), "encyclocine")
