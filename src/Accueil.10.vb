@@ -453,6 +453,7 @@ Partial Public Class Accueil
                 Dim StringFormat1 As New System.Drawing.StringFormat()
                 StringFormat1.Alignment = StringAlignment.Near
                 e.Graphics.DrawString(Text1, Font1, Brush1, Rectangle1, StringFormat1)
+                Font1.Dispose() : Brush1.Dispose() : mypen1.Dispose()
             End If
 
 
@@ -492,8 +493,10 @@ Partial Public Class Accueil
                 Dim StringFormat1 As New System.Drawing.StringFormat()
                 StringFormat1.Alignment = StringAlignment.Near
                 e.Graphics.DrawString(Text1, Font1, Brush1, Rectangle1, StringFormat1)
+                Font1.Dispose() : Brush1.Dispose() : mypen1.Dispose()
 
             End If
+            polBig.Dispose() : pol.Dispose() : fullFooterFont.Dispose() : fullFooterBrush.Dispose() : mypen.Dispose() : pes.Dispose()
 
         Catch ex As Exception
             ' Any drawing error ends the page with a message. What was drawn before it stays on

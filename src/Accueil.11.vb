@@ -305,7 +305,7 @@ Partial Public Class Accueil
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Information, "Erreur")
         End Try
 
 

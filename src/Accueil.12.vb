@@ -177,6 +177,8 @@ Partial Public Class Accueil
         End Try
         ' When both Excel and OpenOffice are available, Excel wins because it is tested first.
         If excel_ok Then
+            ' The Excel started only as a probe is closed again.
+            xlApp.Quit()
             TABLEUR_IMP = "Excel"
             Options_Excel.ShowDialog()
         Else
@@ -355,11 +357,14 @@ Partial Public Class Accueil
         Try
             Dim trd As System.Threading.Thread
 
+            FilDeLaFenetre = SynchronizationContext.Current
             trd = New System.Threading.Thread(AddressOf Nouvelle_version_dispo)
             trd.Start()
         Catch ex As Exception
         End Try
     End Sub
+    ' The form's thread, where Nouvelle_version_dispo has the status labels shown.
+    Private FilDeLaFenetre As SynchronizationContext
     ''' <summary>
     ''' This runs on the thread started by Verif_VersionDisponible_asynchroneNEW, not on the form's
     ''' thread.
@@ -402,8 +407,10 @@ Partial Public Class Accueil
         versionx = ConvertNumerique(VERSION_COURANTE)
 
         If lastversion > versionx Then
-            ToolStripNewVersionDispo.Visible = True
-            ToolStripStatusLabel1.Visible = True
+            FilDeLaFenetre.Post(Sub()
+                                    ToolStripNewVersionDispo.Visible = True
+                                    ToolStripStatusLabel1.Visible = True
+                                End Sub, Nothing)
         End If
     End Sub
 

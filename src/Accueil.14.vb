@@ -78,6 +78,7 @@ Partial Public Class Accueil
             End Try
 
             ImporterFeuille(laFeuille)
+            oWorkbook.close(True)
         End If
     End Sub
 
@@ -157,6 +158,8 @@ Partial Public Class Accueil
             Dim r As Integer
             While w <= 2   'Maximum 2 feuillets
                 q = 0
+                ' Headings found in a title line do not stay for the row examined after it.
+                colTitre = 0 : colPublic = 0 : colSupport = 0 : colGenre = 0 : colPays = 0 : colResume = 0 : colActeurs = 0 : colParticularite = 0 : colAppreciation = 0 : colRealisateur = 0 : colOriginal = 0 : colDateAcquisition = 0 : colPrix = 0 : colAnnee = 0 : colLien = 0 : colDuree = 0 : colScenariste = 0 : colRecompense = 0 : colVu = 0 : colPossession = 0 : colEan = 0 : colExemplaires = 0 : colAVoir = 0 : colNotesPerso = 0 : colImage = 0
                 While True
                     col = LCase(Trim(laFeuille.getcellbyposition(q, w - 1).String))
                     ' Blank heading cells are skipped, so headings may have gaps. The scan of the
@@ -489,8 +492,7 @@ Partial Public Class Accueil
                             Com.Parameters.Clear()
                             Com.Parameters.AddWithValue("@Pays", vPublic)
                             ' Parameters are positional ("?"), so the name given is not used.
-                            ' Under LIKE, wildcard characters in the value act as patterns.
-                            Com.CommandText = "SELECT * FROM Pays where Pays like ?;"
+                            Com.CommandText = "SELECT * FROM Pays where Pays = ?;"
                             RD = Com.ExecuteReader
                             If RD.HasRows = False Then
                                 ' The flag is set before the insert is attempted, so the list is
@@ -510,7 +512,7 @@ Partial Public Class Accueil
                         If Not vSupport = "" Then
                             Com.Parameters.Clear()
                             Com.Parameters.AddWithValue("@Categorie", vSupport)
-                            Com.CommandText = "SELECT * FROM Categorie where Categorie like ?;"
+                            Com.CommandText = "SELECT * FROM Categorie where Categorie = ?;"
                             RD = Com.ExecuteReader
                             If RD.HasRows = False Then
                                 shsup = True
@@ -527,7 +529,7 @@ Partial Public Class Accueil
                         If Not vGenre = "" Then
                             Com.Parameters.Clear()
                             Com.Parameters.AddWithValue("@Matiere", vGenre)
-                            Com.CommandText = "SELECT * FROM Matière where Matière like ?;"
+                            Com.CommandText = "SELECT * FROM Matière where Matière = ?;"
                             RD = Com.ExecuteReader
                             If RD.HasRows = False Then
                                 shgen = True
@@ -544,7 +546,7 @@ Partial Public Class Accueil
                         If Not vAppreciation = "" Then
                             Com.Parameters.Clear()
                             Com.Parameters.AddWithValue("@Couleur", vAppreciation)
-                            Com.CommandText = "SELECT * FROM Couleur where Couleur like ?;"
+                            Com.CommandText = "SELECT * FROM Couleur where Couleur = ?;"
                             RD = Com.ExecuteReader
                             If RD.HasRows = False Then
                                 shapp = True
@@ -642,11 +644,10 @@ Partial Public Class Accueil
 
             MonnaieTableAdapter.Dispose()
 
-            ' The message appears only when at least one row succeeded. The count it shows (l - 2)
-            ' includes rows whose insert failed.
+            ' The message appears only when at least one row succeeded, and counts those rows.
             If l - 2 - nbErreurs > 0 Then
                 AfficherTout(True)
-                MsgBox(Str(l - 2) & " ligne(s) importée(s) avec succès")
+                MsgBox(Str(l - 2 - nbErreurs) & " ligne(s) importée(s) avec succès")
             End If
 
 
@@ -655,7 +656,7 @@ Partial Public Class Accueil
 
 
     ''' <summary>
-    ''' Imports the first sheet of the chosen workbook through Excel (ImporterFeuille), then closes it.
+    ''' Imports the first sheet of the chosen workbook through Excel (ImporterFeuille), then closes it and Excel.
     ''' </summary>
     Private Sub ImporterListeDepuisExcel2()
         Dim wapp As Excel.Application
@@ -679,12 +680,14 @@ Partial Public Class Accueil
         Try
             wbook = wapp.Workbooks.Open(OpenFileDialog1.FileName)
         Catch ex As Exception
+            wapp.Quit()
             MsgBox("format de fichier non valide")
             Exit Sub
         End Try
 
         ImporterFeuille(New FeuilleExcel(wbook.Sheets(1)))
         wbook.Close(False)
+        wapp.Quit()
     End Sub
 
     ''' <summary>An Excel sheet read as a Calc sheet is: getcellbyposition(column, row), from 0,

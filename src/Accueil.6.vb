@@ -51,6 +51,7 @@ Partial Public Class Accueil
         PPD.PrintPreviewControl.Zoom = 0.8
         PPD.ShowIcon = False
         PPD.ShowDialog()
+        PPD.Dispose()
 
 
     End Sub
@@ -340,6 +341,7 @@ Partial Public Class Accueil
             wapp.UserControl = True
             SaveSetting("Ulong", "ListItem", "TEXP", "E")
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Information, "Erreur")
         End Try
         System.Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.CreateSpecificCulture("fr-FR")
 

@@ -14,7 +14,7 @@ Partial Public Class Accueil
     Friend WithEvents Chemin As System.Windows.Forms.DataGridViewTextBoxColumn
 
     ''' <summary>
-    ''' Adds a country to Pays unless LIKE finds a match. Returns True only after an insert, and
+    ''' Adds a country to Pays unless it is already there. Returns True only after an insert, and
     ''' False when the name exists or the insert fails. If the outer handler catches an exception,
     ''' the function returns its default, False.
     ''' </summary>
@@ -39,14 +39,12 @@ Partial Public Class Accueil
             myCmd.Connection = myCnx
 
             'Vérifier si le nom de pays existe déjà
-            myCmd.CommandText = "SELECT * FROM Pays where Pays like ?;"
+            myCmd.CommandText = "SELECT * FROM Pays where Pays = ?;"
             ' OleDb binds "?" placeholders by position, not by name, so this one parameter also
             ' feeds the INSERT below. Adding a parameter before it would shift the values.
             myCmd.Parameters.AddWithValue("@valeur", valeur)
             Dim DATAREADER As OleDbDataReader = myCmd.ExecuteReader()
 
-            ' The duplicate test uses LIKE with the value as the pattern, so wildcard characters
-            ' in the value can match other entries.
             If (Not DATAREADER.HasRows) Then
                 'Remplissage de la table
 
@@ -128,7 +126,7 @@ Partial Public Class Accueil
             myCmd.Connection = myCnx
 
             'Vérifier si la catégorie existe déjà
-            myCmd.CommandText = "SELECT * FROM Categorie where Categorie like ?;"
+            myCmd.CommandText = "SELECT * FROM Categorie where Categorie = ?;"
             myCmd.Parameters.AddWithValue("@valeur", valeur)
             Dim DATAREADER As OleDbDataReader = myCmd.ExecuteReader()
 
@@ -207,7 +205,7 @@ Partial Public Class Accueil
             myCmd.Connection = myCnx
 
             'Vérifier si la devise existe déjà
-            myCmd.CommandText = "SELECT * FROM Devises where Devises like ?;"
+            myCmd.CommandText = "SELECT * FROM Devises where Devises = ?;"
             myCmd.Parameters.AddWithValue("@valeur", valeur)
             Dim DATAREADER As OleDbDataReader = myCmd.ExecuteReader()
 
@@ -286,7 +284,7 @@ Partial Public Class Accueil
             myCmd.Connection = myCnx
 
             'Vérifier si la matière existe déjà
-            myCmd.CommandText = "SELECT * FROM Matière where Matière like ?;"
+            myCmd.CommandText = "SELECT * FROM Matière where Matière = ?;"
             myCmd.Parameters.AddWithValue("@valeur", valeur)
             Dim DATAREADER As OleDbDataReader = myCmd.ExecuteReader()
 
@@ -364,7 +362,7 @@ Partial Public Class Accueil
             myCmd.Connection = myCnx
 
             'Vérifier si l'appreciation existe déjà
-            myCmd.CommandText = "SELECT * FROM Couleur where Couleur like ?;"
+            myCmd.CommandText = "SELECT * FROM Couleur where Couleur = ?;"
             myCmd.Parameters.AddWithValue("@valeur", valeur)
             Dim DATAREADER As OleDbDataReader = myCmd.ExecuteReader()
 

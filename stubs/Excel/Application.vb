@@ -52,6 +52,12 @@ Namespace Global.Microsoft.Office.Interop.Excel
             End Set
         End Property
 
+        ''' <summary>Closes the workbooks, without saving, and the window.</summary>
+        Public Sub Quit()
+            Workbooks.Liste.Clear()
+            Visible = False
+        End Sub
+
         ''' <summary>The workbook added or opened last, or Nothing.</summary>
         Friend ReadOnly Property ClasseurActif As Workbook
             Get

@@ -91,8 +91,11 @@ Public Class ServeurTests
         File.WriteAllText(Path.Combine(Videotheque, "version.txt"), "4.3")
         Dim installateur = Path.Combine(Path.GetTempPath(), "sc", "miseajour.exe")
         If File.Exists(installateur) Then File.Delete(installateur)
+        Dim filDuLien As Threading.Thread = Nothing
         Appli.Lancer(Sub(f)
                          Assert.True(Jusqua(Function() f.ToolStripNewVersionDispo.Visible))
+                         ' Shown by the window's own thread, not by the one that read the version.
+                         Assert.Same(Threading.Thread.CurrentThread, filDuLien)
                          ' A version published since the start: the update window shows the one the menu read.
                          File.WriteAllText(Path.Combine(Videotheque, "version.txt"), "4.4")
                          Appli.Reponses.Enqueue(Appli.Repondre(DialogResult.Yes))
@@ -103,7 +106,7 @@ Public Class ServeurTests
                          Assert.Equal("Nouvelle version disponible : 4.4", VersionAffichee)
                          Assert.Equal("installateur", File.ReadAllText(installateur))
                          Assert.True(f.VérifierNouvelleVersionToolStripMenuItem.Enabled)
-                     End Sub)
+                     End Sub, Sub() AddHandler Collec.My.MyProject.Forms.Accueil.ToolStripNewVersionDispo.VisibleChanged, Sub() filDuLien = Threading.Thread.CurrentThread)
     End Sub
 
     Private VersionAffichee As String
