@@ -44,14 +44,17 @@ Partial Public Class Accueil
                 spath = System.IO.Path.GetTempPath & "sc"
                 ' The copy keeps the source file name, so an earlier copy with that name is
                 ' replaced, whatever its extension.
-                NouvImg.Save(spath & "\" & System.IO.Path.GetFileName(ImagePath), ImageFormat.Jpeg)
+                NouvImg.Save(System.IO.Path.Combine(spath, System.IO.Path.GetFileName(ImagePath)), ImageFormat.Jpeg)
+                GrDest.Dispose()
+                NouvImg.Dispose()
                 ' From here on the stored bytes come from the JPEG copy; if resizing fails before
                 ' this point, the original file is stored.
-                ImagePath = spath & "\" & System.IO.Path.GetFileName(ImagePath)
+                ImagePath = System.IO.Path.Combine(spath, System.IO.Path.GetFileName(ImagePath))
             Catch ex As Exception
 
             End Try
         End If
+        Img.Dispose()
         Try
             Dim fsBLOBFile As System.IO.FileStream
             Dim brBLOBReader As System.IO.StreamReader
@@ -76,8 +79,11 @@ Partial Public Class Accueil
             insert.Parameters.Add("@ColType", OleDbType.VarWChar).Value = N_collec
             brBLOBReader.Close()
             Connexion.Open()
-            insert.ExecuteNonQuery()
-            Connexion.Close()
+            Try
+                insert.ExecuteNonQuery()
+            Finally
+                Connexion.Close()
+            End Try
         Catch ex As Exception
             EnvoyerPHP2("ERREUR_InsertImage", N_collec & "|" & ex.Message)
         End Try

@@ -362,9 +362,8 @@ Partial Public Class Accueil
             cnx = New OleDbConnection(CNXSTRING)
             cnx.Open()
             cmd.Connection = cnx
-            cmd.CommandText = "SELECT * FROM Monnaie where Matière like ?;"
-            ' Nothing is sent as "". LIKE treats wildcard characters in the value as patterns, so
-            ' one value can match several rows.
+            cmd.CommandText = "SELECT * FROM Monnaie where Matière = ?;"
+            ' Nothing is sent as "".
             cmd.Parameters.AddWithValue("@valeur", If(valeur, ""))
             Dim lecteur As OleDbDataReader = cmd.ExecuteReader()
             ' The connection is reopened because it is still busy with the open reader. The DELETE
@@ -374,7 +373,7 @@ Partial Public Class Accueil
                 cnx = New OleDbConnection(CNXSTRING)
                 cnx.Open()
                 cmd.Connection = cnx
-                cmd.CommandText = "DELETE FROM Matière WHERE Matière like ?;"
+                cmd.CommandText = "DELETE FROM Matière WHERE Matière = ?;"
                 resultat = True
                 Try
                     adapter.UpdateCommand = cmd
@@ -409,7 +408,7 @@ Partial Public Class Accueil
             cnx = New OleDbConnection(CNXSTRING)
             cnx.Open()
             cmd.Connection = cnx
-            cmd.CommandText = "SELECT * FROM Monnaie where Pays like ?;"
+            cmd.CommandText = "SELECT * FROM Monnaie where Pays = ?;"
             cmd.Parameters.AddWithValue("@valeur", If(valeur, ""))
             Dim lecteur As OleDbDataReader = cmd.ExecuteReader()
             If Not lecteur.HasRows Then
@@ -417,7 +416,7 @@ Partial Public Class Accueil
                 cnx = New OleDbConnection(CNXSTRING)
                 cnx.Open()
                 cmd.Connection = cnx
-                cmd.CommandText = "DELETE FROM Pays WHERE Pays like ?;"
+                cmd.CommandText = "DELETE FROM Pays WHERE Pays = ?;"
                 resultat = True
                 Try
                     adapter.UpdateCommand = cmd
@@ -452,7 +451,7 @@ Partial Public Class Accueil
             cnx = New OleDbConnection(CNXSTRING)
             cnx.Open()
             cmd.Connection = cnx
-            cmd.CommandText = "SELECT * FROM Monnaie where Categorie like ?;"
+            cmd.CommandText = "SELECT * FROM Monnaie where Categorie = ?;"
             cmd.Parameters.AddWithValue("@valeur", If(valeur, ""))
             Dim lecteur As OleDbDataReader = cmd.ExecuteReader()
             If Not lecteur.HasRows Then
@@ -460,7 +459,7 @@ Partial Public Class Accueil
                 cnx = New OleDbConnection(CNXSTRING)
                 cnx.Open()
                 cmd.Connection = cnx
-                cmd.CommandText = "DELETE FROM Categorie WHERE Categorie like ?;"
+                cmd.CommandText = "DELETE FROM Categorie WHERE Categorie = ?;"
                 resultat = True
                 Try
                     adapter.UpdateCommand = cmd
@@ -495,7 +494,7 @@ Partial Public Class Accueil
             cnx = New OleDbConnection(CNXSTRING)
             cnx.Open()
             cmd.Connection = cnx
-            cmd.CommandText = "SELECT * FROM Monnaie where Epoque like ?;"
+            cmd.CommandText = "SELECT * FROM Monnaie where Epoque = ?;"
             cmd.Parameters.AddWithValue("@valeur", If(valeur, ""))
             Dim lecteur As OleDbDataReader = cmd.ExecuteReader()
             If Not lecteur.HasRows Then
@@ -503,7 +502,7 @@ Partial Public Class Accueil
                 cnx = New OleDbConnection(CNXSTRING)
                 cnx.Open()
                 cmd.Connection = cnx
-                cmd.CommandText = "DELETE FROM Couleur WHERE Couleur like ?;"
+                cmd.CommandText = "DELETE FROM Couleur WHERE Couleur = ?;"
                 resultat = True
                 Try
                     adapter.UpdateCommand = cmd
@@ -539,7 +538,7 @@ Partial Public Class Accueil
             cnx = New OleDbConnection(CNXSTRING)
             cnx.Open()
             cmd.Connection = cnx
-            cmd.CommandText = "SELECT * FROM Monnaie where Devises like ?;"
+            cmd.CommandText = "SELECT * FROM Monnaie where Devises = ?;"
             cmd.Parameters.AddWithValue("@valeur", If(valeur, ""))
             Dim lecteur As OleDbDataReader = cmd.ExecuteReader()
             If Not lecteur.HasRows Then
@@ -547,7 +546,7 @@ Partial Public Class Accueil
                 cnx = New OleDbConnection(CNXSTRING)
                 cnx.Open()
                 cmd.Connection = cnx
-                cmd.CommandText = "DELETE FROM Devises WHERE Devises like ?;"
+                cmd.CommandText = "DELETE FROM Devises WHERE Devises = ?;"
                 resultat = True
                 Try
                     adapter.UpdateCommand = cmd
@@ -768,6 +767,7 @@ Partial Public Class Accueil
                 result = True
             End If
 
+            Dim Original As Image = bmp
             If result Then
                 Try
                     ' 0x112 (274) is the EXIF Orientation tag. Type 3 with length 2 is a single
@@ -805,6 +805,7 @@ Partial Public Class Accueil
             Else
                 bmp = Image.FromFile(OpenFileDialog1.FileName)
             End If
+            Original.Dispose()
             AversPictureBox.Image = bmp
             SAVE_IMAGE = True
             SaveEnregistrement()

@@ -173,8 +173,7 @@ Partial Public Class Accueil
 
     ''' <summary>
     ''' Empty input returns False without querying. A query error returns True, so the caller keeps
-    ''' the current text. The value is used as a LIKE pattern, so % or _ in it act as wildcards.
-    ''' TtableChamp names both the table and its column.
+    ''' the current text. TtableChamp names both the table and its column.
     ''' </summary>
     Private Function ValeurExistante(ByVal TtableChamp As String, ByVal Vvaleur As String) As Boolean
         'Pour une saisie donnée renvoi True si la valeur existe déjà
@@ -188,7 +187,7 @@ Partial Public Class Accueil
         Command.CommandType = CommandType.Text
         Try
             If Vvaleur <> "" Then 'si le fichier monnaiedb est vide (crash) alors on arrete la saisie
-                Command.CommandText = "SELECT * FROM " & TtableChamp & " where " & TtableChamp & " like ?;"
+                Command.CommandText = "SELECT * FROM " & TtableChamp & " where " & TtableChamp & " = ?;"
                 Command.Parameters.AddWithValue("@valeur", Vvaleur)
                 res = Command.ExecuteReader
                 If res.HasRows = True Then
@@ -200,6 +199,8 @@ Partial Public Class Accueil
             End If
         Catch ex As Exception
             ValeurExistante = True
+        Finally
+            ConnexionAlaBase.Close()
         End Try
     End Function
 
@@ -232,7 +233,7 @@ Partial Public Class Accueil
     ''' </summary>
     Private Function ConvertStringEnAnnee(str As String) As String
         Dim ANNEE As String = Trim(str)
-        If str.Length < 4 Then
+        If ANNEE.Length < 4 Then
             ConvertStringEnAnnee = ""
         Else
             ANNEE = Mid(ANNEE, ANNEE.Length - 3, 4)

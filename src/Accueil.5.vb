@@ -78,7 +78,7 @@ Partial Public Class Accueil
         End Try
         ' The "show all" label appears only when the grid shows fewer rows than the database
         ' counts for the current collection.
-        If nbrecord < str_nbtot Then
+        If nbrecord < Val(str_nbtot) Then
             LabelAfficherTout.Visible = True
         Else
             LabelAfficherTout.Visible = False
@@ -207,8 +207,8 @@ Partial Public Class Accueil
         Try
             ' Order matters. Validate pushes the focused control's value into the binding, EndEdit
             ' commits the current row to the DataSet, and only then does Update write it. Without
-            ' EndEdit the row being edited would not be saved. Any exception in this block is
-            ' swallowed, and the image binding below is still restored.
+            ' EndEdit the row being edited would not be saved. An exception in this block, other
+            ' than a concurrency one, is shown, and the image binding below is still restored.
             Me.Validate()
             MonnaieBindingSource.EndEdit()
             Me.MonnaieTableAdapter.Update(Me.MonnaieDBDataSet.Monnaie)
@@ -217,7 +217,11 @@ Partial Public Class Accueil
             Dim iSeq As Int32 = MonnaieTableAdapter.ScalarQuery(NOM_COLLEC_COURANTE)
             SequenceTableAdapter.MettreAJourSequence(iSeq, NOM_COLLEC_COURANTE)
 
+        Catch ex As DBConcurrencyException
+            ' The program's own queries (numbers, collections) changed the row in the database; the
+            ' reload that follows them shows it.
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Information, "Erreur")
         End Try
         If LIAISON_IMAGE = False Then
             AversPictureBox.DataBindings.Add(New Binding("Image", MonnaieBindingSource, "Avers", True))
@@ -465,12 +469,14 @@ Partial Public Class Accueil
             Redimmmage = True
         End If
 
+        Dim Original As Image = Bmp
         If Redimmmage Then
             Bmp = Bmp.GetThumbnailImage(CInt(largeur * valeur_zoom_recal), CInt(hauteur * valeur_zoom_recal), Nothing, Nothing)
 
         Else
             Bmp = Bitmap.FromFile(OpenFileDialog1.FileName())
         End If
+        Original.Dispose()
 
         AversPictureBox.Image = Bmp
         '******* Fin code reduction de la taille*************************

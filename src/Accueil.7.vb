@@ -487,13 +487,15 @@ Partial Public Class Accueil
         ' After Possession, whose ticking puts the default quantity.
         Me.QuantitéTextBox.Text = vChampsTexte(9)
 
-        ' Any failure while saving is ignored, and the confirmation below is shown either way.
+        ' A failure while saving is shown, and the confirmation below is not.
         Try
             Me.Validate()
             Me.MonnaieBindingSource.EndEdit()
             Me.MonnaieTableAdapter.Update(Me.MonnaieDBDataSet.Monnaie)
             maj_total()
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Information, "Erreur")
+            Exit Sub
         End Try
         ' Str adds a leading space before the new number in this message.
         MsgBox("La fiche numéro " & vChampsTexte(0) & " a été copiée sous le numéro " & Str(vposit + 1) & vbCrLf & vbCrLf & "Vous pouvez modifier les informations de la fiche " & Str(vposit + 1), MsgBoxStyle.OKOnly, "Fiche copiée avec succès")
@@ -609,7 +611,7 @@ Partial Public Class Accueil
                     SequenceTableAdapter.MettreAJourSequence(vposit, NOM_COLLEC_COURANTE)
 
                 Catch ex As Exception
-
+                    MsgBox(ex.Message, MsgBoxStyle.Information, "Erreur")
                 End Try
             End If
         Else
@@ -628,7 +630,7 @@ Partial Public Class Accueil
                     SequenceTableAdapter.MettreAJourSequence(vposit, NOM_COLLEC_COURANTE)
 
                 Catch ex As Exception
-
+                    MsgBox(ex.Message, MsgBoxStyle.Information, "Erreur")
                 End Try
             End If
         End If

@@ -26,6 +26,16 @@ Public Class AccueilTests
         Return t
     End Function
 
+    ' A statement run on the database beside the program (a trigger makes it refuse a write, as a constraint would).
+    Friend Shared Sub Base(f As Accueil, sql As String)
+        Dim c = f.MonnaieTableAdapter.Connection
+        Dim cmd = c.CreateCommand()
+        cmd.CommandText = sql
+        c.Open()
+        cmd.ExecuteNonQuery()
+        c.Close()
+    End Sub
+
     ' A record typed by hand: menu Fiche > Nouvelle Fiche > Saisir manuellement, then saved.
     Friend Shared Sub Saisir(f As Accueil, titre As String, Optional genre As String = "Drame")
         f.SaisieManuelleToolStripMenuItem.PerformClick()
@@ -93,7 +103,12 @@ Public Class AccueilTests
                          f.TextBoxParticularite.Text = "Alien 2"
                          f.MonnaieDataGridView.CurrentCell = f.MonnaieDataGridView.Rows(1).Cells(1)
                          Assert.Equal("Alien 2", Lignes(f).Rows.Find(1)("Particularite"))
+                         ' A save that the database refuses says so, and the change stays for the next save.
+                         Base(f, "CREATE TRIGGER refus BEFORE UPDATE ON Monnaie BEGIN SELECT RAISE(ABORT, 'refusé'); END")
                          f.TextBoxParticularite.Text = "Brazil 2"
+                         f.EnregistrerToolStripMenuItem.PerformClick()
+                         Assert.Matches("^Erreur\|(?s).*refusé$", Appli.Messages.Last())
+                         Base(f, "DROP TRIGGER refus")
                          f.QuitterToolStripMenuItem.PerformClick()
                          Assert.True(f.IsDisposed)
                          Assert.Equal("Brazil 2", Lignes(f).Rows.Find(2)("Particularite"))
@@ -190,6 +205,11 @@ Public Class AccueilTests
                          Assert.All(t.Rows.Cast(Of DataRow), Sub(r) Assert.Equal("SF", r("Matière")))
                          Assert.All(t.Rows.Cast(Of DataRow), Sub(r) Assert.Equal(2, r("Qtite")))
                          Assert.Equal(3, f.SequenceTableAdapter.MaxSeq(f.NOM_COLLEC_COURANTE).Value)
+                         ' A copy that the database refuses is not announced as copied.
+                         Base(f, "CREATE TRIGGER refus BEFORE INSERT ON Monnaie BEGIN SELECT RAISE(ABORT, 'refusé'); END")
+                         Appli.Messages.Clear()
+                         f.ToolStripButton1.PerformClick()
+                         Assert.Matches("^Erreur\|(?s).*refusé$", Assert.Single(Appli.Messages))
                      End Sub)
     End Sub
     ' Records written straight into the database before the start.

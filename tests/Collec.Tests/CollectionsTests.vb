@@ -147,6 +147,8 @@ Public Class CollectionsTests
                          Assert.Equal(7, f.SequenceTableAdapter.MaxSeq("films demo").Value)
                          Assert.Equal("7", f.IDTextBox.Text)
                          Assert.Equal("Alien", f.TextBoxParticularite.Text)
+                         ' The save before the reload meets the row its own query changed: no error is shown.
+                         Assert.DoesNotContain(Appli.Messages, Function(m) m.StartsWith("Erreur|"))
                      End Sub)
     End Sub
 

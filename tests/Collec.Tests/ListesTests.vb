@@ -23,15 +23,16 @@ Public Class ListesTests
                          f.TextBoxParticularite.Text = "Alien"
                          liste.Text = "Gardée"
                          f.MonnaieBindingNavigatorSaveItem.PerformClick()
-                         Dim restees As String() = Nothing
+                         Dim restees As String() = Nothing, ajoutees As String() = Nothing
                          Appli.Reponses.Enqueue(Sub(frm) frm.BeginInvoke(
                              Sub()
-                                 For Each valeur In {"Nouvelle", " ", "a[b", "Jetée"}
+                                 For Each valeur In {"Nouvelle", " ", "a[b", "Jetée", "Gardé_"}
                                      Membre(frm, "TextBox1").Text = valeur
                                      Membre(frm, "ButtonAjouter").PerformClick()
                                  Next
                                  Dim valeurs As ListBox = Membre(frm, "ListBox1")
-                                 For Each valeur In {"Jetée", "Gardée"}
+                                 ajoutees = valeurs.Items.Cast(Of Object)().Select(Function(v) valeurs.GetItemText(v)).ToArray()
+                                 For Each valeur In {"Jetée", "Gardé_", "Gardée"}
                                      valeurs.SelectedIndex = valeurs.FindStringExact(valeur)
                                      Membre(frm, "ButtonSupprimer").PerformClick()
                                  Next
@@ -40,6 +41,8 @@ Public Class ListesTests
                              End Sub))
                          Appli.Messages.Clear()
                          Membre(f, ouvrir).PerformClick()
+                         ' A value is told from another by all its characters: _ stands for no other one.
+                         Assert.Contains("Gardé_", ajoutees)
                          Assert.Equal({"Gardée", "Nouvelle"}, restees)
                          Assert.Equal(4, Appli.Messages.Count)
                          Assert.Equal(editeur, Appli.Messages(0))

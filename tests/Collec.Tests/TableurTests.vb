@@ -125,9 +125,13 @@ Public Class TableurTests
     Public Sub LImportDepuisExcelEtCalcAjouteLesFichesEtLeursListes()
         Dim xlsx = Path.Combine(Appli.Racine, "films.xlsx")
         Dim ods = Path.Combine(Appli.Racine, "films.ods")
+        Dim affiche = Path.Combine(Appli.Racine, Guid.NewGuid().ToString("N") & ".png")
         Appli.Lancer(Sub(f)
                          EcrireXlsx(xlsx, Entetes, {"Alien", "Science-fiction", "Blu-ray", 1979, "oui"}, {"Brazil", "Drame", "DVD", 1985, "non"})
-                         EcrireOds(ods, Entetes, {"Metropolis", "Muet", "VHS", "1927", "Oui"})
+                         Using grande As New Drawing.Bitmap(1000, 800)
+                             grande.Save(affiche)
+                         End Using
+                         EcrireOds(ods, Entetes.Concat({"Image"}).ToArray(), {"Metropolis", "Muet", "VHS", "1927", "Oui", affiche})
                          AccueilTests.Choisir(f.OpenFileDialog1, xlsx)
                          f.ImporterDepuisExcelToolStripMenuItem.PerformClick()
                          AccueilTests.Choisir(f.OpenFileDialog1, ods)
@@ -136,6 +140,10 @@ Public Class TableurTests
                          Assert.Equal({"Alien|Science-fiction|Blu-ray|1979|1", "Brazil|Drame|DVD|1985|0", "Metropolis|Muet|VHS|1927|1"},
                                       t.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r("Particularite"), r("Matière"), r("Categorie"), r("Année"), r("Possession"))))
                          Assert.Equal({1, 2, 3}, t.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("Seq"))))
+                         ' The picture named in the Image column is stored, reduced to the box.
+                         Using image = Drawing.Image.FromStream(New MemoryStream(CType(t.Rows(2)("Avers"), Byte())))
+                             Assert.True(image.Width < 1000)
+                         End Using
                          Dim liste = Function(nom As String) f.MonnaieDBDataSet.Tables(nom).Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString())
                          Assert.Contains("Science-fiction", liste("Matière"))
                          Assert.Contains("VHS", liste("Categorie"))
