@@ -31,12 +31,13 @@ Public Class ListesTests
                                      Membre(frm, "ButtonAjouter").PerformClick()
                                  Next
                                  Dim valeurs As ListBox = Membre(frm, "ListBox1")
-                                 ajoutees = valeurs.Items.Cast(Of Object)().Select(Function(v) valeurs.GetItemText(v)).ToArray()
+                                 Dim textes = Function() valeurs.Items.Cast(Of Object)().Select(Function(v) valeurs.GetItemText(v)).ToArray()
+                                 ajoutees = textes()
                                  For Each valeur In {"Jetée", "Gardé_", "Gardée"}
                                      valeurs.SelectedIndex = valeurs.FindStringExact(valeur)
                                      Membre(frm, "ButtonSupprimer").PerformClick()
                                  Next
-                                 restees = valeurs.Items.Cast(Of Object)().Select(Function(v) valeurs.GetItemText(v)).ToArray()
+                                 restees = textes()
                                  frm.Close()
                              End Sub))
                          Appli.Messages.Clear()
