@@ -60,9 +60,12 @@ Public Class VersionPro
                 End If
 
                 If My.Computer.FileSystem.FileExists(local_data_dir & "\FilmsPro\Data\DataMoviesDB.mdb") = False Then
-                    My.Computer.FileSystem.CopyFile(local_data_dir & "\Films\Data\DataMoviesDB.mdb", local_data_dir & "\FilmsPro\Data\DataMoviesDB.mdb", False)
+                    'sans base standard, il n'y a pas de données à transférer
+                    If My.Computer.FileSystem.FileExists(local_data_dir & "\Films\Data\DataMoviesDB.mdb") Then
+                        My.Computer.FileSystem.CopyFile(local_data_dir & "\Films\Data\DataMoviesDB.mdb", local_data_dir & "\FilmsPro\Data\DataMoviesDB.mdb", False)
 
-                    SaveSetting("MlongP", "ListItem", "NCC", GetSetting("Ulong", "ListItem", "NCC", "films demo"))
+                        SaveSetting("MlongP", "ListItem", "NCC", GetSetting("Ulong", "ListItem", "NCC", "films demo"))
+                    End If
                 Else
                     enter_data = False
 
@@ -100,6 +103,7 @@ Public Class VersionPro
                     Threading.Thread.Sleep(20)
                     End
                 Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Information, "Erreur")
                     Me.Button2.Enabled = True
                     Exit Sub
                 End Try
@@ -139,6 +143,7 @@ Public Class VersionPro
             Catch ex As Exception
                 Me.Button2.Enabled = True
                 Accueil.EnvoyerPHP2("ECHEC_VPRO : " & tempPath, ex.Message)
+                MsgBox(ex.Message, MsgBoxStyle.Information, "Erreur")
             End Try
 
         Else

@@ -121,18 +121,32 @@ Public Class ServeurTests
         maj.Close()
     End Sub
 
-    ' Aide > Essayer l'édition Pro, Essayer: no installer on the server (404), the window says so.
+    ' Aide > Essayer l'édition Pro, Essayer: no installer on the server (404), the window says so;
+    ' the data is handed over first, and with no standard database the trial is still downloaded.
     <Fact>
     Public Sub UnEchecDuTelechargementDeLaVersionProEstSignale()
+        Dim basePro = Path.Combine(Appli.Donnees, "FilmsPro", "Data", "DataMoviesDB.mdb")
+        Dim echec = "Impossible de lire le fichier|Fichier inexistant ou altéré." & vbCrLf & "Essayez à nouveau."
         Appli.Lancer(Sub(f)
-                         Appli.Reponses.Enqueue(Sub(frm) frm.BeginInvoke(Sub()
-                                                                             Dim pro = CType(frm, VersionPro)
-                                                                             pro.Button2.PerformClick()
-                                                                             Jusqua(Function() pro.Button2.Enabled)
-                                                                             pro.Close()
-                                                                         End Sub))
+                         Dim essayer = Sub(frm As Form) frm.BeginInvoke(Sub()
+                                                                            Dim pro = CType(frm, VersionPro)
+                                                                            pro.Button2.PerformClick()
+                                                                            Jusqua(Function() pro.Button2.Enabled)
+                                                                            pro.Close()
+                                                                        End Sub)
+                         Appli.Reponses.Enqueue(essayer)
                          f.MaVidéothèqueProToolStripMenuItem.PerformClick()
-                         Assert.Equal({"VersionPro", "Impossible de lire le fichier|Fichier inexistant ou altéré." & vbCrLf & "Essayez à nouveau."}, Appli.Messages.Skip(1))
+                         Assert.Equal({"VersionPro", echec}, Appli.Messages.Skip(1))
+                         Assert.True(File.Exists(basePro))
+
+                         File.Delete(basePro)
+                         SaveSetting("MlongP", "ListItem", "NCC", "")
+                         File.Move(Appli.CheminBase, Appli.CheminBase & ".ailleurs")
+                         Appli.Reponses.Enqueue(essayer)
+                         f.MaVidéothèqueProToolStripMenuItem.PerformClick()
+                         File.Move(Appli.CheminBase & ".ailleurs", Appli.CheminBase)
+                         Assert.Equal({"VersionPro", echec, "VersionPro", echec}, Appli.Messages.Skip(1))
+                         Assert.False(File.Exists(basePro))
                      End Sub, Sub() SaveSetting("MlongP", "ListItem", "NCC", ""))
     End Sub
 
