@@ -1,7 +1,7 @@
 Partial Class Accueil
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents MsQuitter As System.Windows.Forms.MenuStrip
+    Friend WithEvents MenuPrincipal As System.Windows.Forms.MenuStrip
     Friend WithEvents FichierToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NouveauToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents toolStripSeparator As System.Windows.Forms.ToolStripSeparator

@@ -28,7 +28,7 @@ Partial Public Class Accueil
 
     Private Sub Accueil_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
-        Dim A As String
+        Dim texteSaisi As String
 
         ' mise à jour des valeurs des listes déroulantes:
         If RECHARGER_PAYS = True Then
@@ -37,11 +37,11 @@ Partial Public Class Accueil
             RECHARGER_PAYS = False
             ' The typed text is kept because Fill rebinds the list. It is put back only if the
             ' table still holds it; otherwise the box is emptied.
-            A = PaysComboBox.Text
+            texteSaisi = PaysComboBox.Text
             Me.PaysTableAdapter.Fill(Me.MonnaieDBDataSet.Pays)
             Me.PaysTableAdapter.Dispose()
-            If ValeurExistante("Pays", A) = True Then
-                Me.PaysComboBox.Text = A
+            If ValeurExistante("Pays", texteSaisi) = True Then
+                Me.PaysComboBox.Text = texteSaisi
             Else
                 Me.PaysComboBox.Text = ""
             End If
@@ -62,11 +62,11 @@ Partial Public Class Accueil
 
         If RECHARGER_CATEGORIE = True Then
             RECHARGER_CATEGORIE = False
-            A = ComboBoxCategorie.Text
+            texteSaisi = ComboBoxCategorie.Text
             Me.CategorieTableAdapter.Fill(Me.MonnaieDBDataSet.Categorie)
             Me.CategorieTableAdapter.Dispose()
-            If ValeurExistante("Categorie", A) = True Then
-                Me.ComboBoxCategorie.Text = A
+            If ValeurExistante("Categorie", texteSaisi) = True Then
+                Me.ComboBoxCategorie.Text = texteSaisi
             Else
                 Me.ComboBoxCategorie.Text = ""
             End If
@@ -85,11 +85,11 @@ Partial Public Class Accueil
 
         If RECHARGER_COULEUR = True Then
             RECHARGER_COULEUR = False
-            A = CouleurComboBox.Text
+            texteSaisi = CouleurComboBox.Text
             Me.CouleurTableAdapter.Fill(Me.MonnaieDBDataSet.Couleur)
             Me.CouleurTableAdapter.Dispose()
-            If ValeurExistante("Couleur", A) = True Then
-                Me.CouleurComboBox.Text = A
+            If ValeurExistante("Couleur", texteSaisi) = True Then
+                Me.CouleurComboBox.Text = texteSaisi
             Else
                 Me.CouleurComboBox.Text = ""
             End If
@@ -97,11 +97,11 @@ Partial Public Class Accueil
 
         If RECHARGER_MATIERE = True Then
             RECHARGER_MATIERE = False
-            A = MatièreComboBox.Text
+            texteSaisi = MatièreComboBox.Text
             Me.MatièreTableAdapter.Fill(Me.MonnaieDBDataSet.Matière)
             Me.MatièreTableAdapter.Dispose()
-            If ValeurExistante("Matière", A) = True Then
-                Me.MatièreComboBox.Text = A
+            If ValeurExistante("Matière", texteSaisi) = True Then
+                Me.MatièreComboBox.Text = texteSaisi
             Else
                 Me.MatièreComboBox.Text = ""
             End If
@@ -338,8 +338,8 @@ Partial Public Class Accueil
 
     Public Sub Suppression_Doublons() 'on compare le NuméRo d'ORDRe et Collectype
 
-        Dim aa As Integer = MonnaieTableAdapter.CountDeMonnaie
-        Dim a2, drill As Integer
+        Dim nbAvant As Integer = MonnaieTableAdapter.CountDeMonnaie
+        Dim nbApres, nbSupprimes As Integer
         Dim CollectionCmd As New OleDbCommand
         Dim ConnexionAlaBase As New OleDbConnection(CNXSTRING)
         ConnexionAlaBase.Open()
@@ -376,22 +376,22 @@ Partial Public Class Accueil
         End Try
         ConnexionAlaBase.Close()
 
-        a2 = MonnaieTableAdapter.CountDeMonnaie
+        nbApres = MonnaieTableAdapter.CountDeMonnaie
         ' Reported as the row count before minus the count after, e.g. 120 - 118 gives 2.
-        drill = aa - a2
-        EnvoyerPHP2("DOUBLONS_SUPPRIMES:", drill.ToString)
+        nbSupprimes = nbAvant - nbApres
+        EnvoyerPHP2("DOUBLONS_SUPPRIMES:", nbSupprimes.ToString)
     End Sub
 
     Public Sub Suppression_Lignes_vides() 'detecte les lignes vides précédemment crées ou qui se sont crées par erreur ou corruption
-        Dim aa As Integer = MonnaieTableAdapter.CountDeMonnaie
-        Dim a2, drill As Integer
+        Dim nbAvant As Integer = MonnaieTableAdapter.CountDeMonnaie
+        Dim nbApres, nbSupprimes As Integer
         Dim CollectionCmd As New OleDbCommand
         Dim ConnexionAlaBase As New OleDbConnection(CNXSTRING)
         ConnexionAlaBase.Open()
         Dim CmdString As String
         Dim oleCommand As OleDbCommand
         Try
-            ' Removes every row without a Seq, the rows the detection step counted.
+            ' Removes every row without a Seq, the rows Detect_et_Suppression_Doublons counted.
             CmdString = "DELETE FROM Monnaie WHERE Seq IS NULL"
             oleCommand = New OleDbCommand(CmdString, ConnexionAlaBase)
             oleCommand.ExecuteNonQuery()
@@ -400,9 +400,9 @@ Partial Public Class Accueil
         End Try
         ConnexionAlaBase.Close()
 
-        a2 = MonnaieTableAdapter.CountDeMonnaie
-        drill = aa - a2
-        EnvoyerPHP2("LIGNES_VIDES_SUPPRIMES:", drill.ToString)
+        nbApres = MonnaieTableAdapter.CountDeMonnaie
+        nbSupprimes = nbAvant - nbApres
+        EnvoyerPHP2("LIGNES_VIDES_SUPPRIMES:", nbSupprimes.ToString)
     End Sub
 
     Private Sub ecran()

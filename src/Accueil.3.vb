@@ -370,9 +370,9 @@ Partial Public Class Accueil
     End Sub
 
     Public Sub affichage_images()
-        Dim Centre As Integer
+        Dim finZone As Integer
         Dim Decalage As Integer
-        Dim VIDEO_MILIEU_HORIZONTAL As Integer
+        Dim debutZone As Integer
         ' An unknown or empty colour name falls through to white.
         Select Case BACK_COULEUR_IMAGE
             Case "Transparent"
@@ -392,7 +392,7 @@ Partial Public Class Accueil
                 PictureBox2.BackColor = Color.White
         End Select
 
-        ' PictureBox2 sits behind the cover enlarged by ref on each side, so black shows as a
+        ' PictureBox2 sits behind the cover enlarged by epaisseurCadre on each side, so black shows as a
         ' frame; matching the cover's background hides the frame. This overrides the colour chosen
         ' above.
         If AFFICHAGE_BORDURE_IMAGE Then
@@ -407,23 +407,23 @@ Partial Public Class Accueil
 
 
         ' Starts from two pixels inside the right edge of BtAvers.
-        VIDEO_MILIEU_HORIZONTAL = BtAvers.Left + BtAvers.Width - 2
-        Centre = TxtboxDiametre.Left
-        ' Centres the cover between that point and TxtboxDiametre, e.g. start 100, Centre 400,
+        debutZone = BtAvers.Left + BtAvers.Width - 2
+        finZone = TxtboxDiametre.Left
+        ' Centres the cover between that point and TxtboxDiametre, e.g. debutZone 100, finZone 400,
         ' width 160 give an offset of 70 and Left 170; the offset is negative when the cover is
         ' wider than the gap.
-        Decalage = (Centre - VIDEO_MILIEU_HORIZONTAL - AversPictureBox.Width) / 2
-        AversPictureBox.Left = VIDEO_MILIEU_HORIZONTAL + Decalage
+        Decalage = (finZone - debutZone - AversPictureBox.Width) / 2
+        AversPictureBox.Left = debutZone + Decalage
 
         Try
             ' Frame thickness follows the display scale, e.g. 1.0 gives 1 pixel and 2.0 gives 3
             ' pixels.
-            Dim ref As Integer = Int(1.5 * SCALEFACTORX)
-            PictureBox2.Width = LARGEUR_IMAGE + 2 * ref
-            PictureBox2.Height = HAUTEUR_IMAGE + 2 * ref
+            Dim epaisseurCadre As Integer = Int(1.5 * SCALEFACTORX)
+            PictureBox2.Width = LARGEUR_IMAGE + 2 * epaisseurCadre
+            PictureBox2.Height = HAUTEUR_IMAGE + 2 * epaisseurCadre
 
-            PictureBox2.Left = AversPictureBox.Left - ref
-            PictureBox2.Top = AversPictureBox.Top - ref
+            PictureBox2.Left = AversPictureBox.Left - epaisseurCadre
+            PictureBox2.Top = AversPictureBox.Top - epaisseurCadre
 
         Catch ex As Exception
             AversPictureBox.Width = 160

@@ -30,7 +30,7 @@ Partial Class Accueil
         Me.Label14 = New System.Windows.Forms.Label()
         Me.Label15 = New System.Windows.Forms.Label()
         Me.Label16 = New System.Windows.Forms.Label()
-        Me.MsQuitter = New System.Windows.Forms.MenuStrip()
+        Me.MenuPrincipal = New System.Windows.Forms.MenuStrip()
         Me.FichierToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.NouveauToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SaisieManuelleToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -288,7 +288,7 @@ Partial Class Accueil
         Me.RechercherLafficheSurIntrenetToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.RechercherLimageToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         IDLabel = New System.Windows.Forms.Label()
-        Me.MsQuitter.SuspendLayout()
+        Me.MenuPrincipal.SuspendLayout()
         CType(Me.MonnaieBindingNavigator, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.MonnaieBindingNavigator.SuspendLayout()
         CType(Me.MonnaieBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -490,15 +490,15 @@ Partial Class Accueil
         Me.Label16.TabIndex = 117
         Me.Label16.Text = "Particularité"
         '
-        'MsQuitter
+        'MenuPrincipal
         '
-        Me.MsQuitter.BackColor = System.Drawing.SystemColors.Menu
-        Me.MsQuitter.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FichierToolStripMenuItem, Me.CollectionToolStripMenuItem, Me.MiseÀJourToolStripMenuItem, Me.ToolStripMenuItem1, Me.RechercherToolStripMenuItem, Me.CommanderToolStripMenuItem, Me.AideToolStripMenuItem})
-        Me.MsQuitter.Location = New System.Drawing.Point(0, 0)
-        Me.MsQuitter.Name = "MsQuitter"
-        Me.MsQuitter.Size = New System.Drawing.Size(1014, 24)
-        Me.MsQuitter.TabIndex = 0
-        Me.MsQuitter.Text = "MenuStrip1"
+        Me.MenuPrincipal.BackColor = System.Drawing.SystemColors.Menu
+        Me.MenuPrincipal.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FichierToolStripMenuItem, Me.CollectionToolStripMenuItem, Me.MiseÀJourToolStripMenuItem, Me.ToolStripMenuItem1, Me.RechercherToolStripMenuItem, Me.CommanderToolStripMenuItem, Me.AideToolStripMenuItem})
+        Me.MenuPrincipal.Location = New System.Drawing.Point(0, 0)
+        Me.MenuPrincipal.Name = "MenuPrincipal"
+        Me.MenuPrincipal.Size = New System.Drawing.Size(1014, 24)
+        Me.MenuPrincipal.TabIndex = 0
+        Me.MenuPrincipal.Text = "MenuStrip1"
         '
         'FichierToolStripMenuItem
         '
@@ -3024,7 +3024,7 @@ Partial Class Accueil
         Me.Controls.Add(Me.NotesTextBox)
         Me.Controls.Add(Me.MonnaieBindingNavigator)
         Me.Controls.Add(Me.StatusStrip1)
-        Me.Controls.Add(Me.MsQuitter)
+        Me.Controls.Add(Me.MenuPrincipal)
         Me.Controls.Add(Me.PaysLabel)
         Me.Controls.Add(Me.Label6)
         Me.Controls.Add(Me.EpoqueLabel)
@@ -3053,12 +3053,12 @@ Partial Class Accueil
         Me.Cursor = System.Windows.Forms.Cursors.Default
         Me.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
-        Me.MainMenuStrip = Me.MsQuitter
+        Me.MainMenuStrip = Me.MenuPrincipal
         Me.Name = "Accueil"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Ma Vidéothèque"
-        Me.MsQuitter.ResumeLayout(False)
-        Me.MsQuitter.PerformLayout()
+        Me.MenuPrincipal.ResumeLayout(False)
+        Me.MenuPrincipal.PerformLayout()
         CType(Me.MonnaieBindingNavigator, System.ComponentModel.ISupportInitialize).EndInit()
         Me.MonnaieBindingNavigator.ResumeLayout(False)
         Me.MonnaieBindingNavigator.PerformLayout()

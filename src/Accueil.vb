@@ -85,22 +85,22 @@ Partial Public Class Accueil
             If GetSetting("Ulong", "ListItem", "LI", "") <> "" Then DeleteSetting("Ulong", "ListItem", "LI")
         End If
 
-        Dim My_Documents As String
+        Dim DossierDonneesLocales As String
         Dim DatabasePath As String
-        Dim MaxSeq, CollecCourante As String
+        Dim MaxSeq, numCouleur As String
         Dim iCpt As Int32
         Dim RatioPolice As Double = 1
 
         '-----------------------------------------------------------------------------------------------------------
-        My_Documents = System.Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
+        DossierDonneesLocales = System.Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
 
-        If My.Computer.FileSystem.DirectoryExists(My_Documents + "\Films\Data") = False Then
-            Dim info As DirectoryInfo = New DirectoryInfo(My_Documents)
+        If My.Computer.FileSystem.DirectoryExists(DossierDonneesLocales + "\Films\Data") = False Then
+            Dim info As DirectoryInfo = New DirectoryInfo(DossierDonneesLocales)
             info.CreateSubdirectory("Films\Data")
         End If
         ' The template database is copied from the application folder only when no user copy
         ' exists, so existing data is never overwritten.
-        If My.Computer.FileSystem.FileExists(My_Documents + "\Films\Data\DataMoviesDB.mdb") = False Then My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath + "\DataMoviesDB.mdb", My_Documents + "\Films\Data\DataMoviesDB.mdb", False)
+        If My.Computer.FileSystem.FileExists(DossierDonneesLocales + "\Films\Data\DataMoviesDB.mdb") = False Then My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath + "\DataMoviesDB.mdb", DossierDonneesLocales + "\Films\Data\DataMoviesDB.mdb", False)
         DatabasePath = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) + "\Films\Data"
         CNXSTRING = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" + DatabasePath + "\DataMoviesDB.mdb"
 
@@ -265,12 +265,12 @@ Partial Public Class Accueil
         BACK_COULEUR_IMAGE = GetSetting("Ulong", "ListItem", "CFI", "Gris")
 
         For iCpt = 1 To 9
-            CollecCourante = Trim(iCpt.ToString)
-            ' CollecCourante is a string used as an array index, so it is converted to an integer.
+            numCouleur = Trim(iCpt.ToString)
+            ' numCouleur is a string used as an array index, so it is converted to an integer.
             ' COULEUR and CHECK_COULEUR must already hold at least ten elements; only indices 1 to
             ' 9 are used.
-            COULEUR(CollecCourante) = GetSetting("Ulong", "ListItem", "CO" + CollecCourante, "")
-            CHECK_COULEUR(CollecCourante) = GetSetting("Ulong", "ListItem", "CCO" + CollecCourante, "0") = "1"
+            COULEUR(numCouleur) = GetSetting("Ulong", "ListItem", "CO" + numCouleur, "")
+            CHECK_COULEUR(numCouleur) = GetSetting("Ulong", "ListItem", "CCO" + numCouleur, "0") = "1"
         Next
 
         Change_Theme(NUMERO_THEME, COULEUR(1), COULEUR(2), COULEUR(3), COULEUR(4), COULEUR(5), COULEUR(6), COULEUR(7), COULEUR(8), COULEUR(9))
@@ -444,17 +444,17 @@ Partial Public Class Accueil
         Dim SFTxtboxDiametre_Left As Int32
         Dim SFBtAvers_Top As Int32
         Dim SFtxtboxPoid_Top As Int32
-        Dim vert_SF As Int32
+        Dim margeH As Int32
         Dim ecart_vert_image As Int32 'hauteur de l'ecart vertical libre
 
         Xdeb_pict_image = BtAvers.Left + BtAvers.Width - 2 * SCALEFACTORX
         SFTxtboxDiametre_Left = TxtboxDiametre.Left
         SFBtAvers_Top = BtAvers.Top
         SFtxtboxPoid_Top = txtboxPoid.Top
-        vert_SF = (22 * SCALEFACTORX)
+        margeH = (22 * SCALEFACTORX)
         ' The width is the gap between the right edge of BtAvers and TxtboxDiametre, minus a
         ' margin of 2.4 × 22 × SCALEFACTORX.
-        larg_pict_image = SFTxtboxDiametre_Left - Xdeb_pict_image - 2.4 * vert_SF
+        larg_pict_image = SFTxtboxDiametre_Left - Xdeb_pict_image - 2.4 * margeH
         ecart_vert_image = BtAvers.Top - (IDTextBox.Top + IDTextBox.Height)
         ' The height runs from the top of BtAvers down to txtboxPoid, less three fifths of the
         ' free gap below IDTextBox.
