@@ -262,7 +262,7 @@ Partial Public Class Accueil
         TsUserConnecte.Text = "        "
 
 
-        Rresize()
+        Redimensionner()
 
         Dim HB As Integer
 

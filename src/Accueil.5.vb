@@ -87,18 +87,18 @@ Partial Public Class Accueil
 
     Public Sub SaveEnregistrement()
         Dim str As String
-        Dim CBModifiee As Boolean
-        Dim CouleurModif As Boolean
-        Dim Avisible As Boolean
+        Dim MatiereRendueVisible As Boolean
+        Dim CouleurRendueVisible As Boolean
+        Dim PaysRenduVisible As Boolean
 
         ENCREATION = False
 
-        CBModifiee = False
-        Avisible = False
-        CouleurModif = False
+        MatiereRendueVisible = False
+        PaysRenduVisible = False
+        CouleurRendueVisible = False
         '*** 14/7/2025*******************************
         str = TextBoxParticularite.Text
-        If str.ToString.Length = 0 Then
+        If str.Length = 0 Then
             Try
                 ' Going through a single space makes Text really change, so change notifications
                 ' fire even when the box was already empty. InitChampsABlanc uses the same trick.
@@ -119,7 +119,7 @@ Partial Public Class Accueil
         '*** PAYS*****************************************
         If PaysComboBox.Visible = False Then
             PaysComboBox.Visible = True
-            Avisible = True
+            PaysRenduVisible = True
         End If
         str = PaysComboBox.Text
         If str <> "" Then
@@ -128,13 +128,13 @@ Partial Public Class Accueil
             End If
         End If
 
-        If Avisible Then
+        If PaysRenduVisible Then
             PaysComboBox.Visible = False
         End If
         '**************************************************
         If MatièreComboBox.Visible = False Then
             MatièreComboBox.Visible = True
-            CBModifiee = True
+            MatiereRendueVisible = True
         End If
         str = MatièreComboBox.Text
         If str <> "" Then
@@ -142,7 +142,7 @@ Partial Public Class Accueil
                 MatièreComboBox.Text = str
             End If
         End If
-        If CBModifiee Then
+        If MatiereRendueVisible Then
             MatièreComboBox.Visible = False
         End If
         '*** DEVISES ET FOIS
@@ -156,7 +156,7 @@ Partial Public Class Accueil
         '*** APPRECIATION
         If CouleurComboBox.Visible = False Then
             CouleurComboBox.Visible = True
-            CouleurModif = True
+            CouleurRendueVisible = True
         End If
         str = CouleurComboBox.Text
         If str <> "" Then
@@ -164,7 +164,7 @@ Partial Public Class Accueil
                 CouleurComboBox.Text = str
             End If
         End If
-        If CouleurModif Then
+        If CouleurRendueVisible Then
             CouleurComboBox.Visible = False
         End If
 
@@ -184,19 +184,19 @@ Partial Public Class Accueil
             End If
         End If
 
-        Dim trierPrenum As Boolean
+        Dim trieParNum As Boolean
         Try
             ' With no sorted column SortedColumn is Nothing, and the exception counts as sorted by
             ' Num, which keeps the image binding in place.
-            trierPrenum = MonnaieDataGridView.SortedColumn.Name = "Num"
+            trieParNum = MonnaieDataGridView.SortedColumn.Name = "Num"
         Catch ex As Exception
-            trierPrenum = True
+            trieParNum = True
         End Try
 
         ' Unless a new poster was just loaded or the grid is sorted by Num, the image binding is
         ' removed for the save. It is added back after the update, and LIAISON_IMAGE records
         ' whether it exists so it is never added twice.
-        If SAVE_IMAGE = False And trierPrenum = False Then
+        If SAVE_IMAGE = False And trieParNum = False Then
             AversPictureBox.DataBindings.Clear()
             LIAISON_IMAGE = False
         End If
@@ -410,24 +410,24 @@ Partial Public Class Accueil
 
         Dim ratio_bmp_picbox As Single
         Dim ratio_bmp_originel As Single
-        Dim Redimmmage As Boolean
+        Dim ImageAReduire As Boolean
         Dim valeur_zoom As Decimal
 
 
-        Redimmmage = False
+        ImageAReduire = False
         valeur_zoom = 1
 
         'ratio du picbox zone d'affichage
         ratio_bmp_picbox = AversPictureBox.Height / AversPictureBox.Width
 
-        Dim PathMonnaie As String
-        PathMonnaie = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
-        PathMonnaie = PathMonnaie & "\Films\Affiches"
+        Dim DossierAffiches As String
+        DossierAffiches = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
+        DossierAffiches = DossierAffiches & "\Films\Affiches"
 
         Dim strIniDir As String
         ' The last folder used is kept in the VB program-settings registry key. The
         ' LocalApplicationData\Films\Affiches path applies only until a folder is stored.
-        strIniDir = GetSetting("Ulong", "ListItem", "CHIM", PathMonnaie)
+        strIniDir = GetSetting("Ulong", "ListItem", "CHIM", DossierAffiches)
 
         OpenFileDialog1.InitialDirectory = strIniDir
         OpenFileDialog1.Filter = "Images (*.BMP;*.JPG;*.JPEG;*.GIF;*.PNG;*.TIFF)|*.BMP;*.JPG;*.JPEG;*.GIF;*.PNG;*.TIFF|" &
@@ -458,7 +458,7 @@ Partial Public Class Accueil
         'si hauteur*valeur_zoom > height de la picbox 
         If ratio_bmp_originel >= ratio_bmp_picbox And hauteur * valeur_zoom > AversPictureBox.Height Then
             valeur_zoom_recal = AversPictureBox.Height / hauteur * valeur_zoom
-            Redimmmage = True
+            ImageAReduire = True
         End If
 
         'si ratio_bmp_originel< ratio_bmp_picbox
@@ -466,11 +466,11 @@ Partial Public Class Accueil
         'si largeur * valeur zoom > width de la picbox
         If ratio_bmp_originel < ratio_bmp_picbox And largeur * valeur_zoom > AversPictureBox.Width Then
             valeur_zoom_recal = AversPictureBox.Width() / largeur * valeur_zoom
-            Redimmmage = True
+            ImageAReduire = True
         End If
 
         Dim Original As Image = Bmp
-        If Redimmmage Then
+        If ImageAReduire Then
             Bmp = Bmp.GetThumbnailImage(CInt(largeur * valeur_zoom_recal), CInt(hauteur * valeur_zoom_recal), Nothing, Nothing)
 
         Else
@@ -912,7 +912,7 @@ Partial Public Class Accueil
                 str_seq = SequenceTableAdapter.MaxSeq(NOM_COLLEC_COURANTE).ToString
             Catch ex2 As Exception
                 ' After a second failure numbering restarts from 0, so the new record gets 1.
-                str_seq = ("0")
+                str_seq = "0"
             End Try
         End Try
 

@@ -33,16 +33,16 @@ Partial Public Class Accueil
 
         ' The print title comes from the TIT setting and falls back to the collection name. It
         ' names the document and is passed to DataGridViewPrinter as the title.
-        Dim LT As String = GetSetting("Ulong", "ListItem", "TIT", NOM_COLLEC_COURANTE)
+        Dim TitreImpression As String = GetSetting("Ulong", "ListItem", "TIT", NOM_COLLEC_COURANTE)
 
 
 
-        MyPrintDocument.DocumentName = LT
+        MyPrintDocument.DocumentName = TitreImpression
         MyPrintDocument.DefaultPageSettings.Margins = New Drawing.Printing.Margins(40, 40, 40, 40)
         MyPrintDocument.DefaultPageSettings.Landscape = Paysage
 
 
-        MyDataGridViewPrinter = New DataGridViewPrinter(MonnaieDataGridView, MyPrintDocument, True, True, LT, New Font("Tahoma", 18, FontStyle.Bold, GraphicsUnit.Point), Color.Black, True)
+        MyDataGridViewPrinter = New DataGridViewPrinter(MonnaieDataGridView, MyPrintDocument, True, True, TitreImpression, New Font("Tahoma", 18, FontStyle.Bold, GraphicsUnit.Point), Color.Black, True)
         Dim PPD As New PrintPreviewDialog
 
         PPD.Height = 780
@@ -80,13 +80,13 @@ Partial Public Class Accueil
         ' The prompt key combines NEW_VERSION with the month number only, e.g. "2.1-7" in July. A
         ' version is therefore offered at most once a month, and the same month of a later year
         ' counts as already asked.
-        Dim P As String = DateAndTime.Month(Date.Now).ToString
-        Dim D As String = GetSetting("Ulong", "ListItem", "PMAJ", "")
-        If D = NEW_VERSION & "-" & P Then Exit Sub
+        Dim Mois As String = DateAndTime.Month(Date.Now).ToString
+        Dim DerniereProposition As String = GetSetting("Ulong", "ListItem", "PMAJ", "")
+        If DerniereProposition = NEW_VERSION & "-" & Mois Then Exit Sub
         If NEW_VERSION = "" Then Exit Sub
         ' The key is stored before the question is asked, so answering No also silences the prompt
         ' until the month changes or a newer version is announced.
-        SaveSetting("Ulong", "ListItem", "PMAJ", NEW_VERSION & "-" & P)
+        SaveSetting("Ulong", "ListItem", "PMAJ", NEW_VERSION & "-" & Mois)
         Dim RES As String = MessageBox.Show("Une version plus récente du logiciel est disponible." & vbCrLf + "Voulez-vous la télécharger maintenant ?",
                                   "Télécharger la dernière version", MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button2)
         If RES = vbYes Then MiseAjour.ShowDialog()
@@ -101,9 +101,9 @@ Partial Public Class Accueil
     End Sub
 
     Private Sub Accueil_Resize(sender As Object, e As EventArgs) Handles Me.Resize
-        Rresize()
+        Redimensionner()
     End Sub
-    Public Sub Rresize()
+    Public Sub Redimensionner()
         LARGEUR_REF = PictureSite.Width
         HAUTEUR_REF = PictureSite.Height
 
@@ -123,14 +123,14 @@ Partial Public Class Accueil
     Private Sub PositionNomCollection()
         Dim Xmin As Integer = ToolStripButton1.Bounds.Left + ToolStripButton1.Width
         Dim Xmax As Integer = ToolStripButton6.Bounds.Left
-        Dim L As Integer = TextBoxCollecCourante.Width
+        Dim LargeurNom As Integer = TextBoxCollecCourante.Width
         ' A name wider than 1.1 times the gap between the two toolbar buttons is moved off-screen
         ' to -600 rather than overlapping them. Otherwise it is centred: Xmin 100, Xmax 500 and
         ' width 200 give Left 203.
-        If L > 1.1 * (Xmax - Xmin) Then
+        If LargeurNom > 1.1 * (Xmax - Xmin) Then
             TextBoxCollecCourante.Left = -600
         Else
-            TextBoxCollecCourante.Left = Xmin + (Xmax - Xmin - L) / 2 + 3
+            TextBoxCollecCourante.Left = Xmin + (Xmax - Xmin - LargeurNom) / 2 + 3
         End If
         ' The label follows the textbox, even when the textbox is off-screen.
         LabelAfficherTout.Left = TextBoxCollecCourante.Left + (TextBoxCollecCourante.Width - LabelAfficherTout.Width) / 2
@@ -148,21 +148,21 @@ Partial Public Class Accueil
 
     Public Sub Export_excel(expImage As Boolean, HauteurImage As Integer)
         'Export Excel classique des datagridviews
-        Dim RJ As Integer = 0
-        Dim RC As Integer = 1
-        Dim VLD As String
-        Dim PNT As String = "."
+        Dim DecalageImage As Integer = 0
+        Dim LigneEntete As Integer = 1
+        Dim ValeurCellule As String
+        Dim PointDecimal As String = "."
 
-        ' With pictures, RJ shifts every data column one to the right so that column 1 holds the
+        ' With pictures, DecalageImage shifts every data column one to the right so that column 1 holds the
         ' image.
-        If expImage Then RJ = 1
+        If expImage Then DecalageImage = 1
 
         Dim wapp As Excel.Application, wsheet As Excel.Worksheet, wbook As Excel.Workbook
-        Dim i As Integer, j2 As Integer, j1 As Integer, j_avant As Integer
+        Dim i As Integer, colonneGrille As Integer, j1 As Integer, colonneFeuille As Integer
 
         Dim leftPosition As Integer, topPosition As Integer
         Dim RowPicture As Image
-        Dim strPath As String, Tmp As String
+        Dim DossierImages As String, FichierImage As String
 
         ' Excel is driven under en-US for the whole export. fr-FR is put back both before the
         ' early exit when Excel cannot start and after the export.
@@ -189,7 +189,7 @@ Partial Public Class Accueil
                 Dim di As DirectoryInfo = New DirectoryInfo(Path.GetTempPath())
                 di.CreateSubdirectory("sc")
             End If
-            strPath = Path.GetTempPath() + "sc"
+            DossierImages = Path.GetTempPath() + "sc"
         End If
 
         Try
@@ -204,69 +204,69 @@ Partial Public Class Accueil
                 wsheet.Cells(1, 1).horizontalAlignment = Excel.XlVAlign.xlVAlignCenter
             Catch ex As Exception
             End Try
-            ' Row 1 holds the merged title and row RC = 2 the headers, so grid row i lands on
+            ' Row 1 holds the merged title and row LigneEntete = 2 the headers, so grid row i lands on
             ' sheet row i + 3.
-            RC += 1
-            j_avant = 0
+            LigneEntete += 1
+            colonneFeuille = 0
             For j1 = 0 To MonnaieDataGridView.Columns.Count - 1
                 'SE CONCENTRER SRT LE PREMIER INDICE: JAUNE POUR LES NUMEROS DE COLONNE || GRIS POUR LES # ORDRE DE FICHIER
-                j2 = ORDRE_EXCEL(j1)
+                colonneGrille = ORDRE_EXCEL(j1)
                 If COLONNES_A_EXPORTER(j1) = False Then Continue For
 
-                wsheet.Cells(RC, j_avant + 1 + RJ).Value = MonnaieDataGridView.Columns(j2).HeaderText
+                wsheet.Cells(LigneEntete, colonneFeuille + 1 + DecalageImage).Value = MonnaieDataGridView.Columns(colonneGrille).HeaderText
 
                 Try
-                    wsheet.Cells(RC, j_avant + 1 + RJ).font().bold() = True
-                    wsheet.Cells(RC, j_avant + 1 + RJ).Interior.Color = System.Drawing.ColorTranslator.ToOle(System.Drawing.Color.Chartreuse)
-                    wsheet.Cells(RC, j_avant + 1 + RJ).Borders(Excel.XlBordersIndex.xlEdgeLeft).LineStyle = Excel.XlLineStyle.xlContinuous
-                    wsheet.Cells(RC, j_avant + 1 + RJ).Borders(Excel.XlBordersIndex.xlEdgeRight).LineStyle = Excel.XlLineStyle.xlContinuous
-                    wsheet.Cells(RC, j_avant + 1 + RJ).Borders(Excel.XlBordersIndex.xlEdgeBottom).LineStyle = Excel.XlLineStyle.xlContinuous
-                    wsheet.Cells(RC, j_avant + 1 + RJ).Borders(Excel.XlBordersIndex.xlEdgeTop).LineStyle = Excel.XlLineStyle.xlContinuous
+                    wsheet.Cells(LigneEntete, colonneFeuille + 1 + DecalageImage).font().bold() = True
+                    wsheet.Cells(LigneEntete, colonneFeuille + 1 + DecalageImage).Interior.Color = System.Drawing.ColorTranslator.ToOle(System.Drawing.Color.Chartreuse)
+                    wsheet.Cells(LigneEntete, colonneFeuille + 1 + DecalageImage).Borders(Excel.XlBordersIndex.xlEdgeLeft).LineStyle = Excel.XlLineStyle.xlContinuous
+                    wsheet.Cells(LigneEntete, colonneFeuille + 1 + DecalageImage).Borders(Excel.XlBordersIndex.xlEdgeRight).LineStyle = Excel.XlLineStyle.xlContinuous
+                    wsheet.Cells(LigneEntete, colonneFeuille + 1 + DecalageImage).Borders(Excel.XlBordersIndex.xlEdgeBottom).LineStyle = Excel.XlLineStyle.xlContinuous
+                    wsheet.Cells(LigneEntete, colonneFeuille + 1 + DecalageImage).Borders(Excel.XlBordersIndex.xlEdgeTop).LineStyle = Excel.XlLineStyle.xlContinuous
                 Catch ex As Exception
                 End Try
-                ' j_avant counts only exported columns, so skipped ones leave no gap in the sheet.
-                j_avant += 1
+                ' colonneFeuille counts only exported columns, so skipped ones leave no gap in the sheet.
+                colonneFeuille += 1
             Next j1
             wsheet.Rows(2).select()
             For i = 0 To MonnaieDataGridView.Rows.Count - 1
-                j_avant = 0
+                colonneFeuille = 0
                 If expImage = True Then
-                    wsheet.Rows(i + 1 + RC).RowHeight = HauteurImage
+                    wsheet.Rows(i + 1 + LigneEntete).RowHeight = HauteurImage
                     wsheet.Cells(1).ColumnWidth = HauteurImage * 0.14
                 Else
-                    wsheet.Rows(i + 1 + RC).RowHeight = 15
+                    wsheet.Rows(i + 1 + LigneEntete).RowHeight = 15
                 End If
 
                 For j1 = 0 To MonnaieDataGridView.Columns.Count - 1
-                    j2 = ORDRE_EXCEL(j1)
+                    colonneGrille = ORDRE_EXCEL(j1)
                     If COLONNES_A_EXPORTER(j1) = False Then Continue For
 
                     Try
                         ' An empty cell throws on ToString; the error is reported and the cell is
                         ' written empty.
-                        VLD = MonnaieDataGridView.Item(j2, i).Value.ToString
+                        ValeurCellule = MonnaieDataGridView.Item(colonneGrille, i).Value.ToString
                     Catch ex As Exception
                         EnvoyerPHP2("EXCEL_ERREUR_cellule", ex.Message)
-                        VLD = ""
+                        ValeurCellule = ""
                     End Try
 
                     'CONVERTIR LE CODE BINAIRE POSSESSION EN : OUI / NON
-                    If j2 = 2 Or j2 = 16 Or j2 = 20 Or j2 = 21 Then
+                    If colonneGrille = 2 Or colonneGrille = 16 Or colonneGrille = 20 Or colonneGrille = 21 Then
                         ' Values other than 1 and 0 are exported unchanged.
-                        If VLD = "1" Then VLD = "Oui"
-                        If VLD = "0" Then VLD = "Non"
+                        If ValeurCellule = "1" Then ValeurCellule = "Oui"
+                        If ValeurCellule = "0" Then ValeurCellule = "Non"
                     End If
                     If expImage = True Then
                         ' The picture is placed only while handling position 0, so it is never
                         ' added when that column is not exported.
                         If j1 = 0 Then
                             Try
-                                wsheet.Cells(RC, RJ).font().bold() = True
-                                wsheet.Cells(RC, RJ).Interior.Color = System.Drawing.ColorTranslator.ToOle(System.Drawing.Color.LightGray)
-                                wsheet.Cells(RC, RJ).Borders(Excel.XlBordersIndex.xlEdgeLeft).LineStyle = Excel.XlLineStyle.xlContinuous
-                                wsheet.Cells(RC, RJ).Borders(Excel.XlBordersIndex.xlEdgeRight).LineStyle = Excel.XlLineStyle.xlContinuous
-                                wsheet.Cells(RC, RJ).Borders(Excel.XlBordersIndex.xlEdgeBottom).LineStyle = Excel.XlLineStyle.xlContinuous
-                                wsheet.Cells(RC, RJ).Borders(Excel.XlBordersIndex.xlEdgeTop).LineStyle = Excel.XlLineStyle.xlContinuous
+                                wsheet.Cells(LigneEntete, DecalageImage).font().bold() = True
+                                wsheet.Cells(LigneEntete, DecalageImage).Interior.Color = System.Drawing.ColorTranslator.ToOle(System.Drawing.Color.LightGray)
+                                wsheet.Cells(LigneEntete, DecalageImage).Borders(Excel.XlBordersIndex.xlEdgeLeft).LineStyle = Excel.XlLineStyle.xlContinuous
+                                wsheet.Cells(LigneEntete, DecalageImage).Borders(Excel.XlBordersIndex.xlEdgeRight).LineStyle = Excel.XlLineStyle.xlContinuous
+                                wsheet.Cells(LigneEntete, DecalageImage).Borders(Excel.XlBordersIndex.xlEdgeBottom).LineStyle = Excel.XlLineStyle.xlContinuous
+                                wsheet.Cells(LigneEntete, DecalageImage).Borders(Excel.XlBordersIndex.xlEdgeTop).LineStyle = Excel.XlLineStyle.xlContinuous
                             Catch ex As Exception
                             End Try
                             ' The image and the file name are read from AversPictureBox and
@@ -279,18 +279,18 @@ Partial Public Class Accueil
                                 ' One JPEG per ID goes into the temp folder sc, and a file for the
                                 ' same ID is replaced. A failed save is ignored, which leaves
                                 ' AddPicture to report the error.
-                                Tmp = Path.Combine(strPath, IDTextBox.Text + ".jpg")
+                                FichierImage = Path.Combine(DossierImages, IDTextBox.Text + ".jpg")
                                 Try
-                                    RowPicture.Save(Tmp, Imaging.ImageFormat.Jpeg)
+                                    RowPicture.Save(FichierImage, Imaging.ImageFormat.Jpeg)
                                 Catch ex As Exception
                                 End Try
                                 ' With HauteurImage = 100, column 1 is 14 wide and the picture is
                                 ' 71 × 100 points. Its left edge sits 2 + 1.61 points inside the
                                 ' cell, rounded to an Integer.
-                                leftPosition = wsheet.Cells(i + 1 + RC, j_avant + 1).left + 2 + (HauteurImage * 0.14 * 0.115)
-                                topPosition = wsheet.Cells(i + 1 + RC, j_avant + 1).top
+                                leftPosition = wsheet.Cells(i + 1 + LigneEntete, colonneFeuille + 1).left + 2 + (HauteurImage * 0.14 * 0.115)
+                                topPosition = wsheet.Cells(i + 1 + LigneEntete, colonneFeuille + 1).top
                                 Try
-                                    wsheet.Shapes.AddPicture(Tmp, Office.MsoTriState.msoFalse, Office.MsoTriState.msoCTrue, leftPosition, topPosition, 0.71 * HauteurImage, HauteurImage)
+                                    wsheet.Shapes.AddPicture(FichierImage, Office.MsoTriState.msoFalse, Office.MsoTriState.msoCTrue, leftPosition, topPosition, 0.71 * HauteurImage, HauteurImage)
                                 Catch ex As Exception
                                     EnvoyerPHP2("EXCEL_ERREUR_wsheet.Shapes", ex.Message)
                                 End Try
@@ -298,13 +298,13 @@ Partial Public Class Accueil
                         End If
 
                     End If
-                    If j2 = 17 Or j2 = 23 Then
+                    If colonneGrille = 17 Or colonneGrille = 23 Then
                         'formattage pour été fr
-                        If VLD.Length > 6 Then
+                        If ValeurCellule.Length > 6 Then
                             ' Only values longer than 6 characters are rewritten as yyyy-MM-dd;
                             ' anything that does not parse stays as read from the grid.
                             Try
-                                VLD = DateTime.Parse(VLD).ToString("yyyy-MM-dd")
+                                ValeurCellule = DateTime.Parse(ValeurCellule).ToString("yyyy-MM-dd")
                             Catch ex As Exception
                             End Try
                         End If
@@ -312,21 +312,21 @@ Partial Public Class Accueil
 
                     ' Column 18 gets a decimal point instead of a comma, matching the en-US
                     ' culture set for the export.
-                    If j2 = 18 Then VLD = VLD.Replace(",", PNT)
+                    If colonneGrille = 18 Then ValeurCellule = ValeurCellule.Replace(",", PointDecimal)
 
                     Try
-                        wsheet.Cells(i + 1 + RC, j_avant + 1 + RJ).value = VLD
+                        wsheet.Cells(i + 1 + LigneEntete, colonneFeuille + 1 + DecalageImage).value = ValeurCellule
                     Catch ex As Exception
-                        wsheet.Cells(i + 1 + RC, j_avant + 1 + RJ).value = ""
+                        wsheet.Cells(i + 1 + LigneEntete, colonneFeuille + 1 + DecalageImage).value = ""
                     End Try
                     Try
-                        wsheet.Cells(i + 1 + RC, j_avant + 1 + RJ).Borders(Excel.XlBordersIndex.xlEdgeLeft).LineStyle = Excel.XlLineStyle.xlContinuous
-                        wsheet.Cells(i + 1 + RC, j_avant + 1 + RJ).Borders(Excel.XlBordersIndex.xlEdgeRight).LineStyle = Excel.XlLineStyle.xlContinuous
-                        wsheet.Cells(i + 1 + RC, j_avant + 1 + RJ).Borders(Excel.XlBordersIndex.xlEdgeBottom).LineStyle = Excel.XlLineStyle.xlContinuous
-                        wsheet.Cells(i + 1 + RC, j_avant + 1 + RJ).Borders(Excel.XlBordersIndex.xlEdgeTop).LineStyle = Excel.XlLineStyle.xlContinuous
+                        wsheet.Cells(i + 1 + LigneEntete, colonneFeuille + 1 + DecalageImage).Borders(Excel.XlBordersIndex.xlEdgeLeft).LineStyle = Excel.XlLineStyle.xlContinuous
+                        wsheet.Cells(i + 1 + LigneEntete, colonneFeuille + 1 + DecalageImage).Borders(Excel.XlBordersIndex.xlEdgeRight).LineStyle = Excel.XlLineStyle.xlContinuous
+                        wsheet.Cells(i + 1 + LigneEntete, colonneFeuille + 1 + DecalageImage).Borders(Excel.XlBordersIndex.xlEdgeBottom).LineStyle = Excel.XlLineStyle.xlContinuous
+                        wsheet.Cells(i + 1 + LigneEntete, colonneFeuille + 1 + DecalageImage).Borders(Excel.XlBordersIndex.xlEdgeTop).LineStyle = Excel.XlLineStyle.xlContinuous
                     Catch ex As Exception
                     End Try
-                    j_avant += 1
+                    colonneFeuille += 1
                 Next j1
             Next i
 
