@@ -1,6 +1,3 @@
-Imports Collec.CacheGenerator
-Imports Collec.Outils
-Imports Collec.SharedResources
 Imports System.Data.SqlClient
 Imports Excel = Microsoft.Office.Interop.Excel
 
@@ -82,12 +79,12 @@ Partial Public Class Accueil
     End Function
     ''' <summary>
     ''' Applies the saved "HFR" visibility flags to the grid columns, the export list and the
-    ''' matching edit controls, then restores the saved column order and widths. B holds indexes 0
+    ''' matching edit controls, then restores the saved column order and widths. ColonneVisible holds indexes 0
     ''' to 31, so the grid may have at most 32 columns.
     ''' </summary>
     Public Sub initchamp()
         Dim P As Integer
-        Dim B(31) As Boolean
+        Dim ColonneVisible(31) As Boolean
         Dim i As Integer
 
         ' Column 0 is always exported whatever its saved flag.
@@ -96,63 +93,63 @@ Partial Public Class Accueil
         For i = 1 To MonnaieDataGridView.ColumnCount - 1
             ' A missing setting defaults to "True", so new columns start visible. The stored
             ' string is converted to Boolean on assignment.
-            B(i) = GetSetting("Ulong", "ListItem", "HFR" + Str(i), "True")
-            MonnaieDataGridView.Columns.Item(i).Visible = B(i)
-            COLONNES_A_EXPORTER(i) = B(i)
+            ColonneVisible(i) = GetSetting("Ulong", "ListItem", "HFR" + Str(i), "True")
+            MonnaieDataGridView.Columns.Item(i).Visible = ColonneVisible(i)
+            COLONNES_A_EXPORTER(i) = ColonneVisible(i)
         Next i
         '------------------
-        TextBoxParticularite.Visible = B(1)
-        Label14.Visible = B(1)
-        CheckBoxPercee.Visible = B(2)
-        TxtboxDiametre.Visible = B(3)
-        Label7.Visible = B(3)
-        MatièreComboBox.Visible = B(4)
-        MatièreLabel.Visible = B(4)
-        Button12.Visible = B(4)
-        txtBoxPosition.Visible = B(5)
-        Label11.Visible = B(5)
-        CouleurComboBox.Visible = B(6)
-        EpoqueLabel.Visible = B(6)
-        Button11.Visible = B(6)
-        TextBoxEtat.Visible = B(7)
-        Label15.Visible = B(7)
-        txtboxNbTirages.Visible = B(8)
-        Label6.Visible = B(8)
-        txtboxRangee.Visible = B(9)
-        Label10.Visible = B(9)
-        TextBoxClasseur.Visible = B(10)
-        Label20.Visible = B(10)
-        TxtBoxPage.Visible = B(11)
-        Label9.Visible = B(11)
-        PaysComboBox.Visible = B(12)
-        PaysLabel.Visible = B(12)
-        Button6.Visible = B(12)
-        TextBoxRecompense.Visible = B(13)
-        Label4.Visible = B(13)
-        TextBoxGraveur.Visible = B(14)
-        Label16.Visible = B(14)
-        ComboBoxCategorie.Visible = B(15)
-        Label12.Visible = B(15)
-        Button9.Visible = B(15)
-        CheckBoxPossession.Visible = B(16)
-        TxtBoxDateAcq.Visible = B(17)
-        Label13.Visible = B(17)
-        DateTimePicker1.Visible = B(17)
-        ValeurEstimeeTextBox.Visible = B(18)
-        Label21.Visible = B(18)
-        QuantitéTextBox.Visible = B(19)
-        Label22.Visible = B(19)
-        CheckBoxAacheter.Visible = B(20)
-        Button4.Visible = B(21)
+        TextBoxParticularite.Visible = ColonneVisible(1)
+        Label14.Visible = ColonneVisible(1)
+        CheckBoxPercee.Visible = ColonneVisible(2)
+        TxtboxDiametre.Visible = ColonneVisible(3)
+        Label7.Visible = ColonneVisible(3)
+        MatièreComboBox.Visible = ColonneVisible(4)
+        MatièreLabel.Visible = ColonneVisible(4)
+        Button12.Visible = ColonneVisible(4)
+        txtBoxPosition.Visible = ColonneVisible(5)
+        Label11.Visible = ColonneVisible(5)
+        CouleurComboBox.Visible = ColonneVisible(6)
+        EpoqueLabel.Visible = ColonneVisible(6)
+        Button11.Visible = ColonneVisible(6)
+        TextBoxEtat.Visible = ColonneVisible(7)
+        Label15.Visible = ColonneVisible(7)
+        txtboxNbTirages.Visible = ColonneVisible(8)
+        Label6.Visible = ColonneVisible(8)
+        txtboxRangee.Visible = ColonneVisible(9)
+        Label10.Visible = ColonneVisible(9)
+        TextBoxClasseur.Visible = ColonneVisible(10)
+        Label20.Visible = ColonneVisible(10)
+        TxtBoxPage.Visible = ColonneVisible(11)
+        Label9.Visible = ColonneVisible(11)
+        PaysComboBox.Visible = ColonneVisible(12)
+        PaysLabel.Visible = ColonneVisible(12)
+        Button6.Visible = ColonneVisible(12)
+        TextBoxRecompense.Visible = ColonneVisible(13)
+        Label4.Visible = ColonneVisible(13)
+        TextBoxGraveur.Visible = ColonneVisible(14)
+        Label16.Visible = ColonneVisible(14)
+        ComboBoxCategorie.Visible = ColonneVisible(15)
+        Label12.Visible = ColonneVisible(15)
+        Button9.Visible = ColonneVisible(15)
+        CheckBoxPossession.Visible = ColonneVisible(16)
+        TxtBoxDateAcq.Visible = ColonneVisible(17)
+        Label13.Visible = ColonneVisible(17)
+        DateTimePicker1.Visible = ColonneVisible(17)
+        ValeurEstimeeTextBox.Visible = ColonneVisible(18)
+        Label21.Visible = ColonneVisible(18)
+        QuantitéTextBox.Visible = ColonneVisible(19)
+        Label22.Visible = ColonneVisible(19)
+        CheckBoxAacheter.Visible = ColonneVisible(20)
+        Button4.Visible = ColonneVisible(21)
         ' This only hides the lending label; showing it is decided per record when the ID changes.
-        If B(21) = False Then
+        If ColonneVisible(21) = False Then
             LabelJoursPret.Visible = False
         End If
-        TextBoxChemin.Visible = B(24)
-        Label3.Visible = B(24)
-        Button3.Visible = B(24)
-        Button5.Visible = B(24)
-        LIEN_VISIBLE = B(25)
+        TextBoxChemin.Visible = ColonneVisible(24)
+        Label3.Visible = ColonneVisible(24)
+        Button3.Visible = ColonneVisible(24)
+        Button5.Visible = ColonneVisible(24)
+        LIEN_VISIBLE = ColonneVisible(25)
         '----------------------
         If LIEN_VISIBLE = False Then
             txtboxPoid.Visible = False
@@ -173,11 +170,11 @@ Partial Public Class Accueil
             End If
         End If
         '---------
-        TextBoxCommentaires.Visible = B(26)
-        Label18.Visible = B(26)
+        TextBoxCommentaires.Visible = ColonneVisible(26)
+        Label18.Visible = ColonneVisible(26)
         '------------------
-        NotesTextBox.Visible = B(27)
-        NotesLabel.Visible = B(27)
+        NotesTextBox.Visible = ColonneVisible(27)
+        NotesLabel.Visible = ColonneVisible(27)
 
         ' After the loop above, i equals ColumnCount, so vPos spans 0 to ColumnCount and every
         ' column index from 1 upward fits.
@@ -191,7 +188,7 @@ Partial Public Class Accueil
         '-------------------------------
         For p = 1 To MonnaieDataGridView.ColumnCount - 1
             For i = 1 To MonnaieDataGridView.ColumnCount - 1
-                If p = vPos(i) And B(i) = True Then
+                If p = vPos(i) And ColonneVisible(i) = True Then
 
                     MonnaieDataGridView.Columns.Item(i).DisplayIndex = vPos(i)
                 End If
@@ -199,13 +196,13 @@ Partial Public Class Accueil
         Next p
         ' Widths are keyed by column name, including column 0. A missing, zero or non-numeric
         ' value keeps the designer width, since Val returns 0 for text.
-        Dim vWith As Integer
+        Dim vLargeur As Integer
         Dim vKey As String
         For i = 0 To MonnaieDataGridView.ColumnCount - 1
             vKey = "LAR-" & MonnaieDataGridView.Columns.Item(i).Name
-            vWith = Val(GetSetting("Ulong", "ListItem", vKey, "0"))
-            If vWith > 0 Then
-                MonnaieDataGridView.Columns.Item(i).Width = vWith
+            vLargeur = Val(GetSetting("Ulong", "ListItem", vKey, "0"))
+            If vLargeur > 0 Then
+                MonnaieDataGridView.Columns.Item(i).Width = vLargeur
             End If
         Next i
 
@@ -329,7 +326,7 @@ Partial Public Class Accueil
         Dim vChampsTexte As String()
         Dim vImage As Image()
         Dim vCheckBox As Boolean()
-        Dim vposit As Integer
+        Dim vSeq As Integer
 
 
         ' In this state copying stops once more than 35 records exist, and the purchase dialog is
@@ -420,9 +417,9 @@ Partial Public Class Accueil
         ' The copy is numbered one past the highest sequence value of the current collection, and
         ' that value is stored back before use. With a maximum of 41, the copy becomes 42 and the
         ' sequence becomes 42.
-        vposit = SequenceTableAdapter.MaxSeq(NOM_COLLEC_COURANTE).Value
-        SequenceTableAdapter.MettreAJourSequence(vposit + 1, NOM_COLLEC_COURANTE)
-        Me.IDTextBox.Text = vposit + 1
+        vSeq = SequenceTableAdapter.MaxSeq(NOM_COLLEC_COURANTE).Value
+        SequenceTableAdapter.MettreAJourSequence(vSeq + 1, NOM_COLLEC_COURANTE)
+        Me.IDTextBox.Text = vSeq + 1
         '---------------------------
         InitChampsABlanc()
 
@@ -454,35 +451,35 @@ Partial Public Class Accueil
         Me.TextBoxEtat.Text = vChampsTexte(27)
         'traitement des checkbox
         If (vCheckBox(1)) = True Then
-            Me.CheckBoxPossession.CheckState = 1
-            Me.CheckBoxPossession.Checked = 1
+            Me.CheckBoxPossession.CheckState = CheckState.Checked
+            Me.CheckBoxPossession.Checked = True
         Else
-            Me.CheckBoxPossession.CheckState = 0
-            Me.CheckBoxPossession.Checked = 0
+            Me.CheckBoxPossession.CheckState = CheckState.Unchecked
+            Me.CheckBoxPossession.Checked = False
         End If
         '----------------------------
         If (vCheckBox(2)) = True Then
-            Me.CheckBoxPercee.CheckState = 1
-            Me.CheckBoxPercee.Checked = 1
+            Me.CheckBoxPercee.CheckState = CheckState.Checked
+            Me.CheckBoxPercee.Checked = True
         Else
-            Me.CheckBoxPercee.CheckState = 0
-            Me.CheckBoxPercee.Checked = 0
+            Me.CheckBoxPercee.CheckState = CheckState.Unchecked
+            Me.CheckBoxPercee.Checked = False
         End If
         '----------------------------
         If (vCheckBox(3)) = True Then
-            Me.CheckBoxAacheter.CheckState = 1
-            Me.CheckBoxAacheter.Checked = 1
+            Me.CheckBoxAacheter.CheckState = CheckState.Checked
+            Me.CheckBoxAacheter.Checked = True
         Else
-            Me.CheckBoxAacheter.CheckState = 0
-            Me.CheckBoxAacheter.Checked = 0
+            Me.CheckBoxAacheter.CheckState = CheckState.Unchecked
+            Me.CheckBoxAacheter.Checked = False
         End If
         '----------------------------
         If (vCheckBox(4)) = True Then
-            Me.CheckBoxPrété.CheckState = 1
-            Me.CheckBoxPrété.Checked = 1
+            Me.CheckBoxPrété.CheckState = CheckState.Checked
+            Me.CheckBoxPrété.Checked = True
         Else
-            Me.CheckBoxPrété.CheckState = 0
-            Me.CheckBoxPrété.Checked = 0
+            Me.CheckBoxPrété.CheckState = CheckState.Unchecked
+            Me.CheckBoxPrété.Checked = False
         End If
         ' After Possession, whose ticking puts the default quantity.
         Me.QuantitéTextBox.Text = vChampsTexte(9)
@@ -498,7 +495,7 @@ Partial Public Class Accueil
             Exit Sub
         End Try
         ' Str adds a leading space before the new number in this message.
-        MsgBox("La fiche numéro " & vChampsTexte(0) & " a été copiée sous le numéro " & Str(vposit + 1) & vbCrLf & vbCrLf & "Vous pouvez modifier les informations de la fiche " & Str(vposit + 1), MsgBoxStyle.OKOnly, "Fiche copiée avec succès")
+        MsgBox("La fiche numéro " & vChampsTexte(0) & " a été copiée sous le numéro " & Str(vSeq + 1) & vbCrLf & vbCrLf & "Vous pouvez modifier les informations de la fiche " & Str(vSeq + 1), MsgBoxStyle.OKOnly, "Fiche copiée avec succès")
 
     End Sub
 
@@ -562,7 +559,7 @@ Partial Public Class Accueil
 
     Private Sub SupprimerFiche()
         Dim reponse As String
-        Dim vposit As Integer
+        Dim vSeq As Integer
         Dim nbSelect As Integer
         Dim i As Single
         Dim j As Integer
@@ -607,8 +604,8 @@ Partial Public Class Accueil
                     maj_total()
                     ' The sequence is rewritten only after the adapter has saved the deletion, so
                     ' the query runs on the table without the removed rows.
-                    vposit = MonnaieTableAdapter.ScalarQuery(NOM_COLLEC_COURANTE)
-                    SequenceTableAdapter.MettreAJourSequence(vposit, NOM_COLLEC_COURANTE)
+                    vSeq = MonnaieTableAdapter.ScalarQuery(NOM_COLLEC_COURANTE)
+                    SequenceTableAdapter.MettreAJourSequence(vSeq, NOM_COLLEC_COURANTE)
 
                 Catch ex As Exception
                     MsgBox(ex.Message, MsgBoxStyle.Information, "Erreur")
@@ -626,8 +623,8 @@ Partial Public Class Accueil
                     Me.MonnaieBindingSource.EndEdit()
                     Me.MonnaieTableAdapter.Update(Me.MonnaieDBDataSet.Monnaie)
                     maj_total()
-                    vposit = MonnaieTableAdapter.ScalarQuery(NOM_COLLEC_COURANTE)
-                    SequenceTableAdapter.MettreAJourSequence(vposit, NOM_COLLEC_COURANTE)
+                    vSeq = MonnaieTableAdapter.ScalarQuery(NOM_COLLEC_COURANTE)
+                    SequenceTableAdapter.MettreAJourSequence(vSeq, NOM_COLLEC_COURANTE)
 
                 Catch ex As Exception
                     MsgBox(ex.Message, MsgBoxStyle.Information, "Erreur")
@@ -653,14 +650,13 @@ Partial Public Class Accueil
         If Me.CheckBoxPrété.Checked Then
             If Me.TextBoxDatePret.Text <> "" Then
                 Dim vdate As String
-                Dim vtext As String
                 vdate = Me.TextBoxDatePret.Text
 
                 If IsDate(vdate) Then
 
                     Dim vnbjour As Integer
                     Dim vdatePret As Date
-                    Dim cadeau As String
+                    Dim vUnite As String
 
                     vdatePret = vdate
                     ' DateDiff counts calendar-day boundaries, so an item lent late yesterday
@@ -669,9 +665,9 @@ Partial Public Class Accueil
                     vnbjour = DateDiff(DateInterval.Day, vdatePret, Now())
                     If vnbjour > 1 Then
 
-                        cadeau = " jours"
+                        vUnite = " jours"
                     Else
-                        cadeau = " jour"
+                        vUnite = " jour"
                     End If
                     If vnbjour > 0 Then
                         If CACHERLABELJOURSPRET = False Then
@@ -679,8 +675,7 @@ Partial Public Class Accueil
                                 LabelJoursPret.Visible = True
                             End If
                         End If
-                        vtext = "Prété depuis " & vnbjour & cadeau
-                        Me.LabelJoursPret.Text = vtext
+                        Me.LabelJoursPret.Text = "Prété depuis " & vnbjour & vUnite
                     End If
                 End If
             End If
