@@ -108,7 +108,7 @@ Partial Public Class Accueil
 
 
     Sub ImpressionMultiple()
-        Dim N As Integer, i As Integer, x As String
+        Dim N As Integer, i As Integer, reponse As String
 
         N = MonnaieDataGridView.RowCount
         ' An empty grid stops here before any confirmation or printer dialog.
@@ -117,13 +117,13 @@ Partial Public Class Accueil
             Exit Sub
         End If
 
-        x = MsgBox("Confimez vous l'impression de " & Str(N) & " fiches ?" & vbCrLf & vbCrLf &
+        reponse = MsgBox("Confimez vous l'impression de " & Str(N) & " fiches ?" & vbCrLf & vbCrLf &
                    "Remarque :" & vbCrLf &
                    "vous avez la possibilité de restreindre le nombre de fiches à imprimer à une sélection. " & vbCrLf &
                    "Pour cela cliquez sur 'NON', et appliquez une recherche (menu Rechercher) avant de lancer cette impression",
                     vbYesNo, "Confirmation d'impression")
         ' A No answer leaves before any printer dialog is shown.
-        If x = 7 Then ' 7 correspond à "non"   6 : oui
+        If reponse = vbNo Then
             Exit Sub
         End If
 
@@ -180,7 +180,7 @@ Partial Public Class Accueil
     Sub AperçuMultiple()
         Dim N As Integer
         Dim i As Integer
-        Dim x As String
+        Dim reponse As String
 
         N = MonnaieDataGridView.RowCount
         ' An empty grid stops before the page setup and the preview loop.
@@ -220,10 +220,10 @@ Partial Public Class Accueil
 
 
             ' The user is asked only once, after the fifth preview, and only when there are more
-            ' than 7 records. Answering No (7) stops the remaining previews.
+            ' than 7 records. Answering No stops the remaining previews.
             If i = 5 And N > 7 Then
-                x = MsgBox("Souhaitez-vous continuer et visualiser tous les aperçus ? ", vbYesNo, "Aperçus")
-                If x = 7 Then Exit Sub
+                reponse = MsgBox("Souhaitez-vous continuer et visualiser tous les aperçus ? ", vbYesNo, "Aperçus")
+                If reponse = vbNo Then Exit Sub
             End If
         Next
 
@@ -244,7 +244,7 @@ Partial Public Class Accueil
     ''' </summary>
     Private Sub pDoc_PrintPage(sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles pDoc.PrintPage
         Dim i As Integer
-        Dim aIgnorer(30) As Boolean
+        Dim aImprimer(30) As Boolean
         Dim largeur As Integer, hauteur As Integer, decalageH As Integer, decalageV As Integer
 
 
@@ -262,7 +262,7 @@ Partial Public Class Accueil
                 ' Str adds a leading space for positive numbers, so the keys read are "HFR 1" to
                 ' "HFR 30". A missing key defaults to "True", so the section prints. A True entry
                 ' prints the matching section. Index 0 is never read.
-                aIgnorer(i) = CBool(GetSetting("Ulong", "ListItem", "HFR" & Str(i), "True"))
+                aImprimer(i) = CBool(GetSetting("Ulong", "ListItem", "HFR" & Str(i), "True"))
             Next
 
 
@@ -285,8 +285,6 @@ Partial Public Class Accueil
                 TailleImage = AversPictureBox.Image.Height * cof
                 ' From here largeur holds the drawn image width, not the paper width.
                 largeur = AversPictureBox.Image.Width * cof
-                Dim largeurRetenue As Integer
-                largeurRetenue = AversPictureBox.Image.Height
                 ' This centres the image on the page. Example: width 827 and an image 300 wide
                 ' gives 263.5, rounded on assignment to the Integer.
                 decalageH = (e.PageBounds.Width - largeur) / 2
@@ -305,135 +303,135 @@ Partial Public Class Accueil
             '********************************** Titre - numéro de fiche et ici.. page
             ' Particularité
             Dim Particularite As String = Me.TextBoxParticularite.Text
-            ' This is the gap before Particularite, so a longer text starts further left. Example:
+            ' nbEspaces is the number of spaces before Particularite, so a longer text starts further left. Example:
             ' 10 characters gives Int(36) = 36 spaces, 40 gives 3. It never goes below 3, so 50
             ' characters also gives 3.
-            Dim largeurDisponible As Integer = max(3, Int(-1.1 * Particularite.Length + 47))
-            Dim Titre As String = "Fiche " & Me.IDTextBox.Text & Space(largeurDisponible) & Particularite
+            Dim nbEspaces As Integer = max(3, Int(-1.1 * Particularite.Length + 47))
+            Dim titreFiche As String = "Fiche " & Me.IDTextBox.Text & Space(nbEspaces) & Particularite
 
             ' The title box is 680 by 25 at (60, 65), with a green border and left-aligned text.
-            Dim fullFooterFont = New System.Drawing.Font("Arial", 14, FontStyle.Bold)
-            Dim fullFooterBrush = New System.Drawing.SolidBrush(Color.MidnightBlue)
+            Dim policeTitre = New System.Drawing.Font("Arial", 14, FontStyle.Bold)
+            Dim pinceauTitre = New System.Drawing.SolidBrush(Color.MidnightBlue)
             Dim xLeft As Single = 60
             Dim yTop As Single = 65
             Dim xWidth As Single = 680
             Dim yHeight As Single = 25
-            Dim fullFooterRectangle = New RectangleF(xLeft, yTop, xWidth, yHeight)
+            Dim rectangleTitre = New RectangleF(xLeft, yTop, xWidth, yHeight)
             Dim mypen As Pen = New Pen(Drawing.Color.Green)
             e.Graphics.DrawRectangle(mypen, xLeft, yTop, xWidth, yHeight)
-            Dim fullFooterStringFormat = New StringFormat()
-            fullFooterStringFormat.Alignment = StringAlignment.Near
-            e.Graphics.DrawString(Titre, fullFooterFont, fullFooterBrush, fullFooterRectangle, fullFooterStringFormat)
+            Dim formatTitre = New StringFormat()
+            formatTitre.Alignment = StringAlignment.Near
+            e.Graphics.DrawString(titreFiche, policeTitre, pinceauTitre, rectangleTitre, formatTitre)
 
 
 
             ' Each row is 50 units high. The label sits at the row top and the value 20 below it,
             ' indented.
-            Dim nbght As Integer = 50
+            Dim hauteurLigne As Integer = 50
             '*************************** Tirages *************************************
-            If aIgnorer(8) Then
+            If aImprimer(8) Then
                 NbLignes = NbLignes + 1
 
-                Dim FrontEtUriage As String
-                FrontEtUriage = Me.txtboxNbTirages.Text
+                Dim acteurs As String
+                acteurs = Me.txtboxNbTirages.Text
                 ' The list is capped at 83 characters before the comma trimming below.
-                FrontEtUriage = Mid(FrontEtUriage, 1, 83)
+                acteurs = Mid(acteurs, 1, 83)
                 Try
-                    Dim Lg As Integer = FrontEtUriage.Length
+                    Dim Lg As Integer = acteurs.Length
                     ' This scans backward from the end down to character 55 and cuts at the last
                     ' comma found, dropping the comma and everything after it. Mid is 1-based and
                     ' Remove is 0-based, hence j - 1. Example: 83 characters with the last comma
                     ' at 70 keep the first 69. Text under 55 characters never enters the loop.
                     For j As Integer = Lg To 55 Step -1
-                        Dim ch As String = Mid(FrontEtUriage, j, 1)
+                        Dim ch As String = Mid(acteurs, j, 1)
 
                         If ch = "," Then
-                            If (j - 1 > 0 And FrontEtUriage.Length - j + 1 > 0) Then
-                                FrontEtUriage = FrontEtUriage.Remove(j - 1, FrontEtUriage.Length - j + 1)
+                            If (j - 1 > 0 And acteurs.Length - j + 1 > 0) Then
+                                acteurs = acteurs.Remove(j - 1, acteurs.Length - j + 1)
                             End If
                             Exit For
                         End If
                     Next
                 Catch ex As Exception
                 End Try
-                e.Graphics.DrawString("Avec:", polBig, Brushes.Blue, 95, decalageV + nbght * NbLignes)
-                e.Graphics.DrawString(FrontEtUriage, pol, Brushes.Maroon, 115, decalageV + 20 + nbght * NbLignes)
+                e.Graphics.DrawString("Avec:", polBig, Brushes.Blue, 95, decalageV + hauteurLigne * NbLignes)
+                e.Graphics.DrawString(acteurs, pol, Brushes.Maroon, 115, decalageV + 20 + hauteurLigne * NbLignes)
             End If
 
             '*************************** Titre original    ***********************************
             ' défini dans la configuration par le choix de "Titre Libre" pour "sous tire".
-            If aIgnorer(10) Then
+            If aImprimer(10) Then
                 NbLignes = NbLignes + 1
-                e.Graphics.DrawString("Titre Original:", polBig, Brushes.Blue, 95, decalageV + nbght * NbLignes)
-                e.Graphics.DrawString(LCase(TextBoxClasseur.Text), pol, Brushes.Maroon, 115, decalageV + 20 + nbght * NbLignes)
+                e.Graphics.DrawString("Titre Original:", polBig, Brushes.Blue, 95, decalageV + hauteurLigne * NbLignes)
+                e.Graphics.DrawString(LCase(TextBoxClasseur.Text), pol, Brushes.Maroon, 115, decalageV + 20 + hauteurLigne * NbLignes)
             End If
 
             '**********************Réalisateur et Durée***********************************************************
             ' Réalisateur et durée sont sur la même ligne
-            If aIgnorer(3) Or aIgnorer(11) Then
+            If aImprimer(3) Or aImprimer(11) Then
                 NbLignes = NbLignes + 1
             End If
 
             'Realisateur
-            If aIgnorer(3) Then
-                e.Graphics.DrawString("Réalisateur:", polBig, Brushes.Blue, 95, decalageV + nbght * NbLignes)
-                e.Graphics.DrawString(TxtboxDiametre.Text, pol, Brushes.Maroon, 115, decalageV + 20 + nbght * NbLignes)
+            If aImprimer(3) Then
+                e.Graphics.DrawString("Réalisateur:", polBig, Brushes.Blue, 95, decalageV + hauteurLigne * NbLignes)
+                e.Graphics.DrawString(TxtboxDiametre.Text, pol, Brushes.Maroon, 115, decalageV + 20 + hauteurLigne * NbLignes)
             End If
 
-            If aIgnorer(11) Then
-                e.Graphics.DrawString("Durée:", polBig, Brushes.Blue, 450, decalageV + nbght * NbLignes)
-                e.Graphics.DrawString(TxtBoxPage.Text, pol, Brushes.Maroon, 470, decalageV + 20 + nbght * NbLignes)
+            If aImprimer(11) Then
+                e.Graphics.DrawString("Durée:", polBig, Brushes.Blue, 450, decalageV + hauteurLigne * NbLignes)
+                e.Graphics.DrawString(TxtBoxPage.Text, pol, Brushes.Maroon, 470, decalageV + 20 + hauteurLigne * NbLignes)
             End If
 
 
             ' Genre et Année  ***********************
-            If aIgnorer(4) Or aIgnorer(5) Then
+            If aImprimer(4) Or aImprimer(5) Then
                 NbLignes = NbLignes + 1
             End If
 
             'genre
-            If aIgnorer(4) Then
-                e.Graphics.DrawString("Genre:", polBig, Brushes.Blue, 95, decalageV + nbght * NbLignes)
-                e.Graphics.DrawString(MatièreComboBox.Text, pol, Brushes.Maroon, 115, decalageV + 20 + nbght * NbLignes)
+            If aImprimer(4) Then
+                e.Graphics.DrawString("Genre:", polBig, Brushes.Blue, 95, decalageV + hauteurLigne * NbLignes)
+                e.Graphics.DrawString(MatièreComboBox.Text, pol, Brushes.Maroon, 115, decalageV + 20 + hauteurLigne * NbLignes)
             End If
 
             'année
-            If aIgnorer(5) Then
-                e.Graphics.DrawString("Année", polBig, Brushes.Blue, 450, decalageV + nbght * NbLignes)
-                e.Graphics.DrawString(txtBoxPosition.Text, pol, Brushes.Maroon, 470, decalageV + 20 + nbght * NbLignes)
+            If aImprimer(5) Then
+                e.Graphics.DrawString("Année", polBig, Brushes.Blue, 450, decalageV + hauteurLigne * NbLignes)
+                e.Graphics.DrawString(txtBoxPosition.Text, pol, Brushes.Maroon, 470, decalageV + 20 + hauteurLigne * NbLignes)
             End If
 
 
             '*************************** Graveur et pays ***********************************
-            If aIgnorer(14) Or aIgnorer(7) Then
+            If aImprimer(14) Or aImprimer(7) Then
                 NbLignes = NbLignes + 1
             End If
             ' Graveur
-            If aIgnorer(14) Then
-                Dim lecode As String
+            If aImprimer(14) Then
+                Dim libelle As String
                 ' In VB, Nothing compares equal to "", so an unset label also falls back to the
                 ' default text.
-                If LIBELLE_PARTICULARITE <> "" Then lecode = LIBELLE_PARTICULARITE & ":" Else lecode = "Particularité:"
+                If LIBELLE_PARTICULARITE <> "" Then libelle = LIBELLE_PARTICULARITE & ":" Else libelle = "Particularité:"
 
-                e.Graphics.DrawString(lecode, polBig, Brushes.Blue, 95, decalageV + nbght * NbLignes)
-                e.Graphics.DrawString(TextBoxGraveur.Text, pol, Brushes.Maroon, 115, decalageV + 20 + nbght * NbLignes)
+                e.Graphics.DrawString(libelle, polBig, Brushes.Blue, 95, decalageV + hauteurLigne * NbLignes)
+                e.Graphics.DrawString(TextBoxGraveur.Text, pol, Brushes.Maroon, 115, decalageV + 20 + hauteurLigne * NbLignes)
             End If
 
             'état
-            If aIgnorer(7) Then
-                Dim lecode As String
-                If LIBELLE_PAYS <> "" Then lecode = LIBELLE_PAYS & ":" Else lecode = "pays:"
+            If aImprimer(7) Then
+                Dim libelle As String
+                If LIBELLE_PAYS <> "" Then libelle = LIBELLE_PAYS & ":" Else libelle = "pays:"
 
-                e.Graphics.DrawString(lecode, polBig, Brushes.Blue, 450, decalageV + nbght * NbLignes)
-                e.Graphics.DrawString(TextBoxEtat.Text, pol, Brushes.Maroon, 470, decalageV + 20 + nbght * NbLignes)
+                e.Graphics.DrawString(libelle, polBig, Brushes.Blue, 450, decalageV + hauteurLigne * NbLignes)
+                e.Graphics.DrawString(TextBoxEtat.Text, pol, Brushes.Maroon, 470, decalageV + 20 + hauteurLigne * NbLignes)
             End If
 
             Dim noteRésumé As String = ""
 
             '===============================RESUME==========================
-            If aIgnorer(27) Then
+            If aImprimer(27) Then
                 NbLignes = NbLignes + 1
-                e.Graphics.DrawString("Résumé:", polBig, Brushes.Blue, 95, decalageV + nbght * NbLignes)
+                e.Graphics.DrawString("Résumé:", polBig, Brushes.Blue, 95, decalageV + hauteurLigne * NbLignes)
                 noteRésumé = NotesTextBox.Text
                 ' Long summaries are cut to 1876 characters plus " ...", which is 1880 in all, the
                 ' same limit as the test. The text is trimmed before the cut.
@@ -444,7 +442,7 @@ Partial Public Class Accueil
                 Dim Font1 As New System.Drawing.Font("Arial", 12)
                 Dim Brush1 As New System.Drawing.SolidBrush(System.Drawing.Color.Maroon)
                 Dim xLeft1 As Single = 100
-                Dim yTop1 As Single = decalageV + 20 + nbght * NbLignes
+                Dim yTop1 As Single = decalageV + 20 + hauteurLigne * NbLignes
                 Dim xWidth1 As Single = 600
                 Dim yHeight1 As Single = 600
                 Dim Rectangle1 As System.Drawing.RectangleF = New System.Drawing.RectangleF(xLeft1, yTop1, xWidth1, yHeight1)
@@ -458,33 +456,33 @@ Partial Public Class Accueil
 
 
             '***************************
-            Dim pes As New Drawing.Font("Arial", 12)
-            Dim sfes As New StringFormat()
-            sfes.Alignment = StringAlignment.Near
+            Dim policeResume As New Drawing.Font("Arial", 12)
+            Dim formatResume As New StringFormat()
+            formatResume.Alignment = StringAlignment.Near
             ' The summary's wrapped height at width 600 sets how many 50-unit rows the notes are
             ' pushed down. Example: 300 high gives 300 \ 42 = 7, then 8 rows. When the summary is
             ' not printed, noteRésumé is "", and at least 2 rows are still added.
-            Dim bounds2 = e.Graphics.MeasureString(noteRésumé, pes, 600, sfes)
-            Dim nb As Integer
-            nb = bounds2.Height \ 42
-            nb = max(1, nb) + 1
-            NbLignes = NbLignes + nb
+            Dim tailleResume = e.Graphics.MeasureString(noteRésumé, policeResume, 600, formatResume)
+            Dim nbLignesResume As Integer
+            nbLignesResume = tailleResume.Height \ 42
+            nbLignesResume = max(1, nbLignesResume) + 1
+            NbLignes = NbLignes + nbLignesResume
 
 
             '=============================Notes============================================
-            If aIgnorer(26) Then
+            If aImprimer(26) Then
 
-                Dim MaChaine As String
+                Dim libelle As String
                 ' An empty or unset label falls back to "Notes personnelles:".
-                If LIBELLE_NOTESPERSO <> "" Then MaChaine = LIBELLE_NOTESPERSO & ":" Else MaChaine = "Notes personnelles:"
-                e.Graphics.DrawString(MaChaine, polBig, Brushes.Blue, 95, decalageV + nbght * NbLignes)
+                If LIBELLE_NOTESPERSO <> "" Then libelle = LIBELLE_NOTESPERSO & ":" Else libelle = "Notes personnelles:"
+                e.Graphics.DrawString(libelle, polBig, Brushes.Blue, 95, decalageV + hauteurLigne * NbLignes)
 
                 Dim Text1 As String = Me.TextBoxCommentaires.Text
 
                 Dim Font1 As New System.Drawing.Font("Arial", 12)
                 Dim Brush1 As New System.Drawing.SolidBrush(System.Drawing.Color.Maroon)
                 Dim xLeft1 As Single = 100
-                Dim yTop1 As Single = decalageV + 20 + nbght * NbLignes
+                Dim yTop1 As Single = decalageV + 20 + hauteurLigne * NbLignes
                 Dim xWidth1 As Single = 600
                 Dim yHeight1 As Single = 600
                 Dim Rectangle1 As System.Drawing.RectangleF = New System.Drawing.RectangleF(xLeft1, yTop1, xWidth1, yHeight1)
@@ -496,7 +494,7 @@ Partial Public Class Accueil
                 Font1.Dispose() : Brush1.Dispose() : mypen1.Dispose()
 
             End If
-            polBig.Dispose() : pol.Dispose() : fullFooterFont.Dispose() : fullFooterBrush.Dispose() : mypen.Dispose() : pes.Dispose()
+            polBig.Dispose() : pol.Dispose() : policeTitre.Dispose() : pinceauTitre.Dispose() : mypen.Dispose() : policeResume.Dispose()
 
         Catch ex As Exception
             ' Any drawing error ends the page with a message. What was drawn before it stays on

@@ -121,14 +121,14 @@ Partial Public Class Accueil
     End Function
 
 
-    Public Sub EnvoyerPHP2(str0 As String, str1 As String)
+    Public Sub EnvoyerPHP2(evenement As String, detail As String)
         Try
             Dim Nom As String = System.Environment.MachineName & "\" & System.Environment.UserName
             Nom = Nom.Replace(" ", "_")
 
             Dim ThreadPHP As Thread
             Dim GetReq As String
-            GetReq = "https://www.editeur-logiciels.example/lanc/videotheque/am1.php?machaine=" & Nom & "|" & VERSION_COURANTE & "|" & str0 & "|" & str1
+            GetReq = "https://www.editeur-logiciels.example/lanc/videotheque/am1.php?machaine=" & Nom & "|" & VERSION_COURANTE & "|" & evenement & "|" & detail
             GetReq = GetReq.Replace(" ", "_")
             ' A raw "&" would start a new query parameter and cut the report short.
             GetReq = GetReq.Replace("&", "Etcom")
@@ -156,19 +156,19 @@ Partial Public Class Accueil
 
         Dim i As Integer
         Dim j As Integer
-        Dim pos_mot As Integer
+        Dim colonneGrille As Integer
 
-        Dim Tableau2() As Object = New Object() {}
-        Dim supprdhors As Boolean
+        Dim proprietesChargement() As Object = New Object() {}
+        Dim aExporter As Boolean
         Dim Valeur As String
-        Dim num As Integer = 0
+        Dim ligneEntete As Integer = 0
 
         Try
             objServiceManager = CreateObject("com.sun.star.ServiceManager")
             objDesktop = objServiceManager.createInstance("com.sun.star.frame.Desktop")
 
             ' An empty property array loads a new Calc document with default settings.
-            objDocument = objDesktop.loadComponentFromURL("private:factory/scalc", "_blank", 0, Tableau2)
+            objDocument = objDesktop.loadComponentFromURL("private:factory/scalc", "_blank", 0, proprietesChargement)
         Catch ex As Exception
             ' Reached when the UNO service manager cannot be created or the document cannot be
             ' loaded.
@@ -188,13 +188,13 @@ Partial Public Class Accueil
             objSheet.getCellByPosition(0, 0).CharWeight = 150
 
             objSheet.getcellbyposition(0, 0).setPropertyValue("CharColor", RGB(300, 50, 35))
-            ' Row 0 holds the merged title. The headers go in row num, and data starts at row num
+            ' Row 0 holds the merged title. The headers go in row ligneEntete, and data starts at row ligneEntete
             ' + 1.
-            num = num + 1
+            ligneEntete = ligneEntete + 1
 
 
             '*** création des biordures
-            Dim i3 As Integer = 0
+            Dim colonneFeuille As Integer = 0
 
             'Créer les structures
             oBorderLine = objServiceManager.Bridge_GetStruct("com.sun.star.table.BorderLine")
@@ -240,30 +240,30 @@ Partial Public Class Accueil
                 ' ORDRE_EXCEL maps the display position j to a grid column index.
                 ' COLONNES_A_EXPORTER is indexed by position, not by grid column. Both need at
                 ' least Columns.Count entries.
-                pos_mot = ORDRE_EXCEL(j)
-                supprdhors = COLONNES_A_EXPORTER(j)
-                If supprdhors = True Then
+                colonneGrille = ORDRE_EXCEL(j)
+                aExporter = COLONNES_A_EXPORTER(j)
+                If aExporter = True Then
 
-                    objSheet.getCellByPosition(i3, num).SetString(MonnaieDataGridView.Columns(pos_mot).HeaderText)
-                    objSheet.getcellbyposition(i3, num).SetPropertyValue("CellBackColor", RGB(66, 239, 249))
-                    objSheet.getCellByPosition(i3, num).CharWeight = 150
-                    objSheet.getCellByPosition(i3, num).tableBorder = oTableBorder
+                    objSheet.getCellByPosition(colonneFeuille, ligneEntete).SetString(MonnaieDataGridView.Columns(colonneGrille).HeaderText)
+                    objSheet.getcellbyposition(colonneFeuille, ligneEntete).SetPropertyValue("CellBackColor", RGB(66, 239, 249))
+                    objSheet.getCellByPosition(colonneFeuille, ligneEntete).CharWeight = 150
+                    objSheet.getCellByPosition(colonneFeuille, ligneEntete).tableBorder = oTableBorder
 
-                    ' i3 counts only exported columns, so skipped columns leave no gap in the
+                    ' colonneFeuille counts only exported columns, so skipped columns leave no gap in the
                     ' sheet.
-                    i3 = i3 + 1
+                    colonneFeuille = colonneFeuille + 1
                 End If
             Next
 
             For i = 0 To MonnaieDataGridView.Rows.Count - 1
-                i3 = 0
+                colonneFeuille = 0
                 For j = 0 To MonnaieDataGridView.Columns.Count - 1
-                    pos_mot = ORDRE_EXCEL(j)
-                    supprdhors = COLONNES_A_EXPORTER(j)
-                    If supprdhors = True Then
-                        Valeur = MonnaieDataGridView(pos_mot, i).Value.ToString
+                    colonneGrille = ORDRE_EXCEL(j)
+                    aExporter = COLONNES_A_EXPORTER(j)
+                    If aExporter = True Then
+                        Valeur = MonnaieDataGridView(colonneGrille, i).Value.ToString
                         ' These grid columns hold 0/1 flags. Any other value is written unchanged.
-                        If pos_mot = 2 Or pos_mot = 16 Or pos_mot = 20 Or pos_mot = 21 Then
+                        If colonneGrille = 2 Or colonneGrille = 16 Or colonneGrille = 20 Or colonneGrille = 21 Then
                             If Valeur = "1" Then
                                 Valeur = "Oui"
                             End If
@@ -272,7 +272,7 @@ Partial Public Class Accueil
                             End If
                         End If
 
-                        If pos_mot = 17 Or pos_mot = 23 Then
+                        If colonneGrille = 17 Or colonneGrille = 23 Then
                             ' Values of 6 characters or fewer, and values that do not parse with
                             ' the current culture, are written as they are.
                             If Valeur.Length > 6 Then
@@ -284,10 +284,10 @@ Partial Public Class Accueil
                             End If
                         End If
 
-                        objSheet.getCellByPosition(i3, i + 1 + num).SetString(Valeur)
-                        objSheet.getCellByPosition(i3, i + 1 + num).tableBorder = oTableBorder
+                        objSheet.getCellByPosition(colonneFeuille, i + 1 + ligneEntete).SetString(Valeur)
+                        objSheet.getCellByPosition(colonneFeuille, i + 1 + ligneEntete).tableBorder = oTableBorder
 
-                        i3 = i3 + 1
+                        colonneFeuille = colonneFeuille + 1
                     End If
                 Next
             Next
@@ -340,7 +340,7 @@ Partial Public Class Accueil
             End Try
         Catch ex As Exception
             Try
-                Dim retour As String = ShellExecute(0&, "Open", lien, "", "", 1)
+                ShellExecute(0&, "Open", lien, "", "", 1)
             Catch ex2 As Exception
                 ' Reports the chrome failure message, and only when ShellExecute also throws.
                 EnvoyerPHP2("ERREUR-LancerPageWeb3-2", ex.Message)

@@ -30,10 +30,8 @@ Partial Public Class Accueil
             Dim maTable As New DataTable("Pays")
             myDs.Tables.Clear()
             myDs.Tables.Add(maTable)
-            Dim mycnxstring As String
-            mycnxstring = CNXSTRING
             'Ouverture de la connexion
-            myCnx = New OleDbConnection(mycnxstring)
+            myCnx = New OleDbConnection(CNXSTRING)
             myCnx.Open()
             'Préparation de la commande
             myCmd.Connection = myCnx
@@ -52,7 +50,7 @@ Partial Public Class Accueil
 
                 ' The reader opened above still holds the first connection, so the insert runs on
                 ' a new one.
-                myCnx = New OleDbConnection(mycnxstring)
+                myCnx = New OleDbConnection(CNXSTRING)
                 myCnx.Open()
                 myCmd.Connection = myCnx
 
@@ -117,10 +115,8 @@ Partial Public Class Accueil
             Dim maTable As New DataTable("Categorie")
             myDs.Tables.Clear()
             myDs.Tables.Add(maTable)
-            Dim mycnxstring As String
-            mycnxstring = CNXSTRING
             'Ouverture de la connexion
-            myCnx = New OleDbConnection(mycnxstring)
+            myCnx = New OleDbConnection(CNXSTRING)
             myCnx.Open()
             'Préparation de la commande
             myCmd.Connection = myCnx
@@ -135,7 +131,7 @@ Partial Public Class Accueil
 
                 myCnx.Close()
 
-                myCnx = New OleDbConnection(mycnxstring)
+                myCnx = New OleDbConnection(CNXSTRING)
                 myCnx.Open()
                 myCmd.Connection = myCnx
 
@@ -196,10 +192,8 @@ Partial Public Class Accueil
             Dim maTable As New DataTable("Devises")
             myDs.Tables.Clear()
             myDs.Tables.Add(maTable)
-            Dim mycnxstring As String
-            mycnxstring = CNXSTRING
             'Ouverture de la connexion
-            myCnx = New OleDbConnection(mycnxstring)
+            myCnx = New OleDbConnection(CNXSTRING)
             myCnx.Open()
             'Préparation de la commande
             myCmd.Connection = myCnx
@@ -214,7 +208,7 @@ Partial Public Class Accueil
 
                 myCnx.Close()
 
-                myCnx = New OleDbConnection(mycnxstring)
+                myCnx = New OleDbConnection(CNXSTRING)
                 myCnx.Open()
                 myCmd.Connection = myCnx
 
@@ -275,10 +269,8 @@ Partial Public Class Accueil
             Dim maTable As New DataTable("Matière")
             myDs.Tables.Clear()
             myDs.Tables.Add(maTable)
-            Dim mycnxstring As String
-            mycnxstring = CNXSTRING
             'Ouverture de la connexion
-            myCnx = New OleDbConnection(mycnxstring)
+            myCnx = New OleDbConnection(CNXSTRING)
             myCnx.Open()
             'Préparation de la commande
             myCmd.Connection = myCnx
@@ -293,7 +285,7 @@ Partial Public Class Accueil
 
                 myCnx.Close()
 
-                myCnx = New OleDbConnection(mycnxstring)
+                myCnx = New OleDbConnection(CNXSTRING)
                 myCnx.Open()
                 myCmd.Connection = myCnx
 
@@ -535,12 +527,12 @@ Partial Public Class Accueil
     End Sub
     Private Sub txtLien_Click(sender As Object, e As EventArgs) Handles txtLien.Click
 
-        Dim mytest As String
-        mytest = txtLien.Text
+        Dim cible As String
+        cible = txtLien.Text
 
-        If mytest.Length > 10 Then
-            If mytest.Substring(0, 4) = "http" Then
-                LancerPageWeb3(mytest)
+        If cible.Length > 10 Then
+            If cible.Substring(0, 4) = "http" Then
+                LancerPageWeb3(cible)
                 Exit Sub
             End If
         End If
@@ -548,17 +540,15 @@ Partial Public Class Accueil
 
             ' Opens a file, folder or other shell target; when that throws, ShellExecute is tried, and
             ' only when it fails too (an empty or unknown target) is the message shown.
-            System.Diagnostics.Process.Start(mytest)
+            System.Diagnostics.Process.Start(cible)
 
         Catch ex As Exception
-            If ShellExecute(0, "open", mytest, 0, 0, 1) <= 32 Then MsgBox(ex.Message)
+            If ShellExecute(0, "open", cible, 0, 0, 1) <= 32 Then MsgBox(ex.Message)
         End Try
 
     End Sub
     Private Sub txtLien_MouseHover(sender As Object, e As EventArgs) Handles txtLien.MouseHover
-        Dim mytest As String
-        mytest = txtLien.Text
-        If mytest.Length > 1 Then
+        If txtLien.Text.Length > 1 Then
             txtLien.Cursor = Cursors.Hand
         Else
             txtLien.Cursor = Cursors.IBeam
@@ -670,15 +660,15 @@ Partial Public Class Accueil
         Dim myFile As String = ""
 
 
-        Dim stemp As String
+        Dim dossierParDefaut As String
 
 
         OpenFileDialog1.Title = "sélectionnez le chemin du film"
         ' The initial folder is chosen in this order: the directory of an existing file named in
         ' TextBoxChemin, then TextBoxChemin itself if it is an existing folder, then the last
         ' folder saved under "CHFI", then LocalApplicationData\Films\Visu.
-        stemp = System.Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\Films\Visu"
-        Dim folder_base As String = GetSetting("Ulong", "ListItem", "CHFI", stemp)
+        dossierParDefaut = System.Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\Films\Visu"
+        Dim folder_base As String = GetSetting("Ulong", "ListItem", "CHFI", dossierParDefaut)
 
 
         If My.Computer.FileSystem.FileExists(TextBoxChemin.Text) Then
@@ -766,17 +756,17 @@ Partial Public Class Accueil
 
         ' Display index changes made while DRAG_COLONNE is False are not saved.
         If DRAG_COLONNE Then
-            Dim i, val2 As Integer
+            Dim i, positionAffichage As Integer
             ' Column 0 is skipped. Only columns 1 to ColumnCount - 1 get a saved position.
             For i = 1 To MonnaieDataGridView.ColumnCount - 1
 
 
-                val2 = MonnaieDataGridView.Columns(i).DisplayIndex
+                positionAffichage = MonnaieDataGridView.Columns(i).DisplayIndex
 
                 ' Str puts a leading space before positive numbers, so column 3 at position 5 is
                 ' stored under the key "POS 3" with the value " 5". Code that reads these settings
                 ' must build the same key.
-                SaveSetting("Ulong", "ListItem", "POS" & Str(i), Str(val2))
+                SaveSetting("Ulong", "ListItem", "POS" & Str(i), Str(positionAffichage))
             Next
 
         End If
@@ -837,10 +827,8 @@ Partial Public Class Accueil
         Dim maTable As New DataTable("Monnaie")
         myDs.Tables.Clear()
         myDs.Tables.Add(maTable)
-        Dim mycnxstring As String
-        mycnxstring = CNXSTRING
         'Ouverture de la connexion
-        myCnx = New OleDbConnection(mycnxstring)
+        myCnx = New OleDbConnection(CNXSTRING)
         myCnx.Open()
         'Préparation de la commande
         myCmd.Connection = myCnx
@@ -884,14 +872,14 @@ Partial Public Class Accueil
     End Sub
 
     Public Function accespage(ByVal url As String) As Boolean
-        Dim accepated As Boolean = False
+        Dim accessible As Boolean = False
         Try
             Dim request As HttpWebRequest = WebRequest.Create(url)
             Dim response As HttpWebResponse = request.GetResponse()
 
             ' HttpWebRequest throws a WebException for error status codes. These and all other
             ' errors give False, and only status 200 counts as reachable.
-            If response.StatusCode = HttpStatusCode.OK Then accepated = True
+            If response.StatusCode = HttpStatusCode.OK Then accessible = True
             response.Close()
         Catch ex As System.Net.WebException
 
@@ -899,7 +887,7 @@ Partial Public Class Accueil
 
         End Try
 
-        Return accepated
+        Return accessible
 
     End Function
     ''' <summary>
@@ -910,7 +898,7 @@ Partial Public Class Accueil
     End Function
 
     Public Function accespageTimeOut(ByVal url As String, ByVal time_out As Integer) As Boolean
-        Dim accepated As Boolean = False
+        Dim accessible As Boolean = False
         Try
             Dim request As HttpWebRequest = WebRequest.Create(url)
             ' The timeout is in milliseconds, so 5000 waits five seconds.
@@ -918,7 +906,7 @@ Partial Public Class Accueil
 
             Dim response As HttpWebResponse = request.GetResponse()
 
-            If response.StatusCode = HttpStatusCode.OK Then accepated = True
+            If response.StatusCode = HttpStatusCode.OK Then accessible = True
             response.Close()
         Catch ex As System.Net.WebException
 
@@ -926,7 +914,7 @@ Partial Public Class Accueil
 
         End Try
 
-        Return accepated
+        Return accessible
 
     End Function
 
