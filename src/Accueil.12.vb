@@ -157,16 +157,13 @@ Partial Public Class Accueil
                 xlApp = New Excel.ApplicationClass
                 excel_ok = True
             Catch ex2 As Exception
-                Dim oDimx As Object() = {}
-
-                Dim StrX As String = ","
 
                 Try
                     ' Charge OOo startcenter
                     Dim srvMngr As Object
                     srvMngr = CreateObject("com.sun.star.ServiceManager")
-                    Dim stub As Object
-                    stub = srvMngr.createInstance("com.sun.star.frame.Desktop")
+                    Dim oDesktop As Object
+                    oDesktop = srvMngr.createInstance("com.sun.star.frame.Desktop")
                     oo_ok = True
                 Catch ex3 As Exception
                     System.Threading.Thread.CurrentThread.CurrentCulture = CultureInfo.CreateSpecificCulture("fr-FR")
@@ -283,15 +280,15 @@ Partial Public Class Accueil
             If IsConnectedToInternet() = True Then
                 Dim monWC As WebClient
                 Dim URL As String
-                Dim Title As String
+                Dim texteTelecharge As String
                 monWC = New WebClient
                 Try
                     URL = "https://www.logiciels-demo.example/lanc/videotheque/connecteurs.txt"
                     monWC.Headers.Add("User-Agent", "Videotheque")
-                    Title = monWC.DownloadString(URL)
+                    texteTelecharge = monWC.DownloadString(URL)
                     ' An empty reply leaves CHAINE_CONNECTEUR unchanged.
-                    If Title <> "" Then
-                        CHAINE_CONNECTEUR = Title
+                    If texteTelecharge <> "" Then
+                        CHAINE_CONNECTEUR = texteTelecharge
                     End If
                 Catch ex As Exception
                 End Try
@@ -304,10 +301,6 @@ Partial Public Class Accueil
 
     Private Sub VérifierNouvelleVersionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VérifierNouvelleVersionToolStripMenuItem.Click
 
-        Dim nfi As NumberFormatInfo
-        Dim separateurdecimal As String
-        nfi = System.Globalization.CultureInfo.InstalledUICulture.NumberFormat
-        separateurdecimal = nfi.NumberDecimalSeparator
 
         If IsConnectedToInternet() = False Then
             MsgBox("Veuillez vous connecter à Internet", MsgBoxStyle.Information, "Pas de connexion")
@@ -340,17 +333,17 @@ Partial Public Class Accueil
         ' As Nouvelle_version_dispo does: MiseAjour shows the version read here.
         If lastversionstr <> "" Then NEW_VERSION = lastversionstr
 
-        Dim lastv As Single = 0.0
-        Dim versionx As Single = 0.0
-        lastv = ConvertNumerique(lastversionstr)
-        versionx = ConvertNumerique(VERSION_COURANTE)
-        If lastv > versionx Then
+        Dim derniereVersion As Single = 0.0
+        Dim versionActuelle As Single = 0.0
+        derniereVersion = ConvertNumerique(lastversionstr)
+        versionActuelle = ConvertNumerique(VERSION_COURANTE)
+        If derniereVersion > versionActuelle Then
             NouvelleVersionDisponible = True
         End If
 
     End Function
 
-    Public Sub Verif_VersionDisponible_asynchroneNEW()
+    Public Sub Verif_VersionDisponible_asynchrone()
         If IsConnectedToInternet() = False Then
             Exit Sub
         End If
@@ -366,20 +359,20 @@ Partial Public Class Accueil
     ' The form's thread, where Nouvelle_version_dispo has the status labels shown.
     Private FilDeLaFenetre As SynchronizationContext
     ''' <summary>
-    ''' This runs on the thread started by Verif_VersionDisponible_asynchroneNEW, not on the form's
+    ''' This runs on the thread started by Verif_VersionDisponible_asynchrone, not on the form's
     ''' thread.
     ''' </summary>
     Public Sub Nouvelle_version_dispo()
         ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
         Dim erreur As Boolean = False
         Dim URL As String
-        Dim title As String = ""
+        Dim texteTelecharge As String = ""
         Dim monWC As WebClient
         monWC = New WebClient
         Try
             URL = "https://www.logiciels-demo.example/lanc/videotheque/version.txt"
             monWC.Headers.Add("User-Agent", "Videotheque")
-            title = monWC.DownloadString(URL)
+            texteTelecharge = monWC.DownloadString(URL)
         Catch ex As Exception
             erreur = True
         End Try
@@ -389,24 +382,24 @@ Partial Public Class Accueil
             Try
                 URL = "https://miroir.logiciels-demo.example/lanc/videotheque/version.txt"
                 monWC.Headers.Add("User-Agent", "Videotheque")
-                title = monWC.DownloadString(URL)
+                texteTelecharge = monWC.DownloadString(URL)
             Catch ex As Exception
             End Try
         End If
         Dim newversion As String = ""
         ' NEW_VERSION is overwritten only by a non-empty reply.
-        If title <> "" Then
-            newversion = title
-            NEW_VERSION = title
+        If texteTelecharge <> "" Then
+            newversion = texteTelecharge
+            NEW_VERSION = texteTelecharge
         End If
         ' If both downloads failed, newversion is empty and converts to 0, which is never above
         ' the current version, so the labels stay hidden.
         Dim lastversion As Single = 0.0
-        Dim versionx As Single = 0.0
+        Dim versionActuelle As Single = 0.0
         lastversion = ConvertNumerique(newversion)
-        versionx = ConvertNumerique(VERSION_COURANTE)
+        versionActuelle = ConvertNumerique(VERSION_COURANTE)
 
-        If lastversion > versionx Then
+        If lastversion > versionActuelle Then
             FilDeLaFenetre.Post(Sub()
                                     ToolStripNewVersionDispo.Visible = True
                                     ToolStripStatusLabel1.Visible = True
@@ -428,14 +421,14 @@ Partial Public Class Accueil
                 vers = Val(st)
             Else
                 Dim pos As Integer = InStr(st, ",")
-                Dim st1 As String = Mid(st, 1, pos - 1)
-                Dim st2 As String = Mid(st, pos + 1, st.Length)
-                vers = Val(st1)
+                Dim partieEntiere As String = Mid(st, 1, pos - 1)
+                Dim partieDecimale As String = Mid(st, pos + 1, st.Length)
+                vers = Val(partieEntiere)
                 ' A string compared with 0 is converted to a number. A fraction part that cannot
                 ' convert, such as the empty one in "3.", throws, and the catch keeps only the
                 ' whole part, 3.
-                If st2 > 0 Then
-                    vers = Val(st1) + (Val(st2) / (Math.Pow(10, st2.Length)))
+                If partieDecimale > 0 Then
+                    vers = Val(partieEntiere) + (Val(partieDecimale) / (Math.Pow(10, partieDecimale.Length)))
                 End If
 
             End If
@@ -450,15 +443,15 @@ Partial Public Class Accueil
         Dim versiontrouvee As String = ""
         Dim erreur As Boolean = False
         Dim URL As String
-        Dim title As String
+        Dim texteTelecharge As String
         Dim monWC As WebClient
         monWC = New WebClient
         Try
             URL = "https://www.logiciels-demo.example/lanc/videotheque/version.txt"
             monWC.Headers.Add("User-Agent", "Videotheque")
-            title = monWC.DownloadString(URL)
-            If title <> "" Then
-                versiontrouvee = title
+            texteTelecharge = monWC.DownloadString(URL)
+            If texteTelecharge <> "" Then
+                versiontrouvee = texteTelecharge
             End If
         Catch ex As Exception
             erreur = True
@@ -467,9 +460,9 @@ Partial Public Class Accueil
             Try
                 monWC.Headers.Add("User-Agent", "Videotheque")
                 URL = "https://miroir.logiciels-demo.example/lanc/videotheque/version.txt"
-                title = monWC.DownloadString(URL)
-                If title <> "" Then
-                    versiontrouvee = title
+                texteTelecharge = monWC.DownloadString(URL)
+                If texteTelecharge <> "" Then
+                    versiontrouvee = texteTelecharge
                 End If
             Catch ex As Exception
             End Try

@@ -58,14 +58,12 @@ Partial Public Class Accueil
         Try
             Dim fsBLOBFile As System.IO.FileStream
             Dim brBLOBReader As System.IO.StreamReader
-            Dim bytBLOBData() As Byte
             fsBLOBFile = New System.IO.FileStream(ImagePath, IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.Read)
             brBLOBReader = New System.IO.StreamReader(fsBLOBFile)
-            Dim bytRajouteBlanch As Byte() = New Byte(CInt(fsBLOBFile.Length - 1)) {}
+            Dim bytBLOBData As Byte() = New Byte(CInt(fsBLOBFile.Length - 1)) {}
             Dim NUM_NBR_octets As Integer
 
-            fsBLOBFile.Read(bytRajouteBlanch, 0, CInt(fsBLOBFile.Length))
-            bytBLOBData = bytRajouteBlanch
+            fsBLOBFile.Read(bytBLOBData, 0, CInt(fsBLOBFile.Length))
 
             NUM_NBR_octets = CInt(fsBLOBFile.Length)
 
@@ -99,7 +97,7 @@ Partial Public Class Accueil
         Dim Pic_Y As Integer
         Dim Dim_x As Integer
         Dim Dim_y As Integer
-        Dim Prop_feuille As Single
+        Dim Prop_cadre As Single
         Dim Prop_image As Single
 
         ' If either side of the box is under 270x220, both sides fall back to 270 high by 220
@@ -112,17 +110,17 @@ Partial Public Class Accueil
             Pic_X = AversPictureBox.Width
         End If
 
-        Prop_feuille = Pic_Y / Pic_X
+        Prop_cadre = Pic_Y / Pic_X
         Dim_x = memoryImage.Width
         Dim_y = memoryImage.Height
         Prop_image = Dim_y / Dim_x
 
         ' An image relatively taller than the box is limited by its height, otherwise by its
         ' width.
-        If Prop_image >= Prop_feuille And Dim_y > Pic_Y Then
+        If Prop_image >= Prop_cadre And Dim_y > Pic_Y Then
             Echelle = Pic_Y / Dim_y
         End If
-        If Prop_image < Prop_feuille And Dim_x > Pic_X Then
+        If Prop_image < Prop_cadre And Dim_x > Pic_X Then
             Echelle = Pic_X / Dim_x
         End If
         Return Echelle

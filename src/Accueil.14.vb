@@ -13,7 +13,7 @@ Partial Public Class Accueil
     ''' <summary>
     ''' Imports the first sheet of the chosen workbook through OpenOffice automation (ImporterFeuille).
     ''' </summary>
-    Private Sub ImporterListeDepuisOffice2()
+    Private Sub ImporterListeDepuisOpenOffice()
 
         Dim thechemin As String = ""
         Dim ok As Boolean = True
@@ -25,12 +25,12 @@ Partial Public Class Accueil
         Dim oArgs(-1) As Object
         Dim thepath As String = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         ' The last folder used is kept in the settings under CHFE; My Documents is the default.
-        Dim res As String = GetSetting("Ulong", "ListItem", "CHFE", thepath)
+        Dim dossierInitial As String = GetSetting("Ulong", "ListItem", "CHFE", thepath)
 
         'Sélectionner le fichier source :
         OpenFileDialog1.Title = "Importer depuis un fichier Excel ou Open Office"
         OpenFileDialog1.FileName = ""
-        OpenFileDialog1.InitialDirectory = res
+        OpenFileDialog1.InitialDirectory = dossierInitial
         OpenFileDialog1.Filter = "Fichier Excel ou OpenOffice calc (*.XLS;*.XLSX;*.ODS)|*.XLS;*.XLSX;*.ODS|All files (*.*)|*.*"
         If OpenFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             Cursor.Current = Cursors.WaitCursor
@@ -111,24 +111,24 @@ Partial Public Class Accueil
         Dim vImage As String = "" 'Image
         Dim vQuantite As String = "0" 'Nombre d'exemplaires
         Dim vPossession As String = "0" 'Possession
-        Dim cell1 As String
-        Dim cell11 As String
-        Dim cell111 As String
-        Dim cell1111 As String
+        Dim contenuLigne As String
+        Dim contenuLigneSuiv1 As String
+        Dim contenuLigneSuiv2 As String
+        Dim contenuLigneSuiv3 As String
         Dim nbErreurs As Integer = 0
         Dim CountMonaie As Integer
         Dim numero As Integer
         Dim l As Integer = 2
-        Dim q As Integer
-        Dim col As String
+        Dim numColonne As Integer
+        Dim entete As String
 
         'Numéros des colonnes du fichier
         Dim colTitre, colPublic, colSupport, colGenre, colPays, colResume, colActeurs, colParticularite, colAppreciation, colRealisateur, colOriginal, colDateAcquisition, colPrix, colAnnee, colLien, colDuree, colScenariste, colRecompense, colVu, colPossession, colEan, colExemplaires, colAVoir, colNotesPerso, colImage As Integer
 
-        Dim shpub As Boolean = False
-        Dim shsup As Boolean = False
-        Dim shgen As Boolean = False
-        Dim shapp As Boolean = False
+        Dim ajoutPublic As Boolean = False
+        Dim ajoutSupport As Boolean = False
+        Dim ajoutGenre As Boolean = False
+        Dim ajoutAppreciation As Boolean = False
 
         'Chemin de la BDD :
         Dim CX As New OleDbConnection
@@ -141,92 +141,92 @@ Partial Public Class Accueil
             SaveEnregistrement()
             'Détermine si le fichier contient 2 feuillets
             Dim i As Integer = 0
-            Dim oo As Integer = 0
-            Dim pp As Integer = 0
-            ' i is incremented before use, so columns 1 to 5 are counted and column 0 is not. oo
-            ' counts filled cells in sheet row 0, pp in sheet row 1.
+            Dim nbRemplisLigne1 As Integer = 0
+            Dim nbRemplisLigne2 As Integer = 0
+            ' i is incremented before use, so columns 1 to 5 are counted and column 0 is not. nbRemplisLigne1
+            ' counts filled cells in sheet row 0, nbRemplisLigne2 in sheet row 1.
             While i < 5
                 i = i + 1
                 If Trim(laFeuille.getcellbyposition(i, 0).String) <> "" Then
-                    oo = oo + 1
+                    nbRemplisLigne1 = nbRemplisLigne1 + 1
                 End If
                 If Trim(laFeuille.getcellbyposition(i, 1).String) <> "" Then
-                    pp = pp + 1
+                    nbRemplisLigne2 = nbRemplisLigne2 + 1
                 End If
             End While
-            Dim w As Integer = 1 'Itération feuillets
-            Dim r As Integer
-            While w <= 2   'Maximum 2 feuillets
-                q = 0
+            Dim ligneEntete As Integer = 1 'Itération feuillets
+            Dim decalageEntete As Integer
+            While ligneEntete <= 2   'Maximum 2 feuillets
+                numColonne = 0
                 ' Headings found in a title line do not stay for the row examined after it.
                 colTitre = 0 : colPublic = 0 : colSupport = 0 : colGenre = 0 : colPays = 0 : colResume = 0 : colActeurs = 0 : colParticularite = 0 : colAppreciation = 0 : colRealisateur = 0 : colOriginal = 0 : colDateAcquisition = 0 : colPrix = 0 : colAnnee = 0 : colLien = 0 : colDuree = 0 : colScenariste = 0 : colRecompense = 0 : colVu = 0 : colPossession = 0 : colEan = 0 : colExemplaires = 0 : colAVoir = 0 : colNotesPerso = 0 : colImage = 0
                 While True
-                    col = LCase(Trim(laFeuille.getcellbyposition(q, w - 1).String))
+                    entete = LCase(Trim(laFeuille.getcellbyposition(numColonne, ligneEntete - 1).String))
                     ' Blank heading cells are skipped, so headings may have gaps. The scan of the
                     ' header row ends once the column index reaches 80.
-                    While col = "" And q < 80
-                        q = q + 1
-                        col = LCase(Trim(laFeuille.getcellbyposition(q, w - 1).String))
+                    While entete = "" And numColonne < 80
+                        numColonne = numColonne + 1
+                        entete = LCase(Trim(laFeuille.getcellbyposition(numColonne, ligneEntete - 1).String))
                     End While
-                    If q >= 80 Then Exit While
+                    If numColonne >= 80 Then Exit While
                     ' The first matching test wins, so the order of these tests matters. "titre"
                     ' excludes headings containing "ori", so "Titre original" falls through to the
                     ' "original" test. A heading that matches again later overwrites the earlier
                     ' column number.
-                    If col.Contains("lien") Then
+                    If entete.Contains("lien") Then
                         ' Column numbers are stored 1-based so that 0 means "heading not found";
                         ' every read below subtracts 1.
-                        colLien = q + 1
-                    ElseIf col.Contains("titre") And Not col.Contains("ori") Then
-                        colTitre = q + 1
-                    ElseIf col.Contains("public") Then
-                        colPublic = q + 1
-                    ElseIf col.Contains("support") Then
-                        colSupport = q + 1
-                    ElseIf col.Contains("genre") Then
-                        colGenre = q + 1
-                    ElseIf col = "vu" Then
-                        colVu = q + 1
-                    ElseIf col.Contains("possession") Then
-                        colPossession = q + 1
-                    ElseIf (col.Contains("nb") Or col.Contains("nbre") Or col.Contains("nombre")) And col.Contains("exemplaire") Then
-                        colExemplaires = q + 1
-                    ElseIf col.Contains("code") And col.Contains("ean") Then
-                        colEan = q + 1
-                    ElseIf If(LIBELLE_PAYS = "", col.Contains("pays"), col.Contains(LCase(LIBELLE_PAYS))) Then
-                        colPays = q + 1
-                    ElseIf col.Contains("resum") Or col.Contains("résum") Then
-                        colResume = q + 1
-                    ElseIf col.Contains("acteur") Then
-                        colActeurs = q + 1
-                    ElseIf If(LIBELLE_PARTICULARITE = "", col.Contains("particularit"), col.Contains(LCase(LIBELLE_PARTICULARITE))) Then
-                        colParticularite = q + 1
-                    ElseIf If(LIBELLE_APPRECIATION = "", col.Contains("appreciat") Or col.Contains("appréciat"), col.Contains(LCase(LIBELLE_APPRECIATION))) Then
-                        colAppreciation = q + 1
-                    ElseIf col.Contains("realisat") Or col.Contains("réalisat") Then
-                        colRealisateur = q + 1
-                    ElseIf col.Contains("original") Then
-                        colOriginal = q + 1
-                    ElseIf If(LIBELLE_DATEACQUISITION = "", col.Contains("date") And col.Contains("acquisition"), col.Contains(LCase(LIBELLE_DATEACQUISITION))) Then
-                        colDateAcquisition = q + 1
-                    ElseIf col.Contains("prix") Then
-                        colPrix = q + 1
-                    ElseIf col.Contains("annee") Or col.Contains("année") Then
-                        colAnnee = q + 1
-                    ElseIf col.Contains("durée") Or col.Contains("duree") Then
-                        colDuree = q + 1
-                    ElseIf If(LIBELLE_SCENARISTE = "", col.Contains("scénar") Or col.Contains("scenar"), col.Contains(LCase(LIBELLE_SCENARISTE))) Then
-                        colScenariste = q + 1
-                    ElseIf If(LIBELLE_RECOMPENSE = "", col.Contains("récompense") Or col.Contains("recompense"), col.Contains(LCase(LIBELLE_RECOMPENSE))) Then
-                        colRecompense = q + 1
-                    ElseIf If(LIBELLE_NOTESPERSO = "", col.Contains("notes") And col.Contains("perso"), col.Contains(LCase(LIBELLE_NOTESPERSO))) Then
-                        colNotesPerso = q + 1
-                    ElseIf If(LIBELLE_AACQUERIR = "", col.Contains("a voir") Or col.Contains("à voir") Or col.Contains("_voir"), col.Contains(LCase(LIBELLE_AACQUERIR))) Then
-                        colAVoir = q + 1
-                    ElseIf col.Contains("image") Then
-                        colImage = q + 1
+                        colLien = numColonne + 1
+                    ElseIf entete.Contains("titre") And Not entete.Contains("ori") Then
+                        colTitre = numColonne + 1
+                    ElseIf entete.Contains("public") Then
+                        colPublic = numColonne + 1
+                    ElseIf entete.Contains("support") Then
+                        colSupport = numColonne + 1
+                    ElseIf entete.Contains("genre") Then
+                        colGenre = numColonne + 1
+                    ElseIf entete = "vu" Then
+                        colVu = numColonne + 1
+                    ElseIf entete.Contains("possession") Then
+                        colPossession = numColonne + 1
+                    ElseIf (entete.Contains("nb") Or entete.Contains("nbre") Or entete.Contains("nombre")) And entete.Contains("exemplaire") Then
+                        colExemplaires = numColonne + 1
+                    ElseIf entete.Contains("code") And entete.Contains("ean") Then
+                        colEan = numColonne + 1
+                    ElseIf If(LIBELLE_PAYS = "", entete.Contains("pays"), entete.Contains(LCase(LIBELLE_PAYS))) Then
+                        colPays = numColonne + 1
+                    ElseIf entete.Contains("resum") Or entete.Contains("résum") Then
+                        colResume = numColonne + 1
+                    ElseIf entete.Contains("acteur") Then
+                        colActeurs = numColonne + 1
+                    ElseIf If(LIBELLE_PARTICULARITE = "", entete.Contains("particularit"), entete.Contains(LCase(LIBELLE_PARTICULARITE))) Then
+                        colParticularite = numColonne + 1
+                    ElseIf If(LIBELLE_APPRECIATION = "", entete.Contains("appreciat") Or entete.Contains("appréciat"), entete.Contains(LCase(LIBELLE_APPRECIATION))) Then
+                        colAppreciation = numColonne + 1
+                    ElseIf entete.Contains("realisat") Or entete.Contains("réalisat") Then
+                        colRealisateur = numColonne + 1
+                    ElseIf entete.Contains("original") Then
+                        colOriginal = numColonne + 1
+                    ElseIf If(LIBELLE_DATEACQUISITION = "", entete.Contains("date") And entete.Contains("acquisition"), entete.Contains(LCase(LIBELLE_DATEACQUISITION))) Then
+                        colDateAcquisition = numColonne + 1
+                    ElseIf entete.Contains("prix") Then
+                        colPrix = numColonne + 1
+                    ElseIf entete.Contains("annee") Or entete.Contains("année") Then
+                        colAnnee = numColonne + 1
+                    ElseIf entete.Contains("durée") Or entete.Contains("duree") Then
+                        colDuree = numColonne + 1
+                    ElseIf If(LIBELLE_SCENARISTE = "", entete.Contains("scénar") Or entete.Contains("scenar"), entete.Contains(LCase(LIBELLE_SCENARISTE))) Then
+                        colScenariste = numColonne + 1
+                    ElseIf If(LIBELLE_RECOMPENSE = "", entete.Contains("récompense") Or entete.Contains("recompense"), entete.Contains(LCase(LIBELLE_RECOMPENSE))) Then
+                        colRecompense = numColonne + 1
+                    ElseIf If(LIBELLE_NOTESPERSO = "", entete.Contains("notes") And entete.Contains("perso"), entete.Contains(LCase(LIBELLE_NOTESPERSO))) Then
+                        colNotesPerso = numColonne + 1
+                    ElseIf If(LIBELLE_AACQUERIR = "", entete.Contains("a voir") Or entete.Contains("à voir") Or entete.Contains("_voir"), entete.Contains(LCase(LIBELLE_AACQUERIR))) Then
+                        colAVoir = numColonne + 1
+                    ElseIf entete.Contains("image") Then
+                        colImage = numColonne + 1
                     End If
-                    q = q + 1
+                    numColonne = numColonne + 1
                 End While
                 ' Only these 14 columns decide whether the sheet has something to import. Link,
                 ' price, year, date, possession, copies, EAN, image and similar columns alone are
@@ -236,16 +236,16 @@ Partial Public Class Accueil
                     ' When the first row has exactly one filled cell in columns 1 to 5 and the
                     ' second row has more, the first row is treated as a title line. Its matches
                     ' are ignored and the second row is examined as the header.
-                    If w = 1 And oo = 1 And pp > 1 Then
+                    If ligneEntete = 1 And nbRemplisLigne1 = 1 And nbRemplisLigne2 > 1 Then
                         'On ne prend pas en compte la 1ere feuille, la 2eme sera examinée 
                     Else
-                        ' r is the header row offset (0 or 1) added to every sheet row index
+                        ' decalageEntete is the header row offset (0 or 1) added to every sheet row index
                         ' below. It stays 0 when neither row has a recognised heading.
-                        r = w - 1
+                        decalageEntete = ligneEntete - 1
                         Exit While
                     End If
                 End If
-                w = w + 1
+                ligneEntete = ligneEntete + 1
             End While
 
             If MonnaieTableAdapter.CountCollecType(NOM_COLLEC_COURANTE).Value = 1 Then
@@ -281,57 +281,57 @@ Partial Public Class Accueil
                 While True
                     ' A row counts as blank when its first 8 columns (0 to 7) are all empty. Data
                     ' held only further right is ignored when finding the end.
-                    cell1 = Trim(laFeuille.getcellbyposition(0, l - 1 + r).String) &
-                        Trim(laFeuille.getcellbyposition(1, l - 1 + r).String) &
-                        Trim(laFeuille.getcellbyposition(2, l - 1 + r).String) &
-                        Trim(laFeuille.getcellbyposition(3, l - 1 + r).String) &
-                        Trim(laFeuille.getcellbyposition(4, l - 1 + r).String) &
-                        Trim(laFeuille.getcellbyposition(5, l - 1 + r).String) &
-                        Trim(laFeuille.getcellbyposition(6, l - 1 + r).String) &
-                        Trim(laFeuille.getcellbyposition(7, l - 1 + r).String)
+                    contenuLigne = Trim(laFeuille.getcellbyposition(0, l - 1 + decalageEntete).String) &
+                        Trim(laFeuille.getcellbyposition(1, l - 1 + decalageEntete).String) &
+                        Trim(laFeuille.getcellbyposition(2, l - 1 + decalageEntete).String) &
+                        Trim(laFeuille.getcellbyposition(3, l - 1 + decalageEntete).String) &
+                        Trim(laFeuille.getcellbyposition(4, l - 1 + decalageEntete).String) &
+                        Trim(laFeuille.getcellbyposition(5, l - 1 + decalageEntete).String) &
+                        Trim(laFeuille.getcellbyposition(6, l - 1 + decalageEntete).String) &
+                        Trim(laFeuille.getcellbyposition(7, l - 1 + decalageEntete).String)
 
                     ' A footer row carrying the catalogue's own signature text ends the data
                     ' range. That row itself is not imported.
-                    If cell1.Contains("www.valtatro.fr") And cell1.Contains("Ma Vidéothèque") Then
-                        lmax = l + r
+                    If contenuLigne.Contains("www.valtatro.fr") And contenuLigne.Contains("Ma Vidéothèque") Then
+                        lmax = l + decalageEntete
                         Exit While
                     End If
-                    If cell1 = "" Then
-                        cell11 = Trim(laFeuille.getcellbyposition(0, l + r).String) &
-                            Trim(laFeuille.getcellbyposition(1, l + r).String) &
-                            Trim(laFeuille.getcellbyposition(2, l + r).String) &
-                            Trim(laFeuille.getcellbyposition(3, l + r).String) &
-                            Trim(laFeuille.getcellbyposition(4, l + r).String) &
-                            Trim(laFeuille.getcellbyposition(5, l + r).String) &
-                            Trim(laFeuille.getcellbyposition(6, l + r).String) &
-                            Trim(laFeuille.getcellbyposition(7, l + r).String)
+                    If contenuLigne = "" Then
+                        contenuLigneSuiv1 = Trim(laFeuille.getcellbyposition(0, l + decalageEntete).String) &
+                            Trim(laFeuille.getcellbyposition(1, l + decalageEntete).String) &
+                            Trim(laFeuille.getcellbyposition(2, l + decalageEntete).String) &
+                            Trim(laFeuille.getcellbyposition(3, l + decalageEntete).String) &
+                            Trim(laFeuille.getcellbyposition(4, l + decalageEntete).String) &
+                            Trim(laFeuille.getcellbyposition(5, l + decalageEntete).String) &
+                            Trim(laFeuille.getcellbyposition(6, l + decalageEntete).String) &
+                            Trim(laFeuille.getcellbyposition(7, l + decalageEntete).String)
 
-                        If cell11 = "" Then
-                            cell111 = Trim(laFeuille.getcellbyposition(0, l + 1 + r).String) &
-                                Trim(laFeuille.getcellbyposition(1, l + 1 + r).String) &
-                                Trim(laFeuille.getcellbyposition(2, l + 1 + r).String) &
-                                Trim(laFeuille.getcellbyposition(3, l + 1 + r).String) &
-                                Trim(laFeuille.getcellbyposition(4, l + 1 + r).String) &
-                                Trim(laFeuille.getcellbyposition(5, l + 1 + r).String) &
-                                Trim(laFeuille.getcellbyposition(6, l + 1 + r).String) &
-                                Trim(laFeuille.getcellbyposition(7, l + 1 + r).String)
+                        If contenuLigneSuiv1 = "" Then
+                            contenuLigneSuiv2 = Trim(laFeuille.getcellbyposition(0, l + 1 + decalageEntete).String) &
+                                Trim(laFeuille.getcellbyposition(1, l + 1 + decalageEntete).String) &
+                                Trim(laFeuille.getcellbyposition(2, l + 1 + decalageEntete).String) &
+                                Trim(laFeuille.getcellbyposition(3, l + 1 + decalageEntete).String) &
+                                Trim(laFeuille.getcellbyposition(4, l + 1 + decalageEntete).String) &
+                                Trim(laFeuille.getcellbyposition(5, l + 1 + decalageEntete).String) &
+                                Trim(laFeuille.getcellbyposition(6, l + 1 + decalageEntete).String) &
+                                Trim(laFeuille.getcellbyposition(7, l + 1 + decalageEntete).String)
 
-                            If cell111 = "" Then
-                                cell1111 = Trim(laFeuille.getcellbyposition(0, l + 2 + r).String) &
-                                    Trim(laFeuille.getcellbyposition(1, l + 2 + r).String) &
-                                    Trim(laFeuille.getcellbyposition(2, l + 2 + r).String) &
-                                    Trim(laFeuille.getcellbyposition(3, l + 2 + r).String) &
-                                    Trim(laFeuille.getcellbyposition(4, l + 2 + r).String) &
-                                    Trim(laFeuille.getcellbyposition(5, l + 2 + r).String) &
-                                    Trim(laFeuille.getcellbyposition(6, l + 2 + r).String) &
-                                    Trim(laFeuille.getcellbyposition(7, l + 2 + r).String)
+                            If contenuLigneSuiv2 = "" Then
+                                contenuLigneSuiv3 = Trim(laFeuille.getcellbyposition(0, l + 2 + decalageEntete).String) &
+                                    Trim(laFeuille.getcellbyposition(1, l + 2 + decalageEntete).String) &
+                                    Trim(laFeuille.getcellbyposition(2, l + 2 + decalageEntete).String) &
+                                    Trim(laFeuille.getcellbyposition(3, l + 2 + decalageEntete).String) &
+                                    Trim(laFeuille.getcellbyposition(4, l + 2 + decalageEntete).String) &
+                                    Trim(laFeuille.getcellbyposition(5, l + 2 + decalageEntete).String) &
+                                    Trim(laFeuille.getcellbyposition(6, l + 2 + decalageEntete).String) &
+                                    Trim(laFeuille.getcellbyposition(7, l + 2 + decalageEntete).String)
 
                                 ' Four consecutive blank rows end the data, so gaps of up to three
                                 ' blank rows are imported through. lmax = l + r is the first blank
                                 ' row. Example: header on row 0 (r = 0) and data on sheet rows 1
                                 ' to 10 give l = 2 to 11, lmax = 12, so 10 rows are imported.
-                                If cell1111 = "" Then
-                                    lmax = l + r
+                                If contenuLigneSuiv3 = "" Then
+                                    lmax = l + decalageEntete
                                     Exit While
                                 End If
                             End If
@@ -342,7 +342,7 @@ Partial Public Class Accueil
 
                 l = 2
                 ' Rows run from l = 2 (the sheet row just under the header) while l + r < lmax.
-                While l + r < lmax
+                While l + decalageEntete < lmax
                     ' The trial limit counts records across all collections and is checked before
                     ' each row. Rows already inserted are kept when the import stops here.
                     If ComboBoxCategorie.Tag = "0" Or STATUTLICENCE = 1 Then
@@ -373,13 +373,13 @@ Partial Public Class Accueil
                     End If
                     'Récupération des données de la ligne de façon dynamique
                     If colTitre > 0 Then
-                        vTitre = Trim(laFeuille.getcellbyposition(colTitre - 1, l - 1 + r).String)
+                        vTitre = Trim(laFeuille.getcellbyposition(colTitre - 1, l - 1 + decalageEntete).String)
                         ' Every value is cut to the MaxLength of the form control that holds that
                         ' field. Mid returns the whole string when it is shorter.
                         vTitre = Mid(vTitre, 1, TextBoxParticularite.MaxLength)
                     End If
                     If colPublic > 0 Then
-                        vPublic = Trim(laFeuille.getcellbyposition(colPublic - 1, l - 1 + r).String)
+                        vPublic = Trim(laFeuille.getcellbyposition(colPublic - 1, l - 1 + decalageEntete).String)
                         ' These four values also become lookup list entries. They pass through
                         ' RemplacerCrochet and lose every "^" before both the lookup and the
                         ' insert.
@@ -388,79 +388,79 @@ Partial Public Class Accueil
                         vPublic = Mid(vPublic, 1, PaysComboBox.MaxLength)
                     End If
                     If colSupport > 0 Then
-                        vSupport = Trim(laFeuille.getcellbyposition(colSupport - 1, l - 1 + r).String)
+                        vSupport = Trim(laFeuille.getcellbyposition(colSupport - 1, l - 1 + decalageEntete).String)
                         vSupport = RemplacerCrochet(vSupport)
                         vSupport = Replace(vSupport, "^", "")
                         vSupport = Mid(vSupport, 1, ComboBoxCategorie.MaxLength)
                     End If
                     If colGenre > 0 Then
-                        vGenre = Trim(laFeuille.getcellbyposition(colGenre - 1, l - 1 + r).String)
+                        vGenre = Trim(laFeuille.getcellbyposition(colGenre - 1, l - 1 + decalageEntete).String)
                         vGenre = RemplacerCrochet(vGenre)
                         vGenre = Replace(vGenre, "^", "")
                         vGenre = Mid(vGenre, 1, MatièreComboBox.MaxLength)
                     End If
                     If colPays > 0 Then
-                        vPays = Trim(laFeuille.getcellbyposition(colPays - 1, l - 1 + r).String)
+                        vPays = Trim(laFeuille.getcellbyposition(colPays - 1, l - 1 + decalageEntete).String)
                         vPays = Mid(vPays, 1, TextBoxEtat.MaxLength)
                     End If
                     If colResume > 0 Then
-                        vResume = Trim(laFeuille.getcellbyposition(colResume - 1, l - 1 + r).String)
+                        vResume = Trim(laFeuille.getcellbyposition(colResume - 1, l - 1 + decalageEntete).String)
                         vResume = Mid(vResume, 1, NotesTextBox.MaxLength)
                     End If
                     If colActeurs > 0 Then
-                        vActeurs = Trim(laFeuille.getcellbyposition(colActeurs - 1, l - 1 + r).String)
+                        vActeurs = Trim(laFeuille.getcellbyposition(colActeurs - 1, l - 1 + decalageEntete).String)
                         vActeurs = Mid(vActeurs, 1, txtboxNbTirages.MaxLength)
                     End If
                     If colParticularite > 0 Then
-                        vParticularite = Trim(laFeuille.getcellbyposition(colParticularite - 1, l - 1 + r).String)
+                        vParticularite = Trim(laFeuille.getcellbyposition(colParticularite - 1, l - 1 + decalageEntete).String)
                         vParticularite = Mid(vParticularite, 1, TextBoxGraveur.MaxLength)
                     End If
                     If colAppreciation > 0 Then
-                        vAppreciation = Trim(laFeuille.getcellbyposition(colAppreciation - 1, l - 1 + r).String)
+                        vAppreciation = Trim(laFeuille.getcellbyposition(colAppreciation - 1, l - 1 + decalageEntete).String)
                         vAppreciation = RemplacerCrochet(vAppreciation)
                         vAppreciation = Replace(vAppreciation, "^", "")
                         vAppreciation = Mid(vAppreciation, 1, CouleurComboBox.MaxLength)
                     End If
                     If colRealisateur > 0 Then
-                        vRealisateur = Trim(laFeuille.getcellbyposition(colRealisateur - 1, l - 1 + r).String)
+                        vRealisateur = Trim(laFeuille.getcellbyposition(colRealisateur - 1, l - 1 + decalageEntete).String)
                         vRealisateur = Mid(vRealisateur, 1, TxtboxDiametre.MaxLength)
                     End If
                     If colOriginal > 0 Then
-                        vTitreOriginal = Trim(laFeuille.getcellbyposition(colOriginal - 1, l - 1 + r).String)
+                        vTitreOriginal = Trim(laFeuille.getcellbyposition(colOriginal - 1, l - 1 + decalageEntete).String)
                         vTitreOriginal = Mid(vTitreOriginal, 1, TextBoxClasseur.MaxLength)
                     End If
                     If colPrix > 0 Then
-                        vPrix = Trim(laFeuille.getcellbyposition(colPrix - 1, l - 1 + r).String)
+                        vPrix = Trim(laFeuille.getcellbyposition(colPrix - 1, l - 1 + decalageEntete).String)
                         vPrix = Mid(vPrix, 1, ValeurEstimeeTextBox.MaxLength)
                     End If
                     If colAnnee > 0 Then
-                        vAnnee = Trim(laFeuille.getcellbyposition(colAnnee - 1, l - 1 + r).String)
+                        vAnnee = Trim(laFeuille.getcellbyposition(colAnnee - 1, l - 1 + decalageEntete).String)
                         vAnnee = Mid(vAnnee, 1, txtBoxPosition.MaxLength)
                     End If
                     If colLien > 0 Then
-                        vLien = Trim(laFeuille.getcellbyposition(colLien - 1, l - 1 + r).String)
+                        vLien = Trim(laFeuille.getcellbyposition(colLien - 1, l - 1 + decalageEntete).String)
                         vLien = Mid(vLien, 1, txtboxPoid.MaxLength)
                     End If
                     If colDuree > 0 Then
-                        vDuree = Trim(laFeuille.getcellbyposition(colDuree - 1, l - 1 + r).String)
+                        vDuree = Trim(laFeuille.getcellbyposition(colDuree - 1, l - 1 + decalageEntete).String)
                         vDuree = Mid(vDuree, 1, TxtBoxPage.MaxLength)
                     End If
                     If colScenariste > 0 Then
-                        vScenariste = Trim(laFeuille.getcellbyposition(colScenariste - 1, l - 1 + r).String)
+                        vScenariste = Trim(laFeuille.getcellbyposition(colScenariste - 1, l - 1 + decalageEntete).String)
                         vScenariste = Mid(vScenariste, 1, txtboxRangee.MaxLength)
                     End If
                     If colRecompense > 0 Then
-                        vRecompense = Trim(laFeuille.getcellbyposition(colRecompense - 1, l - 1 + r).String)
+                        vRecompense = Trim(laFeuille.getcellbyposition(colRecompense - 1, l - 1 + decalageEntete).String)
                         vRecompense = Mid(vRecompense, 1, TextBoxRecompense.MaxLength)
                     End If
                     If colExemplaires > 0 Then
-                        vQuantite = Trim(laFeuille.getcellbyposition(colExemplaires - 1, l - 1 + r).String)
+                        vQuantite = Trim(laFeuille.getcellbyposition(colExemplaires - 1, l - 1 + decalageEntete).String)
                         ' Val keeps only the leading number: "3 ex" gives "3", text with no
                         ' leading digits gives "0".
                         vQuantite = Val(Mid(vQuantite, 1, QuantitéTextBox.MaxLength)).ToString
                     End If
                     If colPossession > 0 Then
-                        vPossession = Trim(laFeuille.getcellbyposition(colPossession - 1, l - 1 + r).String)
+                        vPossession = Trim(laFeuille.getcellbyposition(colPossession - 1, l - 1 + decalageEntete).String)
                         ' Only "oui" (any case) marks possession. Any other text, including a
                         ' blank cell, gives "0", and "0" is also kept when the column is missing.
                         If LCase(vPossession) = "oui" Then
@@ -470,14 +470,14 @@ Partial Public Class Accueil
                         End If
                     End If
                     If colImage > 0 Then
-                        vImage = Trim(laFeuille.getcellbyposition(colImage - 1, l - 1 + r).String)
+                        vImage = Trim(laFeuille.getcellbyposition(colImage - 1, l - 1 + decalageEntete).String)
                     End If
                     If colDateAcquisition > 0 Then
                         Try
                             ' The parsed date is stored back as a string in the current culture.
                             ' An unparsable cell sets Nothing, which equals "" in the test below,
                             ' so the insert without a date is used.
-                            vDateAcquisition = Convert.ToDateTime(Trim(laFeuille.getcellbyposition(colDateAcquisition - 1, l - 1 + r).String))
+                            vDateAcquisition = Convert.ToDateTime(Trim(laFeuille.getcellbyposition(colDateAcquisition - 1, l - 1 + decalageEntete).String))
                         Catch ex As Exception
                             vDateAcquisition = Nothing
                         End Try
@@ -498,7 +498,7 @@ Partial Public Class Accueil
                                 ' The flag is set before the insert is attempted, so the list is
                                 ' refreshed at the end even if the insert fails. Errors in these
                                 ' lookup steps are ignored and do not count as failed rows.
-                                shpub = True
+                                ajoutPublic = True
                                 RD.Close()
                                 Com.CommandText = "INSERT INTO Pays (Pays) VALUES (?)"
                                 Com.ExecuteNonQuery()
@@ -515,7 +515,7 @@ Partial Public Class Accueil
                             Com.CommandText = "SELECT * FROM Categorie where Categorie = ?;"
                             RD = Com.ExecuteReader
                             If RD.HasRows = False Then
-                                shsup = True
+                                ajoutSupport = True
                                 RD.Close()
                                 Com.CommandText = "INSERT INTO Categorie (Categorie) VALUES (?)"
                                 Com.ExecuteNonQuery()
@@ -532,7 +532,7 @@ Partial Public Class Accueil
                             Com.CommandText = "SELECT * FROM Matière where Matière = ?;"
                             RD = Com.ExecuteReader
                             If RD.HasRows = False Then
-                                shgen = True
+                                ajoutGenre = True
                                 RD.Close()
                                 Com.CommandText = "INSERT INTO Matière (Matière) VALUES (?)"
                                 Com.ExecuteNonQuery()
@@ -549,7 +549,7 @@ Partial Public Class Accueil
                             Com.CommandText = "SELECT * FROM Couleur where Couleur = ?;"
                             RD = Com.ExecuteReader
                             If RD.HasRows = False Then
-                                shapp = True
+                                ajoutAppreciation = True
                                 RD.Close()
                                 Com.CommandText = "INSERT INTO Couleur (Couleur) VALUES (?)"
                                 Com.ExecuteNonQuery()
@@ -565,9 +565,9 @@ Partial Public Class Accueil
                     l = l + 1
 
                     ProgressionImport.Show()
-                    ProgressionImport.ProgressBar1.Value = CInt((l - 2) / (lmax - r - 2) * 100)
-                    ProgressionImport.Lb.Text = Trim((l - 2).ToString) & " lignes importées sur " & (lmax - r - 2).ToString
-                    ProgressionImport.LabelPourcent.Text = Math.Round((l - 2) / (lmax - r - 2) * 100).ToString() & " %"
+                    ProgressionImport.ProgressBar1.Value = CInt((l - 2) / (lmax - decalageEntete - 2) * 100)
+                    ProgressionImport.Lb.Text = Trim((l - 2).ToString) & " lignes importées sur " & (lmax - decalageEntete - 2).ToString
+                    ProgressionImport.LabelPourcent.Text = Math.Round((l - 2) / (lmax - decalageEntete - 2) * 100).ToString() & " %"
                     ProgressionImport.Select()
                     ProgressionImport.Refresh()
 
@@ -621,18 +621,18 @@ Partial Public Class Accueil
             ProgressionImport.Close()
             ' Lookup lists are reloaded once, and only when at least one new entry may have been
             ' added.
-            If shpub = True Then
+            If ajoutPublic = True Then
                 RafraichirListePublic()
             End If
-            If shsup = True Then
+            If ajoutSupport = True Then
                 RafraichirListeSupport()
 
             End If
-            If shgen = True Then
+            If ajoutGenre = True Then
                 RafraichirListeGenre()
 
             End If
-            If shapp = True Then
+            If ajoutAppreciation = True Then
                 RafraichirListeAppreciation()
 
             End If
@@ -658,14 +658,14 @@ Partial Public Class Accueil
     ''' <summary>
     ''' Imports the first sheet of the chosen workbook through Excel (ImporterFeuille), then closes it and Excel.
     ''' </summary>
-    Private Sub ImporterListeDepuisExcel2()
+    Private Sub ImporterListeDepuisExcel()
         Dim wapp As Excel.Application
         Dim wbook As Excel.Workbook
-        Dim res As String = GetSetting("Ulong", "ListItem", "CHFE", System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments))
+        Dim dossierInitial As String = GetSetting("Ulong", "ListItem", "CHFE", System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments))
 
         OpenFileDialog1.Title = "Importer depuis un fichier Excel"
         OpenFileDialog1.FileName = ""
-        OpenFileDialog1.InitialDirectory = res
+        OpenFileDialog1.InitialDirectory = dossierInitial
         OpenFileDialog1.Filter = "Fichier Excel (*.XLS;*.XLSX)|*.XLS;*.XLSX|All files (*.*)|*.*"
         If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         Cursor.Current = Cursors.WaitCursor

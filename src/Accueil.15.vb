@@ -52,11 +52,11 @@ Partial Public Class Accueil
 #Region "Import et export"
 
     Private Sub ImporterDepuisExcelToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImporterDepuisExcelToolStripMenuItem.Click
-        ImporterListeDepuisExcel2()
+        ImporterListeDepuisExcel()
     End Sub
 
     Private Sub ImporterDepuisOpenOfficeCalcToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImporterDepuisOpenOfficeCalcToolStripMenuItem.Click
-        ImporterListeDepuisOffice2()
+        ImporterListeDepuisOpenOffice()
     End Sub
 
 
@@ -399,7 +399,7 @@ Partial Public Class Accueil
     ''' <summary>
     ''' Same check-then-delete rule as above, on Monnaie.Pays and the Pays table.
     ''' </summary>
-    Public Function Supprimer_Auteur_Non_Utilise(ByVal valeur As String) As Boolean
+    Public Function Supprimer_Public_Non_Utilise(ByVal valeur As String) As Boolean
         Dim resultat As Boolean
         Dim cnx As New OleDbConnection
         Dim cmd As New OleDbCommand
@@ -442,7 +442,7 @@ Partial Public Class Accueil
     ''' <summary>
     ''' Same check-then-delete rule as above, on Monnaie.Categorie and the Categorie table.
     ''' </summary>
-    Public Function Supprimer_Editeur_Non_Utilise(ByVal valeur As String) As Boolean
+    Public Function Supprimer_Support_Non_Utilise(ByVal valeur As String) As Boolean
         Dim resultat As Boolean
         Dim cnx As New OleDbConnection
         Dim cmd As New OleDbCommand
@@ -718,11 +718,10 @@ Partial Public Class Accueil
     End Sub
 
     Private Sub Button1_Click_16(sender As Object, e As EventArgs) Handles BtAvers.Click
-        Dim h, w As Integer
-        Dim result As Boolean = False
-        Dim ratio As Single
+        Dim aReduire As Boolean = False
+        Dim ratioImage As Single
         Dim dr As Decimal = 1
-        Dim newHeight, ratioConst As Single
+        Dim echelle, ratioConst As Single
         ' Height/width ratio of a large poster. Taller images are limited by height, wider ones by
         ' width.
         ratioConst = 1.2583733 'cf dimensions d'une affiche gde format
@@ -742,10 +741,10 @@ Partial Public Class Accueil
                 Exit Sub
             End Try
 
-            Dim testw, testh As Integer
-            testw = bmp.Width
-            testh = bmp.Height
-            ratio = testh / testw
+            Dim largeurImage, hauteurImage As Integer
+            largeurImage = bmp.Width
+            hauteurImage = bmp.Height
+            ratioImage = hauteurImage / largeurImage
             Dim wlimite, hlimite As Integer
             ' The box is never treated as smaller than 208x250.
             If AversPictureBox.Height < 250 Or AversPictureBox.Width < 208 Then
@@ -757,18 +756,18 @@ Partial Public Class Accueil
             End If
 
             'cas ou le ratio limite en h serait la limite
-            If (ratio >= ratioConst) And (testh > hlimite) Then
-                newHeight = hlimite / CType(testh, Double) * dr
-                result = True
+            If (ratioImage >= ratioConst) And (hauteurImage > hlimite) Then
+                echelle = hlimite / hauteurImage * dr
+                aReduire = True
             End If
             'cas ou le ratio limite en w serait la limite
-            If (ratio < ratioConst) And (testw * dr > wlimite) Then
-                newHeight = wlimite / CType(testw, Double) * dr
-                result = True
+            If (ratioImage < ratioConst) And (largeurImage * dr > wlimite) Then
+                echelle = wlimite / largeurImage * dr
+                aReduire = True
             End If
 
             Dim Original As Image = bmp
-            If result Then
+            If aReduire Then
                 Try
                     ' 0x112 (274) is the EXIF Orientation tag. Type 3 with length 2 is a single
                     ' unsigned short.
@@ -777,31 +776,31 @@ Partial Public Class Accueil
                         'Rotate according to Exif orientation data
                         Dim orientation As System.Drawing.Imaging.PropertyItem = bmp.GetPropertyItem(274)
                         If (orientation.Type = 3) AndAlso (orientation.Len = 2) Then
-                            Dim val As UShort = BitConverter.ToUInt16(bmp.GetPropertyItem(274).Value, 0)
+                            Dim valeurOrientation As UShort = BitConverter.ToUInt16(bmp.GetPropertyItem(274).Value, 0)
                             Dim tp As Integer
                             ' Values 8 and 6 are quarter turns, so width and height are swapped to
                             ' keep the thumbnail size matching the rotated image. Value 3 is a
                             ' half turn and keeps the size.
-                            If (val = 8) Then
+                            If (valeurOrientation = 8) Then
                                 bmp.RotateFlip(System.Drawing.RotateFlipType.Rotate270FlipNone)
-                                tp = testh
-                                testh = testw
-                                testw = tp
+                                tp = hauteurImage
+                                hauteurImage = largeurImage
+                                largeurImage = tp
 
-                            ElseIf (val = 3) Then
+                            ElseIf (valeurOrientation = 3) Then
                                 bmp.RotateFlip(System.Drawing.RotateFlipType.Rotate180FlipNone)
-                            ElseIf (val = 6) Then
+                            ElseIf (valeurOrientation = 6) Then
                                 bmp.RotateFlip(System.Drawing.RotateFlipType.Rotate90FlipNone)
-                                tp = testh
-                                testh = testw
-                                testw = tp
+                                tp = hauteurImage
+                                hauteurImage = largeurImage
+                                largeurImage = tp
                             End If
                         End If
                     End If
                 Catch ex As Exception
 
                 End Try
-                bmp = bmp.GetThumbnailImage(CInt(testw * newHeight), CInt(testh * newHeight), Nothing, Nothing)
+                bmp = bmp.GetThumbnailImage(CInt(largeurImage * echelle), CInt(hauteurImage * echelle), Nothing, Nothing)
             Else
                 bmp = Image.FromFile(OpenFileDialog1.FileName)
             End If
@@ -828,11 +827,11 @@ Partial Public Class Accueil
     Private Sub Button_Paste_Click(sender As Object, e As EventArgs) Handles Button_Paste.Click, CollerLimageToolStripMenuItem.Click
         If My.Computer.Clipboard.ContainsImage = True Then
             Dim bmp As Bitmap
-            Dim result As Boolean
-            Dim testw, testh As Integer
-            Dim ratio As Single
-            Dim newHeight As Single
-            result = False
+            Dim aReduire As Boolean
+            Dim largeurImage, hauteurImage As Integer
+            Dim ratioCadre As Single
+            Dim echelle As Single
+            aReduire = False
             Try
                 Dim wlimite, hlimite As Integer
                 If AversPictureBox.Height < 250 Or AversPictureBox.Width < 208 Then
@@ -844,24 +843,24 @@ Partial Public Class Accueil
                 End If
                 ' Unlike the file path, the limit ratio here comes from the box itself. Example: a
                 ' 208x250 box gives about 1.2019.
-                ratio = hlimite / wlimite
+                ratioCadre = hlimite / wlimite
                 bmp = My.Computer.Clipboard.GetImage
-                testw = bmp.Width
-                testh = bmp.Height
-                Dim test As Single
-                test = testh / testw
+                largeurImage = bmp.Width
+                hauteurImage = bmp.Height
+                Dim ratioImage As Single
+                ratioImage = hauteurImage / largeurImage
                 'cas ou le ratio limite en h serait la limite
-                If (test >= ratio) And (testh > hlimite) Then
-                    newHeight = hlimite / testh
-                    result = True
+                If (ratioImage >= ratioCadre) And (hauteurImage > hlimite) Then
+                    echelle = hlimite / hauteurImage
+                    aReduire = True
                 End If
                 'cas ou le ratio limite en w serait la limite
-                If (test < ratio) And (testw > wlimite) Then
-                    newHeight = wlimite / testw
-                    result = True
+                If (ratioImage < ratioCadre) And (largeurImage > wlimite) Then
+                    echelle = wlimite / largeurImage
+                    aReduire = True
                 End If
-                If result = True Then
-                    AversPictureBox.Image = bmp.GetThumbnailImage(CInt(testw * newHeight), CInt(testh * newHeight), Nothing, Nothing)
+                If aReduire = True Then
+                    AversPictureBox.Image = bmp.GetThumbnailImage(CInt(largeurImage * echelle), CInt(hauteurImage * echelle), Nothing, Nothing)
                 Else
                     AversPictureBox.Image = bmp
                 End If

@@ -386,7 +386,7 @@ Partial Public Class Accueil
         Me.Height = Me.Height * SCALEFACTORY
         STRINGSORT = GetSetting("Ulong", "ListItem", "SORT", "") ' ordre de tri
         If VCOMP = False Then
-            Verif_VersionDisponible_asynchroneNEW()
+            Verif_VersionDisponible_asynchrone()
         End If
         Try
             ' Runs on a separate thread. Only a failure to start it is swallowed here; exceptions

@@ -7,7 +7,7 @@ Public Class FrmCategorie
     End Sub
 
     Protected Overrides Function Supprimer(valeur As String) As Boolean
-        Return Accueil.Supprimer_Editeur_Non_Utilise(valeur)
+        Return Accueil.Supprimer_Support_Non_Utilise(valeur)
     End Function
 
     Protected Overrides Sub Recharger()

@@ -7,7 +7,7 @@ Public Class Pays
     End Sub
 
     Protected Overrides Function Supprimer(valeur As String) As Boolean
-        Return Accueil.Supprimer_Auteur_Non_Utilise(valeur)
+        Return Accueil.Supprimer_Public_Non_Utilise(valeur)
     End Function
 
     Protected Overrides Sub Recharger()
