@@ -268,7 +268,7 @@ Partial Public Class Accueil
             End If
 
             ProgressionImport.Show()
-            ProgressionImport.Lb.Text = "Initialisation en cours - Veuillez patienter SVP"
+            ProgressionImport.LabelEtat.Text = "Initialisation en cours - Veuillez patienter SVP"
             ProgressionImport.LabelPourcent.Text = "0 %"
             If colTitre = 0 And colPublic = 0 And colSupport = 0 And colGenre = 0 And colPays = 0 And colResume = 0 And colActeurs = 0 And colParticularite = 0 And colAppreciation = 0 And colRealisateur = 0 And colOriginal = 0 And colDuree = 0 And colScenariste = 0 And colRecompense = 0 Then
                 MsgBox("Le fichier ne contient aucune colonne à importer." & vbCrLf &
@@ -566,7 +566,7 @@ Partial Public Class Accueil
 
                     ProgressionImport.Show()
                     ProgressionImport.ProgressBar1.Value = CInt((l - 2) / (lmax - decalageEntete - 2) * 100)
-                    ProgressionImport.Lb.Text = Trim((l - 2).ToString) & " lignes importées sur " & (lmax - decalageEntete - 2).ToString
+                    ProgressionImport.LabelEtat.Text = Trim((l - 2).ToString) & " lignes importées sur " & (lmax - decalageEntete - 2).ToString
                     ProgressionImport.LabelPourcent.Text = Math.Round((l - 2) / (lmax - decalageEntete - 2) * 100).ToString() & " %"
                     ProgressionImport.Select()
                     ProgressionImport.Refresh()

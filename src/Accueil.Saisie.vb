@@ -17,13 +17,13 @@ Partial Public Class Accueil
     Public SPAYS As String
     Public SPOSSESSION1 As String
     Public SPOSSESSION2 As String
-    Public STHEME As String
-    Public SDESIGNATION As String
+    Public SGENRE As String
+    Public SAPPRECIATION As String
     Public SANNEE As String
-    Public SDOUBLE1 As String
-    Public SDOUBLE2 As String
-    Public SREF As String
-    Public SSTATUT As String
+    Public SVU1 As String
+    Public SVU2 As String
+    Public SACTEURS As String
+    Public SSUPPORT As String
     Public SREALISATEUR As String
 
     Friend WithEvents txtBoxPosition As System.Windows.Forms.TextBox
@@ -209,7 +209,7 @@ Partial Public Class Accueil
 
         Try
 
-            Me.MonnaieTableAdapter.FillByRequeteComplexe(Me.MonnaieDBDataSet.Monnaie, SPAYS, SPOSSESSION1, SPOSSESSION2, STHEME, SDESIGNATION, SANNEE, SDOUBLE1, SDOUBLE2, SREF, SSTATUT, SREALISATEUR, NOM_COLLEC_COURANTE)
+            Me.MonnaieTableAdapter.FillByRequeteComplexe(Me.MonnaieDBDataSet.Monnaie, SPAYS, SPOSSESSION1, SPOSSESSION2, SGENRE, SAPPRECIATION, SANNEE, SVU1, SVU2, SACTEURS, SSUPPORT, SREALISATEUR, NOM_COLLEC_COURANTE)
             Me.MonnaieTableAdapter.Dispose()
             maj_total()
 

@@ -38,14 +38,14 @@ Public Class DataGridViewPrinter
         If taillePolice > 0 Then police = New Font(police.FontFamily, taillePolice)
         Dim policeEntetes As New Font(police, FontStyle.Bold)
         Dim reglages As PageSettings = Document.DefaultPageSettings
-        Dim m As Margins = reglages.Margins
+        Dim marges As Margins = reglages.Margins
         Dim taille As PaperSize = reglages.PaperSize
         ' The page drawn on: the bounds of its graphics where they are known (Mono's preview page stays
         ' portrait whatever the orientation), else the paper turned as the settings say.
         Dim visible As RectangleF = g.VisibleClipBounds
         Dim largeurPage As Integer = If(visible.Width > 0, visible.Width, If(reglages.Landscape, taille.Height, taille.Width))
         Dim hauteurPage As Integer = If(visible.Height > 0, visible.Height, If(reglages.Landscape, taille.Width, taille.Height))
-        Dim cadre As New Rectangle(m.Left, m.Top, largeurPage - m.Left - m.Right, hauteurPage - m.Top - m.Bottom)
+        Dim cadre As New Rectangle(marges.Left, marges.Top, largeurPage - marges.Left - marges.Right, hauteurPage - marges.Top - marges.Bottom)
         Dim colonnes = Grille.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).ToList()
         Dim entetes = colonnes.Select(Function(c) CObj(c.HeaderText)).ToList()
         Dim lignes = Grille.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) colonnes.Select(Function(c) If(TypeOf c Is DataGridViewCheckBoxColumn, CObj(Coche(r.Cells(c.Index).Value)), Convert.ToString(r.Cells(c.Index).FormattedValue))).ToList()).ToList()
@@ -75,7 +75,7 @@ Public Class DataGridViewPrinter
             g.DrawString(Titre, PoliceTitre, New SolidBrush(CouleurTitre), New RectangleF(cadre.Left, y, cadre.Width, cadre.Height), centre)
             y += g.MeasureString(Titre, PoliceTitre, cadre.Width).Height + 10
         End If
-        If AvecPagination Then g.DrawString("Page " & Page, police, Brushes.Black, New RectangleF(cadre.Left, cadre.Bottom + 5, cadre.Width, m.Bottom), centre)
+        If AvecPagination Then g.DrawString("Page " & Page, police, Brushes.Black, New RectangleF(cadre.Left, cadre.Bottom + 5, cadre.Width, marges.Bottom), centre)
         y += DessinerLigne(g, entetes, largeurs, policeEntetes, x, y, Color.LightGray)
         Dim premiere As Integer = LigneSuivante
         Do While LigneSuivante < lignes.Count

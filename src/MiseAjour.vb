@@ -4,9 +4,9 @@ Imports System.ComponentModel
 Public Class MiseAjour
 
     Public NOM_FICHIER_EXE As String = "miseajour.exe"
-    Public tempPath As String = Path.GetTempPath() & "sc" & "\"
+    Public tempPath As String = Path.GetTempPath() & "sc\"
 
-    Private WithEvents httpclient As Net.WebClient
+    Private WithEvents clientWeb As Net.WebClient
 
     Private Sub MiseAjour_Load(sender As Object, e As EventArgs) Handles Me.Load
         LabelVersion.Text = "Nouvelle version disponible : " & Accueil.NEW_VERSION
@@ -20,17 +20,17 @@ Public Class MiseAjour
         Label1.Visible = True
         LabelPourcent.Visible = True
         ProgressBar1.Visible = True
-        httpclient = New Net.WebClient
-        httpclient.DownloadFileAsync(New Uri("https://www.logiciels-demo.example/lanc/videotheque/" & NOM_FICHIER_EXE), tempPath & NOM_FICHIER_EXE)
+        clientWeb = New Net.WebClient
+        clientWeb.DownloadFileAsync(New Uri("https://www.logiciels-demo.example/lanc/videotheque/" & NOM_FICHIER_EXE), tempPath & NOM_FICHIER_EXE)
     End Sub
 
-    Private Sub dpc(sender As Object, e As Net.DownloadProgressChangedEventArgs) Handles httpclient.DownloadProgressChanged
+    Private Sub clientWeb_DownloadProgressChanged(sender As Object, e As Net.DownloadProgressChangedEventArgs) Handles clientWeb.DownloadProgressChanged
         LabelPourcent.Text = e.ProgressPercentage & "%"
         ProgressBar1.Value = e.ProgressPercentage
     End Sub
 
     ' A failed download leaves an empty file behind: its error is what tells.
-    Private Sub Downloaded(sender As Object, e As AsyncCompletedEventArgs) Handles httpclient.DownloadFileCompleted
+    Private Sub Downloaded(sender As Object, e As AsyncCompletedEventArgs) Handles clientWeb.DownloadFileCompleted
         If e.Error Is Nothing Then
             Try
                 Accueil.EnvoyerPHP2("MAJ", Accueil.NEW_VERSION)

@@ -22,17 +22,17 @@ Partial Class ProgressionImport
     'Ne la modifiez pas à l'aide de l'éditeur de code.
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
-        Me.Lb = New System.Windows.Forms.Label()
+        Me.LabelEtat = New System.Windows.Forms.Label()
         Me.ProgressBar1 = New System.Windows.Forms.ProgressBar()
         Me.LabelPourcent = New System.Windows.Forms.Label()
         Me.SuspendLayout()
         '
         'Lb
         '
-        Me.Lb.Location = New System.Drawing.Point(12, 15)
-        Me.Lb.Name = "Lb"
-        Me.Lb.Size = New System.Drawing.Size(400, 20)
-        Me.Lb.TabIndex = 0
+        Me.LabelEtat.Location = New System.Drawing.Point(12, 15)
+        Me.LabelEtat.Name = "LabelEtat"
+        Me.LabelEtat.Size = New System.Drawing.Size(400, 20)
+        Me.LabelEtat.TabIndex = 0
         '
         'ProgressBar1
         '
@@ -57,7 +57,7 @@ Partial Class ProgressionImport
         Me.ControlBox = False
         Me.Controls.Add(Me.LabelPourcent)
         Me.Controls.Add(Me.ProgressBar1)
-        Me.Controls.Add(Me.Lb)
+        Me.Controls.Add(Me.LabelEtat)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.Name = "ProgressionImport"
         Me.ShowInTaskbar = False
@@ -67,7 +67,7 @@ Partial Class ProgressionImport
 
     End Sub
 
-    Friend WithEvents Lb As Label
+    Friend WithEvents LabelEtat As Label
     Friend WithEvents ProgressBar1 As ProgressBar
     Friend WithEvents LabelPourcent As Label
 End Class

@@ -23,10 +23,10 @@ Public Class Recap
     ' The records that Accueil's grid shows now, in its order: a mosaic of posters, or one record
     ' a line when the window was opened from "Affiches par ligne".
     Private Sub Remplir()
-        Dim ligne As Boolean = Accueil.ORIGINE_LANCRECAP = "Menu_ligne"
+        Dim parLigne As Boolean = Accueil.ORIGINE_LANCRECAP = "Menu_ligne"
         Dim fiches = From r As DataGridViewRow In Accueil.MonnaieDataGridView.Rows Where Not r.IsNewRow Select CType(r.DataBoundItem, DataRowView)
-        ButtonPlus.Visible = Not ligne
-        ButtonMoins.Visible = Not ligne
+        ButtonPlus.Visible = Not parLigne
+        ButtonMoins.Visible = Not parLigne
         FlowLayoutPanel1.SuspendLayout()
         For Each c As Control In FlowLayoutPanel1.Controls.Cast(Of Control)().ToList()
             For Each p In c.Controls.OfType(Of PictureBox)()
@@ -34,23 +34,23 @@ Public Class Recap
             Next
             c.Dispose()
         Next
-        FlowLayoutPanel1.FlowDirection = If(ligne, FlowDirection.TopDown, FlowDirection.LeftToRight)
-        FlowLayoutPanel1.WrapContents = Not ligne
+        FlowLayoutPanel1.FlowDirection = If(parLigne, FlowDirection.TopDown, FlowDirection.LeftToRight)
+        FlowLayoutPanel1.WrapContents = Not parLigne
         For Each fiche In fiches
-            FlowLayoutPanel1.Controls.Add(Vignette(fiche, ligne))
+            FlowLayoutPanel1.Controls.Add(Vignette(fiche, parLigne))
         Next
         FlowLayoutPanel1.ResumeLayout()
     End Sub
 
     ' A poster (an empty frame for a record without one) with the number and title, and on a line
     ' the main fields. A click on any part goes to the record in Accueil.
-    Private Function Vignette(fiche As DataRowView, ligne As Boolean) As Panel
-        Dim hauteur As Integer = If(ligne, 84, largeur * 3 \ 2)
+    Private Function Vignette(fiche As DataRowView, parLigne As Boolean) As Panel
+        Dim hauteur As Integer = If(parLigne, 84, largeur * 3 \ 2)
         Dim cadre As New Panel With {.Cursor = Cursors.Hand}
-        Dim poster As New PictureBox With {.Location = New Point(3, 3), .Size = New Size(If(ligne, 60, largeur), hauteur),
+        Dim poster As New PictureBox With {.Location = New Point(3, 3), .Size = New Size(If(parLigne, 60, largeur), hauteur),
             .SizeMode = PictureBoxSizeMode.Zoom, .BorderStyle = BorderStyle.FixedSingle, .Image = LireAffiche(fiche)}
         Dim texte As New Label With {.AutoEllipsis = True, .Text = fiche("Seq") & " - " & fiche("Particularite").ToString()}
-        If ligne Then
+        If parLigne Then
             cadre.Size = New Size(Math.Max(FlowLayoutPanel1.ClientSize.Width - 30, 400), hauteur + 6)
             texte.Bounds = New Rectangle(70, 3, cadre.Width - 75, hauteur)
             texte.Text &= vbCrLf & vbCrLf & "Genre : " & fiche("Matière").ToString() & "     Année : " & fiche("Année").ToString() &

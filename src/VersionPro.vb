@@ -1,13 +1,12 @@
 Imports System
 Imports System.Net
 Imports System.IO
-Imports System.Net.Http 'permet de télécharger un fichier
 Imports System.ComponentModel 'permet de télécharger un fichier
 
 Public Class VersionPro
 
     Public NOM_FICHIER_EXE As String = "MaVideothequePro.exe"
-    Public tempPath As String = Path.GetTempPath() & "sc" & "\"
+    Public tempPath As String = Path.GetTempPath() & "sc\"
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         If Not Accueil.IsConnectedToInternet() Then
@@ -25,11 +24,11 @@ Public Class VersionPro
         End If
     End Sub
 
-    Private WithEvents httpclient As Net.WebClient
+    Private WithEvents clientWeb As Net.WebClient
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Me.Button2.Enabled = False
-        Dim reponse As String = 6
+        Dim reponse As String = vbYes
         Dim version_detected As Boolean = False
         Dim version_detected_file As Boolean = False
         'regarde si la données sont déjà enregistrés
@@ -125,9 +124,9 @@ Public Class VersionPro
         LabelPourcent.Visible = True
         ProgressBar1.Visible = True
 
-        httpclient = New System.Net.WebClient
-        AddHandler Me.httpclient.DownloadFileCompleted, AddressOf Downloaded
-        Me.httpclient.DownloadFileAsync(New System.Uri("https://www.videotheque-logiciel.example/" & NOM_FICHIER_EXE), tempPath & NOM_FICHIER_EXE)
+        clientWeb = New System.Net.WebClient
+        AddHandler Me.clientWeb.DownloadFileCompleted, AddressOf Downloaded
+        Me.clientWeb.DownloadFileAsync(New System.Uri("https://www.videotheque-logiciel.example/" & NOM_FICHIER_EXE), tempPath & NOM_FICHIER_EXE)
 
 
     End Sub
@@ -154,7 +153,7 @@ Public Class VersionPro
     End Sub
 
 
-    Private Sub dpc(sender As Object, e As System.Net.DownloadProgressChangedEventArgs) Handles httpclient.DownloadProgressChanged
+    Private Sub clientWeb_DownloadProgressChanged(sender As Object, e As System.Net.DownloadProgressChangedEventArgs) Handles clientWeb.DownloadProgressChanged
         LabelPourcent.Text = e.ProgressPercentage & "%"
         ProgressBar1.Value = e.ProgressPercentage
 

@@ -318,7 +318,7 @@ Namespace Global.Microsoft.Office.Interop.Excel
 
         ''' <summary>An enumeration value is kept as the number, which is what Excel gives back.</summary>
         Friend Shared Function SansEnum(v As Object) As Object
-            Return If(TypeOf v Is [Enum], CObj(Convert.ToInt32(v)), v)
+            Return If(TypeOf v Is [Enum], Convert.ToInt32(v), v)
         End Function
 
         Friend Function Premiere() As DonneeCellule

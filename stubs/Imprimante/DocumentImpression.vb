@@ -35,14 +35,14 @@ Public Class DocumentImpression
     Private Class Retour
         Inherits PrintController
 
-        Private ReadOnly Fin As PrintController
+        Private ReadOnly Precedent As PrintController
 
-        Public Sub New(fin As PrintController)
-            Me.Fin = fin
+        Public Sub New(precedent As PrintController)
+            Me.Precedent = precedent
         End Sub
 
         Public Overrides Sub OnEndPrint(document As PrintDocument, e As PrintEventArgs)
-            Fin.OnEndPrint(document, e)
+            Precedent.OnEndPrint(document, e)
             document.PrintController = New Controleur()
         End Sub
     End Class

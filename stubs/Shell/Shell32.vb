@@ -4,8 +4,8 @@ Public Module Shell32
     ' folder that does not exist.
     Public Function ShellExecute(ByVal hwnd As Object, ByVal lpOperation As String, ByVal lpFile As String, ByVal lpParameters As Object, ByVal lpDirectory As Object, ByVal nShowCmd As Integer) As Integer
         Dim adresse As Uri = Nothing
-        Dim fichier As Boolean = Not Uri.TryCreate(lpFile, UriKind.Absolute, adresse) OrElse adresse.IsFile
-        If fichier AndAlso Not IO.File.Exists(lpFile) AndAlso Not IO.Directory.Exists(lpFile) Then Return 2
+        Dim estFichier As Boolean = Not Uri.TryCreate(lpFile, UriKind.Absolute, adresse) OrElse adresse.IsFile
+        If estFichier AndAlso Not IO.File.Exists(lpFile) AndAlso Not IO.Directory.Exists(lpFile) Then Return 2
         Try
             Process.Start(New ProcessStartInfo("xdg-open", """" & lpFile & """") With {.UseShellExecute = False})
             Return 42
