@@ -3,7 +3,7 @@ Option Explicit On
 
 Namespace MonnaieDBDataSetTableAdapters
 
-    'Connection, adapter, Fill and Update of the films table; the commands are in the other pieces.
+    'Connection, adapter, Fill and Update of the films table; the commands are in the other pieces (their SQL in MonnaieTableAdapter.Designer.vb, Insert and Update in InsertUpdate, the other queries in Requetes).
     <Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
      Global.System.ComponentModel.ToolboxItem(true),  _
      Global.System.ComponentModel.DataObjectAttribute(true)>  _
