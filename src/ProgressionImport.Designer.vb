@@ -27,7 +27,7 @@ Partial Class ProgressionImport
         Me.LabelPourcent = New System.Windows.Forms.Label()
         Me.SuspendLayout()
         '
-        'Lb
+        'LabelEtat
         '
         Me.LabelEtat.Location = New System.Drawing.Point(12, 15)
         Me.LabelEtat.Name = "LabelEtat"
